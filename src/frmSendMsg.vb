@@ -1,0 +1,3 @@
+Public Class frmSendMsg
+
+End Class

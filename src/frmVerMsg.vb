@@ -1,0 +1,6 @@
+''' <summary>
+''' This class handles no control events, and its timer is never enabled.
+''' </summary>
+Public Class frmVerMsg
+
+End Class
