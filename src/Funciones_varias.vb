@@ -37,10 +37,10 @@ Module Funciones_varias
         ConsultarCod_Grupo = "000"
         ' A null name is searched as an empty string, escaped so quotes in it cannot end the
         ' literal.
-        strsql = "select cod_grupo from grupos where nombre='" & MySql.Data.MySqlClient.MySqlHelper.EscapeString(If(nombre, "")) & "'"
+        strsql = "select cod_grupo from grupos where nombre='" & Global.MySql.Data.MySqlClient.MySqlHelper.EscapeString(If(nombre, "")) & "'"
         OpenRS(dt, strsql)
         If dt.Rows.Count > 0 Then
-            ConsultarCod_Grupo = dt(0)("cod_grupo").ToString
+            ConsultarCod_Grupo = dt.Rows(0)("cod_grupo").ToString
         End If
 
     End Function

@@ -72,19 +72,19 @@ Public Class frmAltaMinoristas
         strsql = "select * from minoristas where cod_minorista='" & SqlSeguro(NomGrupo) & "' limit 1"
         OpenRS(rstemp1, strsql)
         If rstemp1.Rows.Count > 0 Then
-            txtNombre.Text = rstemp1(0)("nom_minorista").ToString
-            txtDireccion.Text = rstemp1(0)("dir_minorista").ToString
-            txtMail.Text = rstemp1(0)("mail_minorista").ToString
-            txtTel1.Text = rstemp1(0)("tel1").ToString
-            txtTel2.Text = rstemp1(0)("tel2").ToString
-            txtTel3.Text = rstemp1(0)("tel3").ToString
-            txtClaveMinorista.Text = rstemp1(0)("clave_alta_minorista").ToString
-            txtHK.Text = rstemp1(0)("codigo").ToString
+            txtNombre.Text = rstemp1.Rows(0)("nom_minorista").ToString
+            txtDireccion.Text = rstemp1.Rows(0)("dir_minorista").ToString
+            txtMail.Text = rstemp1.Rows(0)("mail_minorista").ToString
+            txtTel1.Text = rstemp1.Rows(0)("tel1").ToString
+            txtTel2.Text = rstemp1.Rows(0)("tel2").ToString
+            txtTel3.Text = rstemp1.Rows(0)("tel3").ToString
+            txtClaveMinorista.Text = rstemp1.Rows(0)("clave_alta_minorista").ToString
+            txtHK.Text = rstemp1.Rows(0)("codigo").ToString
             ' Empty or non-numeric values give 0. A number outside 0..2 throws.
-            cmbEstado.SelectedIndex = CInt(Val(rstemp1(0)("habilitado").ToString))
-            txtRazonSocial.Text = rstemp1(0)("Razon_social").ToString
+            cmbEstado.SelectedIndex = CInt(Val(rstemp1.Rows(0)("habilitado").ToString))
+            txtRazonSocial.Text = rstemp1.Rows(0)("Razon_social").ToString
             ' Only the value 1 counts as checked.
-            chk_secundario.Checked = (Val(rstemp1(0)("secundario").ToString) = 1)
+            chk_secundario.Checked = (Val(rstemp1.Rows(0)("secundario").ToString) = 1)
         Else
             txtNombre.Text = ""
             txtDireccion.Text = ""

@@ -26,7 +26,7 @@ Public Class frmLogin
                     'error
                     ' Algo sucede con esta llamada 
                     ' para commpletar la transacción, lanzo de nuevo
-                    WebService.Url = "http://203.0.113.10:81/Admin/Admin.asmx"  ' URL DEL SERVICIO WEB
+                    WebService.Url = My.MySettings.Default.Admin_Web_Respaldo  ' URL DEL SERVICIO WEB
                     Try
                         login = WebService.Login(txtUserName.Text, txtPassword.Text, codminorista, "V: " & My.Application.Info.Version.Major & "." & My.Application.Info.Version.Minor & "." & My.Application.Info.Version.Revision)
                         noconect = False
