@@ -240,7 +240,7 @@ Partial Public Class frmAltadeCuentas
             estado_cuenta = CStr(Me.cmbEstado.SelectedIndex - 1)
 
             'borro las senales personalizadas que marco el usuario
-            For l = 0 To Me.Grilla_senales.RowCount - 1
+            For l As Integer = 0 To Me.Grilla_senales.RowCount - 1
                 Try
                     If Me.Grilla_senales.Item(0, l).Style.BackColor = Color.Red Or Me.Grilla_senales.Item(0, l).Value.ToString = "0" Then
                         strsql = "delete from n_m_personalizada where codigo = '" & Me.txt_sen_codigo.Text & "' and parametro = '" & Me.txt_sen_parametro.Text & "' and cod_grupo = '" & grupo_anterior & "' and cod_cuenta= '" & Me.txtCodCuentaAnterior.Text.Trim & "'"

@@ -1,0 +1,56 @@
+''' <summary>
+''' What the tests share: the stand-in's database (to check a job's result, and to start from the
+''' seed again) and logging in through frmLogin as a user does.
+''' </summary>
+Public Module Sesion
+    Private Const CONEXION As String = "server=127.0.0.1;port=3307;user id=zaltetix;password=zaltetix;database=zaltetix;charset=utf8mb4"
+
+    Public Function Consulta(ByVal sql As String) As DataTable
+        Dim t As New DataTable
+        Using c As New Global.MySql.Data.MySqlClient.MySqlConnection(CONEXION)
+            c.Open()
+            Using a As New Global.MySql.Data.MySqlClient.MySqlDataAdapter(sql, c)
+                a.Fill(t)
+            End Using
+        End Using
+        Return t
+    End Function
+
+    Public Sub Ejecuta(ByVal sql As String)
+        Using c As New Global.MySql.Data.MySqlClient.MySqlConnection(CONEXION)
+            c.Open()
+            Using cmd As New Global.MySql.Data.MySqlClient.MySqlCommand(sql, c)
+                cmd.ExecuteNonQuery()
+            End Using
+        End Using
+    End Sub
+
+    Public Function Valor(ByVal sql As String) As String
+        Dim t = Consulta(sql)
+        If t.Rows.Count = 0 Then Return Nothing
+        Return t.Rows(0)(0).ToString
+    End Function
+
+    ''' <summary>Loads the seed again (stubs/start.sh with ZT_RESEED=1).</summary>
+    Public Sub Resembrar()
+        Dim raiz = IO.Path.GetFullPath(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "..", "..", "..", ".."))
+        Dim p As New ProcessStartInfo("bash", "stubs/start.sh") With {.WorkingDirectory = raiz, .UseShellExecute = False, .RedirectStandardOutput = True}
+        p.EnvironmentVariables("ZT_RESEED") = "1"
+        Using proceso = Process.Start(p)
+            proceso.StandardOutput.ReadToEnd()
+            proceso.WaitForExit()
+            If proceso.ExitCode <> 0 Then Throw New Exception("stubs/start.sh failed")
+        End Using
+    End Sub
+
+    ''' <summary>Types user and password into the login form and presses OK; returns the messages shown.</summary>
+    Public Function Entrar(ByVal usuario As String, ByVal clave As String) As List(Of String)
+        Return MensajesDe(Sub()
+                              Dim login = ZalteTix.My.MyProject.Forms.frmLogin
+                              login.Show()
+                              login.txtUserName.Text = usuario
+                              login.txtPassword.Text = clave
+                              login.cmdOK.PerformClick()
+                          End Sub)
+    End Function
+End Module
