@@ -167,8 +167,8 @@ Partial Public Class frmAltadeCuentas
 
             'vienen de los componetes
             '---------->>>>>>>
-            Label65.Visible = False
-            Label65.Text = "Clave de baja y modif:"
+            Label17.Visible = False
+            Label17.Text = "Clave de baja y modif:"
             minorista_actual.Text = Module1.Minorista_loged
             If OP_sql_mi.Trim = "" Then
                 minorista_actual.BackColor = Color.Red

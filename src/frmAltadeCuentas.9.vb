@@ -29,23 +29,7 @@ Partial Public Class frmAltadeCuentas
         cmbPlantillas.SelectedIndex = 0
 
         'estados: el indice 0 no es valido, el indice k es el estado de cod_estado k-1
-        cmbEstado.Items.Clear()
-        cmbEstado.Items.Add("Seleccione...")
-        Try
-            Dim maximo As Integer = -1
-            For x As Integer = 0 To precarga.estadoCuenta_cod.Length - 1
-                If precarga.estadoCuenta_cod(x) > maximo Then maximo = precarga.estadoCuenta_cod(x)
-            Next
-            For cod As Integer = 0 To maximo
-                Dim nombre_estado As String = ""
-                For x As Integer = 0 To precarga.estadoCuenta_cod.Length - 1
-                    If precarga.estadoCuenta_cod(x) = cod Then nombre_estado = precarga.estadoCuenta(x)
-                Next
-                cmbEstado.Items.Add(nombre_estado)
-            Next
-        Catch
-        End Try
-        cmbEstado.SelectedIndex = 0
+        LlenaCombo_obj(cmbEstado, precarga.estadoCuenta)
 
         clave_disponible = precarga.claveDisponible
         clave_borrado = precarga.claveBorrado
@@ -84,8 +68,8 @@ Partial Public Class frmAltadeCuentas
         If tablaZonas.ColumnCount < 9 Then tablaZonas.ColumnCount = 9
         iniTabla_obj(tablaZonas, "Hab,Zona,Nombre,Descripción,Cámara,Procede,,Interna,Externa", "30,40,150,250,80,50,0,50,50", "T,T,T,T,T,T,F,T,T")
         If tablaUsuarios.ColumnCount < 19 Then tablaUsuarios.ColumnCount = 19
-        iniTabla_obj(tablaUsuarios, "Hab,Nro,Nombre,Apellido,Vigente,Control Horario,Palabra Secreta,ISIS,Caller Id,Clave DTMF,Período,Texto,,id_isis,cod_usuario,,Tipo,IMEI,BPM", _
-                     "30,35,100,100,45,60,90,35,90,50,45,120,0,0,0,0,40,90,60", "T,T,T,T,T,T,T,T,T,T,T,T,F,F,F,F,T,T,T")
+        iniTabla_obj(tablaUsuarios, "Hab,Nro,Nombre,Apellido,Vigente,Control Horario,Palabra Secreta,ISIS,Caller Id,Clave DTMF,Período,Texto,Línea,id_isis,cod_usuario,Tipo,tipo_usuario,IMEI,BPM", _
+                     "30,35,100,100,45,60,90,35,90,50,45,120,0,0,0,70,0,90,60", "T,T,T,T,T,T,T,T,T,T,T,T,F,F,F,T,F,T,T")
         If Grilla_senales.ColumnCount < 13 Then Grilla_senales.ColumnCount = 13
         iniTabla_obj(Grilla_senales, "Hab,Accionar,Email,SMS,Código,Parámetro,R. Código,R. Parámetro,T. Restaura,Descripción,Acción,R. Acción,UZ", _
                      "30,55,40,40,50,60,60,70,65,150,100,100,30")

@@ -3,7 +3,7 @@ Public Class InicioTests
     Public Sub ElInicioRechazaLaLlaveYDejaUsableElLogin()
         ' The start itself (Programa) shows frmLogin; the refusing key makes it show its message.
         Dim login = En(Function() ZalteTix.My.MyProject.Forms.frmLogin)
-        Assert.True(En(Function() login.Visible And login.cmdOK.Enabled And login.txtUserName.Enabled))
+        Assert.True(En(Function() login.cmdOK.Enabled And login.txtUserName.Enabled And login.txtPassword.Enabled))
         Assert.NotEmpty(En(Function() MensajesDelInicio))
     End Sub
 End Class

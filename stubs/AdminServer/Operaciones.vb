@@ -251,7 +251,7 @@ Module Operaciones
         o.instalacion = New Object_Instalacion
 
         Dim t As DataTable = Tabla("cuenta", "select *, " &
-            "case when ifnull(year(fecha_alta), 0) = 0 then '' else date_format(fecha_alta, '%d/%m/%Y') end as fecha_alta_txt, " &
+            "case when ifnull(year(fecha_alta), 0) = 0 then '' else date_format(fecha_alta, '%Y-%m-%d') end as fecha_alta_txt, " &
             "case when ifnull(year(fecha_baja), 0) = 0 then '' else date_format(fecha_baja, '%Y-%m-%d') end as fecha_baja_txt " &
             "from cuentas where cod_grupo = @p0 and cod_cuenta = @p1" & Ambito(gr, mi), grupo, cuenta)
         If t.Rows.Count = 0 Then
@@ -301,10 +301,10 @@ Module Operaciones
             o.tipoAlarma = Nombre("select nom_alarma from alarmas where tipo_alarma = @p0", Texto(f, "tipo_alarma"))
             o.plantilla = Nombre("select descripcion from n_m_grupos where cod_grupal = @p0 and cod_grupal <> '000'", Texto(f, "grupo_senales"))
             If o.plantilla = "" Then o.plantilla = SIN_PLANTILLA
-            ' Shown only (GUESS): events of the last 30 and 7 days, the most in one day (30 days),
-            ' and the first event on record.
-            o.confiabilidad = CInt(Escalar("select count(*) from log_eventos where cod_grupo = @p0 and cod_cuenta = @p1 and `datetime` >= now() - interval 30 day", grupo, cuenta))
-            o.confiabilidad2 = CInt(Escalar("select count(*) from log_eventos where cod_grupo = @p0 and cod_cuenta = @p1 and `datetime` >= now() - interval 7 day", grupo, cuenta))
+            ' Shown only: the reliability figures kept in testeos (reset by the form's Button5), the
+            ' most events in one day (30 days, GUESS) and the first event on record.
+            o.confiabilidad = CInt(Escalar("select ifnull(max(confiabilidad), 0) from testeos where cod_grupo = @p0 and cod_cuenta = @p1", grupo, cuenta))
+            o.confiabilidad2 = CInt(Escalar("select ifnull(max(confiabilidad2), 0) from testeos where cod_grupo = @p0 and cod_cuenta = @p1", grupo, cuenta))
             o.maxSenales = CInt(Escalar("select ifnull(max(n), 0) from (select count(*) as n from log_eventos where cod_grupo = @p0 and cod_cuenta = @p1 and `datetime` >= now() - interval 30 day group by date(`datetime`)) x", grupo, cuenta))
             o.minDateTime = CStr(Escalar("select ifnull(date_format(min(`datetime`), '%Y-%m-%d %H:%i:%s'), '') from log_eventos where cod_grupo = @p0 and cod_cuenta = @p1", grupo, cuenta))
         End If

@@ -69,6 +69,8 @@ CREATE TABLE IF NOT EXISTS cuentas (
 CREATE TABLE IF NOT EXISTS testeos (
   cod_grupo   VARCHAR(10) NOT NULL,
   cod_cuenta  VARCHAR(10) NOT NULL,
+  confiabilidad  INT NOT NULL DEFAULT 0,
+  confiabilidad2 INT NOT NULL DEFAULT 0,
   PRIMARY KEY (cod_grupo, cod_cuenta)
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 

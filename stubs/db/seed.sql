@@ -121,7 +121,7 @@ INSERT INTO cuentas (cod_grupo, cod_cuenta, tipo_alarma, tipo_cuenta, cod_estado
   1, 0, 0, NULL, NULL, 'http://camaras.example/0001', 'camuser', 'campass',
   -32.9468, -60.6393, 'Administrador, Central', '2024-01-10 10:00:00');
 
-INSERT INTO testeos (cod_grupo, cod_cuenta) VALUES ('001', '0001');
+INSERT INTO testeos (cod_grupo, cod_cuenta, confiabilidad, confiabilidad2) VALUES ('001', '0001', 97, 88);
 
 INSERT INTO contactos (cod_contacto, cod_grupo, cod_cuenta, orden, nombre, apellido, telefonos, contrasena, direccion,
   chk_email, chk_sms, chk_llamar, chk_hab, chk_general, chk_emergencia, chk_tecnico, ultima_modificacion) VALUES
