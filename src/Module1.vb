@@ -572,11 +572,11 @@ Module Module1
         nombremostrar = NombreArchivo
         If MYSQL_HOST.StartsWith("192.168.0.2") Then
 
-            pathOrigenftp = "ftp://192.168.0.251:14147/"
+            pathOrigenftp = My.MySettings.Default.Ftp_Actualizacion_Local
 
 
         Else
-            pathOrigenftp = "ftp://servidor3.example:14147/"
+            pathOrigenftp = My.MySettings.Default.Ftp_Actualizacion
 
         End If
         Dim uri As String

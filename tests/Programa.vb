@@ -28,6 +28,8 @@ Public Module Programa
                               AddHandler ZalteTix.My.MyProject.Forms.frmLogin.Shown, Sub() mostrado.Set()
                               listo.Set()
                               ZalteTix.My.MyProject.Application.Run(New String() {})
+                              ' The program's loop ends when frmLogin closes (after an update); later steps still run here.
+                              Application.Run()
                           End Sub)
         hilo.SetApartmentState(ApartmentState.STA)
         hilo.IsBackground = True

@@ -5,7 +5,7 @@ Namespace My
 
     ''' <summary>
     ''' The program's settings (app.config): the web service's address and the one the login falls
-    ''' back to when the first call fails.
+    ''' back to when the first call fails, and the FTP server of the automatic update.
     ''' </summary>
     Partial Friend NotInheritable Class MySettings
         Inherits Global.System.Configuration.ApplicationSettingsBase
@@ -33,6 +33,21 @@ Namespace My
         Public ReadOnly Property Admin_Web_Respaldo() As String
             Get
                 Return CType(Me("Admin_Web_Respaldo"), String)
+            End Get
+        End Property
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),
+         Global.System.Configuration.DefaultSettingValueAttribute("ftp://127.0.0.1:14147/")>
+        Public ReadOnly Property Ftp_Actualizacion_Local() As String
+            Get
+                Return CType(Me("Ftp_Actualizacion_Local"), String)
+            End Get
+        End Property
+
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),
+         Global.System.Configuration.DefaultSettingValueAttribute("ftp://127.0.0.1:14147/")>
+        Public ReadOnly Property Ftp_Actualizacion() As String
+            Get
+                Return CType(Me("Ftp_Actualizacion"), String)
             End Get
         End Property
     End Class
