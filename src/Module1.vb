@@ -702,7 +702,7 @@ Module Module1
             Next
             .RowCount = 1
             For ww = 0 To tamano.Length - 1
-                .Columns(ww).Width = Val(tamano(ww))
+                .Columns(ww).Width = Math.Max(Val(tamano(ww)), .Columns(ww).MinimumWidth)
             Next
             .ColumnHeadersDefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleCenter
             For ww = 0 To valores.Length - 1
