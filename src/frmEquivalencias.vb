@@ -112,9 +112,9 @@ Public Class frmEquivalencias
                 txtCI.Text = ""
                 cmbGS.Text = "Elija..."
                 txtCS.Text = ""
-                ' A return of 0 from mysql_execute is taken as success. Any other value is shown
-                ' in the error message.
-                If newid = 0 Then
+                ' mysql_execute gives the rows written, -1 on error: that is shown in the error
+                ' message.
+                If newid >= 0 Then
                     MsgBox("Creada con exito")
                 Else
                     MsgBox("Error al grabar " & newid.ToString)
@@ -133,7 +133,7 @@ Public Class frmEquivalencias
                         Exit For
                     End If
                 Next
-                If newid = 0 Then
+                If newid >= 0 Then
                     MsgBox("Actualizada con exito")
                 Else
                     MsgBox("Error al grabar " & newid.ToString)
