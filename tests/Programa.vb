@@ -3,7 +3,7 @@ Imports System.Threading
 ''' <summary>
 ''' Starts the program as its own start does (My.Application.Run shows frmLogin) on one UI thread,
 ''' runs each test's steps on that thread (the My.Forms default instances belong to it), and closes
-''' every message box the program shows, keeping its text.
+''' every message box the program shows (and Mono's dialog for an unhandled exception), keeping its text.
 ''' </summary>
 Public Module Programa
     Public ReadOnly Mensajes As New List(Of String)
@@ -61,7 +61,7 @@ Public Module Programa
 
     Private Sub CerrarMensajes(ByVal sender As Object, ByVal e As EventArgs)
         For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
-            If f.GetType().Name = "MessageBoxForm" AndAlso f.Visible Then
+            If (f.GetType().Name = "MessageBoxForm" Or f.GetType().Name = "ThreadExceptionDialog") AndAlso f.Visible Then
                 Dim campo = f.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
                 Mensajes.Add(If(campo Is Nothing, f.Text, CStr(campo.GetValue(f))))
                 f.DialogResult = Respuesta
