@@ -300,6 +300,7 @@ Partial Public Class frmAltadeCuentas
         Label17.Visible = False
         txtCodCuenta.Enabled = False
         traerDatos = False
+        DTPicker_ValueChanged(DTPicker, EventArgs.Empty)
     End Sub
 
     ''' <summary>
