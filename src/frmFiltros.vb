@@ -274,7 +274,7 @@ Public Class frmFiltros
                         ' This text is later used as the cantidad key when deleting.
                         .Item(1, .RowCount - 1).Value = rs.Rows(ren)("cantidad").ToString
                         .Item(2, .RowCount - 1).Value = rs.Rows(ren)("codigo").ToString & "|" & rs.Rows(ren)("desc_codigo").ToString
-                        .Item(3, .RowCount - 1).Value = rs.Rows(ren)("parametro").ToString & "|" & rs.Rows(ren)("parametro").ToString
+                        .Item(3, .RowCount - 1).Value = rs.Rows(ren)("parametro").ToString & "|" & rs.Rows(ren)("desc_parametro").ToString
                         .Item(4, .RowCount - 1).Value = rs.Rows(ren)("nom_operador").ToString & " " & rs.Rows(ren)("ape_operador").ToString
 
                     Next
