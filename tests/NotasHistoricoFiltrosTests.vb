@@ -1,0 +1,195 @@
+Imports ZalteTix.My
+
+''' <summary>
+''' The account form's notes (frmNota), history of a day and filters (frmFiltros), on the seeded
+''' account 001-0001.
+''' </summary>
+Public Class NotasHistoricoFiltrosTests
+
+    Private Shared Function Cuenta(Optional ByVal grupo As String = "001", Optional ByVal codigo As String = "0001") As ZalteTix.frmAltadeCuentas
+        Entrar("admin", "admin")
+        Return En(Function()
+                      MyProject.Forms.frmMain.AdminCuentasToolStripMenuItem.PerformClick()
+                      Dim f = MyProject.Forms.frmAltadeCuentas
+                      f.sstab2.SelectedIndex = 0
+                      f.cmbGrupo.Text = grupo
+                      f.txtCodCuenta.Text = codigo
+                      f.txtCodCuenta_LostFocus(f.txtCodCuenta, EventArgs.Empty)
+                      Return f
+                  End Function)
+    End Function
+
+    ''' <summary>A user's click on a grid row.</summary>
+    Private Shared Sub Clic(ByVal grilla As DataGridView, ByVal fila As Integer)
+        grilla.CurrentCell = grilla.Item(0, fila)
+        GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(grilla, New Object() {EventArgs.Empty})
+    End Sub
+
+    Private Shared Function Columna(ByVal grilla As DataGridView, ByVal col As Integer) As List(Of String)
+        Return Enumerable.Range(0, grilla.RowCount).Select(Function(r) CStr(grilla.Item(col, r).Value & "")).ToList()
+    End Function
+
+    <Fact>
+    Public Sub UnaNotaTemporalSeAgregaSeEditaYSeBorran()
+        Dim f = Cuenta()
+        Try
+            En(Sub()
+                   f.btnNuevaNota.PerformClick()
+                   Dim n = MyProject.Forms.frmNota
+                   Assert.Equal("001-0001", n.txtCuenta.Text)
+                   n.txtTitulo.Text = "Obra"
+                   n.txtCuerpo.Text = "Hay obreros en el patio."
+                   n.dtpDesde.Value = Today
+                   n.Hdesde.Value = Today.AddHours(8)
+                   n.dtpHasta.Value = Today.AddDays(2)
+                   n.hhasta.Value = Today.AddHours(18)
+                   n.btnEnviar.PerformClick()
+               End Sub)
+            Dim nota = Consulta("select cod_nota, nota, desde, hasta, temporal+0 as temporal, operador from notas where cod_grupo = '001' and cod_cuenta = '0001' and titulo = 'Obra'")
+            Assert.Equal(1, nota.Rows.Count)
+            Assert.Equal(Today.AddHours(8), CDate(nota.Rows(0)("desde")))
+            Assert.Equal(Today.AddDays(2).AddHours(18), CDate(nota.Rows(0)("hasta")))
+            Assert.Equal("1", nota.Rows(0)("temporal").ToString)
+            Assert.Equal("Administrador, Central", nota.Rows(0)("operador").ToString)
+            Dim cod = nota.Rows(0)("cod_nota").ToString
+            Assert.Contains("Obra", En(Function() Columna(f.tablanotas, 2)))
+            ' The pointer over the note's title shows its whole text.
+            Assert.Equal("Hay obreros en el patio.", En(Function()
+                                                            Dim fila = Columna(f.tablanotas, 0).IndexOf(cod)
+                                                            Dim r = f.tablanotas.GetCellDisplayRectangle(2, fila, False)
+                                                            GetType(Control).GetMethod("OnMouseMove", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f.tablanotas, New Object() {New MouseEventArgs(MouseButtons.None, 0, r.X + 2, r.Y + 2, 0)})
+                                                            Return f.tablanotas.Item(2, fila).ToolTipText
+                                                        End Function))
+
+            ' Edit: pick the note, change its title.
+            En(Sub()
+                   Clic(f.tablanotas, Columna(f.tablanotas, 0).IndexOf(cod))
+                   f.btnEditaNota.PerformClick()
+                   Dim n = MyProject.Forms.frmNota
+                   Assert.Equal("Hay obreros en el patio.", n.txtCuerpo.Text)
+                   n.txtTitulo.Text = "Obra en el patio"
+                   n.btnEnviar.PerformClick()
+               End Sub)
+            Assert.Equal("Obra en el patio", Valor("select titulo from notas where cod_nota = " & cod))
+            Assert.Equal(Today.AddHours(8), CDate(Valor("select desde from notas where cod_nota = " & cod)))
+            Assert.Equal("3", Valor("select count(*) from notas where cod_grupo = '001' and cod_cuenta = '0001'"))
+
+            ' Delete the temporary notes: the permanent one stays.
+            Programa.Respuesta = DialogResult.Yes
+            En(Sub() f.btnBorraNota.PerformClick())
+            Programa.Respuesta = DialogResult.OK
+            Assert.Equal("Llaves", Valor("select group_concat(titulo) from notas where cod_grupo = '001' and cod_cuenta = '0001'"))
+            Assert.Equal(New List(Of String) From {"Llaves"}, En(Function() Columna(f.tablanotas, 2)))
+        Finally
+            Programa.Respuesta = DialogResult.OK
+            Resembrar()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub ElHistoricoMuestraLosEventosDelDiaYSusComentarios()
+        Dim f = Cuenta()
+        En(Sub() f.DTPicker.Value = Today.AddDays(-1))
+        Assert.Equal(New List(Of String) From {"APERTURA USUARIO 1", "CIERRE USUARIO 1", "ALARMA DE ROBO LIVING"}, En(Function() Columna(f.historico, 3)))
+        ' Loading an account shows its own history of the chosen day.
+        Cuenta("002", "0002")
+        Assert.Equal(0, En(Function() f.historico.RowCount))
+        Cuenta()
+        Assert.Equal(3, En(Function() f.historico.RowCount))
+
+        ' Clicking the alarm shows its comment; clicking the comment shows its whole text.
+        En(Sub()
+               Clic(f.historico, 2)
+               Clic(f.tablaComentariosHistorico, 0)
+           End Sub)
+        Assert.Equal(New List(Of String) From {"Oscar, Operador"}, En(Function() Columna(f.tablaComentariosHistorico, 1)))
+        Assert.Equal("Se llamo al titular: falsa alarma del perro.", En(Function() f.txtComentarioHistorico.Text))
+
+        En(Sub() f.btnHistoricoSiguiente.PerformClick())
+        Assert.Equal(New List(Of String) From {"TEST PERIODICO", "CORTE DE ENERGIA"}, En(Function() Columna(f.historico, 3)))
+        Assert.Equal(0, En(Function() f.tablaComentariosHistorico.RowCount))
+
+        En(Sub()
+               f.btnHistoricoAnterior.PerformClick()
+               f.btnHistoricoAnterior.PerformClick()
+           End Sub)
+        Assert.Equal(Today.AddDays(-2), En(Function() f.DTPicker.Value.Date))
+        Assert.Equal(0, En(Function() f.historico.RowCount))
+    End Sub
+
+    <Fact>
+    Public Sub UnFiltroSeCargaSeListaYSeBorra()
+        Dim f = Cuenta()
+        Try
+            Dim filtros = En(Function()
+                                 f.Button2.PerformClick()
+                                 Dim ff = MyProject.Forms.frmFiltros
+                                 Assert.Equal("001-0001", ff.txtCuenta.Text)
+                                 ff.txtFcantidad.Text = "45"
+                                 ff.btnfcargar.PerformClick()
+                                 Return ff
+                             End Function)
+            Dim operador = Valor("select cod_operador from n_operadores where username = 'admin'")
+            Assert.Equal("1", Valor("select count(*) from n_filtros where cod_grupo = '001' and cod_cuenta = '0001' and cantidad = 45 and codigo = '?' " &
+                                    "and parametro = '?' and desc_codigo = 'TODAS' and desc_parametro = 'TODOS' and operador = " & operador))
+            Assert.Equal("1", Valor("select count(*) from log_drivers where cod_grupo = '001' and cod_cuenta = '0001' and codigo = 'E861' " &
+                                    "and parametro = '" & operador & "' and texto = 'Filtrado 45 minutos'"))
+
+            ' The timer lists the account's filters 5 s after the load.
+            Threading.Thread.Sleep(6500)
+            Dim senales = En(Function() Columna(filtros.tablaFiltros, 2))
+            Assert.Equal(New List(Of String) From {"?|TODAS", "E130|ALARMA DE ROBO"}, senales)
+            Assert.Equal(New List(Of String) From {"?|TODOS", "002|ZONA 2"}, En(Function() Columna(filtros.tablaFiltros, 3)))
+
+            ' Mark the new filter and delete it.
+            En(Sub()
+                   Clic(filtros.tablaFiltros, 0)
+                   filtros.btnEliminarFiltro.PerformClick()
+               End Sub)
+            Assert.Equal("E130", Valor("select group_concat(codigo) from n_filtros where cod_grupo = '001' and cod_cuenta = '0001'"))
+            Threading.Thread.Sleep(6500)
+            Assert.Equal(New List(Of String) From {"E130|ALARMA DE ROBO"}, En(Function() Columna(filtros.tablaFiltros, 2)))
+        Finally
+            En(Sub() MyProject.Forms.frmFiltros.Close())
+            Resembrar()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub LosErroresDelUsuarioSeRechazanConSuMensaje()
+        Dim f = Cuenta()
+        Dim notas = Valor("select count(*) from notas")
+        Dim filtros = Valor("select count(*) from n_filtros")
+
+        ' A note whose Hasta is before its Desde.
+        Dim mensajes = MensajesDe(Sub()
+                                      f.btnNuevaNota.PerformClick()
+                                      Dim n = MyProject.Forms.frmNota
+                                      n.txtTitulo.Text = "Al reves"
+                                      n.dtpDesde.Value = Today.AddDays(1)
+                                      n.dtpHasta.Value = Today
+                                      n.btnEnviar.PerformClick()
+                                      n.Close()
+                                  End Sub)
+        Assert.Equal(New List(Of String) From {"Ud. indicó una fecha/hora -Hasta- MAYOR que -Desde-"}, mensajes)
+
+        ' Filter quantities: not a number, zero, over 180.
+        Dim ff = En(Function()
+                        f.Button2.PerformClick()
+                        Return MyProject.Forms.frmFiltros
+                    End Function)
+        Dim probar = Function(cantidad As String) MensajesDe(Sub()
+                                                                 ff.txtFcantidad.Text = cantidad
+                                                                 ff.btnfcargar.PerformClick()
+                                                             End Sub)
+        Try
+            Assert.Equal(New List(Of String) From {"Ingrese un cantidad correcta"}, probar("diez"))
+            Assert.Equal(New List(Of String) From {"La cantidad del periodo debe ser numérica," & vbCrLf & "( mayor a cero y menor a 180) "}, probar("0"))
+            Assert.Equal(New List(Of String) From {"La cantidad no puede ser superiora 180 minutos", "Cantidad muy grande"}, probar("181"))
+        Finally
+            En(Sub() ff.Close())
+        End Try
+        Assert.Equal(notas, Valor("select count(*) from notas"))
+        Assert.Equal(filtros, Valor("select count(*) from n_filtros"))
+    End Sub
+End Class
