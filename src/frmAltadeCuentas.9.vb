@@ -152,6 +152,8 @@ Partial Public Class frmAltadeCuentas
         Grilla_senales.Rows.Clear()
         tablaHP.Rows.Clear()
         tablanotas.Rows.Clear()
+        btnCancelarContacto_Click(Nothing, Nothing)
+        btnCancelarZona_Click(Nothing, Nothing)
 
         Audit.Text = ""
         BASADO = False
