@@ -32,7 +32,7 @@ Public Class frmFiltrosVer
 
         Dim sql As String
 
-        sql = "select DATE_FORMAT(fi.creacion, '%d-%m-%Y %H:%i:%s') as creacion, cu.minorista, fi.cod_grupo, fi.cod_cuenta, fi.cantidad, fi.señal, fi.parametro, op.nom_operador, op.ape_operador from n_filtros fi, n_operadores op, cuentas cu where fi.operador = op.cod_operador and cu.cod_cuenta = fi.cod_cuenta and cu.cod_grupo = fi.cod_grupo "
+        sql = "select DATE_FORMAT(fi.creacion, '%d-%m-%Y %H:%i:%s') as creacion, cu.minorista, fi.cod_grupo, fi.cod_cuenta, fi.cantidad, fi.codigo as señal, fi.parametro, op.nom_operador, op.ape_operador from n_filtros fi, n_operadores op, cuentas cu where fi.operador = op.cod_operador and cu.cod_cuenta = fi.cod_cuenta and cu.cod_grupo = fi.cod_grupo "
 
 
         If Minorista_actual.Text.Trim <> "" Then
