@@ -370,6 +370,8 @@ Public Class frmNovedades
 
         ' The last recipient's workbook is still open after the loop and is saved here.
         If hago_otro_archivo = 0 Then
+            comput = Cta_actual_comp
+            archivo = direc & comput & " - " & Hoy_arh & ext
 
             If Dir(archivo) <> "" Then
                 nom_arch = comput & " - " & Hoy_arh & "_" & Now.ToString("ss")
@@ -479,7 +481,7 @@ Public Class frmNovedades
 
 
     ''' <summary>
-    ''' Writes the grid to novedades.txt as one comma-joined line per row, starting at row 1.
+    ''' Writes the grid to novedades.txt as one comma-joined line per row.
     ''' </summary>
     Private Sub gen_archivo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles gen_archivo.Click
 
@@ -511,10 +513,10 @@ Public Class frmNovedades
         FileOpen(1, pusodirec & "novedades.txt", OpenMode.Output)
 
 
-        i = 1
+        i = 0
         Detall_last = ""
 
-LEETABLA:
+        Do While i < faltadetest.Rows.Count
 
         Cta = faltadetest.Item(0, i).Value.ToString
         Estado = faltadetest.Item(1, i).Value.ToString
@@ -551,7 +553,7 @@ LEETABLA:
         archivados.Text = i
         archivados.Refresh()
         ' The loop runs until i reaches Rows.Count.
-        If i < faltadetest.Rows.Count Then GoTo LEETABLA
+        Loop
 
         FileClose(1)
         gen_archivo.Text = "Archivo Generado"
