@@ -105,7 +105,7 @@ CREATE TABLE IF NOT EXISTS usuarios_permitidos (
   nombre                VARCHAR(50)  NULL,
   apellido              VARCHAR(50)  NULL,
   vigente               VARCHAR(2)   NULL,
-  control_horario       VARCHAR(10)  NULL,
+  control_horario       VARCHAR(20)  NULL,   -- the users tab writes CmbControlHorario ("Super Usuario")
   palabra_secreta       VARCHAR(30)  NULL,
   tipo_usuario          VARCHAR(5)   NULL,
   chk_hab               TINYINT(1)   NOT NULL DEFAULT 1,
