@@ -149,6 +149,7 @@ Partial Public Class frmAltadeCuentas
         tablaUsuarios.Rows.Clear()
         tablaHorarios.Rows.Clear()
         tmpHorarios.Rows.Clear()
+        btnCancelarUsuario_Click(Nothing, Nothing)
         Grilla_senales.Rows.Clear()
         tablaHP.Rows.Clear()
         tablanotas.Rows.Clear()
