@@ -7,7 +7,7 @@ dotnet build tests/ZalteTix.Tests.vbproj -nologo -v q || exit 1
 bash stubs/start.sh || exit 1
 salida=tests/bin/Debug/net48
 runner=$(ls ~/.nuget/packages/xunit.runner.console/2.9.3/tools/net472/xunit.console.exe)
-LANG=es_AR.UTF-8 MONO_IOMAP=all xvfb-run -a -s "-screen 0 1280x1024x24" \
+PATH="$PWD/stubs/notepad:$PATH" LANG=es_AR.UTF-8 MONO_IOMAP=all xvfb-run -a -s "-screen 0 1280x1024x24" \
   mono "$runner" "$salida/ZalteTix.Tests.dll" -noshadow -noappdomain -parallel none -xml "$salida/resultados.xml" "$@"
 python3 - "$salida/resultados.xml" <<'PY'
 import sys, xml.etree.ElementTree as ET
