@@ -133,7 +133,7 @@ Partial Class frmSenales
         Me.cmbBasado.Name = "cmbBasado"
         Me.cmbBasado.Size = New System.Drawing.Size(217, 21)
         Me.cmbBasado.TabIndex = 5
-        Me.cmbBasado.Text = "(Basado en alguna plantilla existente?)"
+        Me.cmbBasado.Text = "(basado en alguna plantilla existente?)"
         '
         'cmbPlantillas
         '

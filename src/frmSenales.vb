@@ -56,6 +56,15 @@ Public Class frmSenales
                 p5 = Split(p4, ":")
 
                 strsql = "insert into msg_alarmas(protocolo,desc_codigo,desc_parametro,codigo,parametro,cod_accion) values('" & SqlText(prot) & "','" & SqlText(p0) & "','" & SqlText(p1) & "','" & SqlText(p2) & "','" & SqlText(p3) & "','" & SqlText(Trim(p5(0))) & "');"
+                ' A template loaded by load_plantilla (nine columns, actions read "name:code") is saved
+                ' back to its rows in n_m_grupal instead.
+                If .ColumnCount = 9 Then
+                    strsql = "update n_m_grupal set descripcion='" & SqlText(p1) & "',UZ='" & SqlText(p2) & _
+                             "',cod_accion='" & SqlText(Mid(p3, InStrRev(p3, ":") + 1)) & "',r_codigo='" & SqlText(p4) & _
+                             "',r_parametro='" & SqlText(.Item(6, x).Value.ToString.Trim) & "',trestaura='" & SqlText(.Item(7, x).Value.ToString.Trim) & _
+                             "',r_cod_accion='" & SqlText(Mid(.Item(8, x).Value.ToString, InStrRev(.Item(8, x).Value.ToString, ":") + 1)) & _
+                             "' where cod_grupal='" & SqlText(Mid(cmbPlantillas.Text, 2, 3)) & "' and codigo='" & SqlText(.Item(0, x).Value.ToString.Trim) & "' and parametro='" & SqlText(p0) & "'"
+                End If
 
                 ' From here on, a runtime error moves on to the next statement. A failed insert
                 ' does not stop the loop or the audit insert, and the final message still appears.
@@ -210,8 +219,10 @@ Public Class frmSenales
                     If basado_en_plantilla = True Then
                         .Item(3, y).Value = basado.Rows(y).Item("codigo").ToString
                         .Item(4, y).Value = basado.Rows(y).Item("parametro").ToString
+                        .Item(5, y).Value = basado.Rows(y).Item("cod_accion").ToString & ":" & basado.Rows(y).Item("nom_accion").ToString
+                    Else
+                        .Item(5, y).Value = "0:NO REQUERIDA"
                     End If
-                    .Item(5, y).Value = basado.Rows(y).Item("cod_accion").ToString & ":" & basado.Rows(y).Item("nom_accion").ToString
                     ProgressBar.Value = y
                 Next
             End If
@@ -239,8 +250,8 @@ Public Class frmSenales
                 acciones1 = New DataGridViewComboBoxColumn
                 acciones2 = New DataGridViewComboBoxColumn
                 For y = 0 To accionable.Rows.Count - 1
-                    ' Items here read "name:code", the reverse of load_nueva_plantilla, so rows
-                    ' loaded by this method do not fit the split in btnGrabar_Click.
+                    ' Items here read "name:code", the reverse of load_nueva_plantilla; btnGrabar_Click
+                    ' takes the code after the last colon for rows loaded by this method.
                     acciones1.Items.Add(accionable.Rows(y).Item("nom_accion").ToString & ":" & accionable.Rows(y).Item("cod_accion").ToString)
                     acciones2.Items.Add(accionable.Rows(y).Item("nom_accion").ToString & ":" & accionable.Rows(y).Item("cod_accion").ToString)
                 Next

@@ -100,6 +100,11 @@ INSERT INTO msg_alarmas (protocolo, codigo, parametro, desc_codigo, desc_paramet
  ('CONTACT ID', 'E130', '001', 'ALARMA DE ROBO', 'ZONA 1', 1),
  ('CONTACT ID', 'E401', '001', 'APERTURA', 'USUARIO 1', 3),
  ('CONTACT ID', 'E602', '000', 'TEST PERIODICO', '', 3);
+-- The lines of a listed template, so that a new one can be based on it (frmSenales.vb compares
+-- protocolo with the whole combo text "[cod_grupal] descripcion").
+INSERT INTO msg_alarmas (protocolo, codigo, parametro, desc_codigo, desc_parametro, cod_accion) VALUES
+ ('[001] PLANTILLA RESIDENCIAL', 'E130', '001', 'ALARMA DE ROBO', 'ZONA 1', 1),
+ ('[001] PLANTILLA RESIDENCIAL', 'E401', '001', 'APERTURA', 'USUARIO 1', 3);
 
 INSERT INTO feriados (dia, mes, descripcion) VALUES
  (1, 1, 'Anio nuevo'),
