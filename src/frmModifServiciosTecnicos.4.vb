@@ -118,9 +118,9 @@ Partial Public Class frmModifServiciosTecnicos
 
         ' This second call runs after the order is loaded, so cmbEstado picks up the order's
         ' status from txtcod_estado_service and cmbMinorista gets the account's minorista back in
-        ' place of the installer code. It passes cmbGrupo.Text, which the first call replaced with
-        ' C_minorista when the account was found.
-        TraeDatos(cmbGrupo.Text, txtCodCuenta.Text)
+        ' place of the installer code. The group is taken from the account text again, because the
+        ' first call replaced cmbGrupo.Text with C_minorista.
+        TraeDatos(Mid(cuenta_buscar.Text, 1, 3), txtCodCuenta.Text)
 
     End Sub
 
