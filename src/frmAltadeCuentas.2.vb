@@ -243,7 +243,7 @@ Partial Public Class frmAltadeCuentas
             For l As Integer = 0 To Me.Grilla_senales.RowCount - 1
                 Try
                     If Me.Grilla_senales.Item(0, l).Style.BackColor = Color.Red Or Me.Grilla_senales.Item(0, l).Value.ToString = "0" Then
-                        strsql = "delete from n_m_personalizada where codigo = '" & Me.txt_sen_codigo.Text & "' and parametro = '" & Me.txt_sen_parametro.Text & "' and cod_grupo = '" & grupo_anterior & "' and cod_cuenta= '" & Me.txtCodCuentaAnterior.Text.Trim & "'"
+                        strsql = "delete from n_m_personalizada where codigo = '" & Me.Grilla_senales.Item(4, l).Value.ToString & "' and parametro = '" & Me.Grilla_senales.Item(5, l).Value.ToString & "' and cod_grupo = '" & grupo_anterior & "' and cod_cuenta= '" & Me.txtCodCuentaAnterior.Text.Trim & "'"
                         mysql_execute(strsql)
                     End If
                 Catch

@@ -33,7 +33,7 @@ Public Module Sesion
 
     ''' <summary>Loads the seed again (stubs/start.sh with ZT_RESEED=1).</summary>
     Public Sub Resembrar()
-        Dim raiz = IO.Path.GetFullPath(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "..", "..", "..", ".."))
+        Dim raiz = IO.Path.GetFullPath(IO.Path.Combine(IO.Path.GetDirectoryName(Reflection.Assembly.GetExecutingAssembly().Location), "..", "..", "..", ".."))
         Dim p As New ProcessStartInfo("bash", "stubs/start.sh") With {.WorkingDirectory = raiz, .UseShellExecute = False, .RedirectStandardOutput = True}
         p.EnvironmentVariables("ZT_RESEED") = "1"
         Using proceso = Process.Start(p)
