@@ -159,7 +159,7 @@ Partial Public Class frmAltadeCuentas
                 Next
         End Select
         Grilla_prueba_senal.Rows.Add(r(0), codigo, parametro, r(1), r(2), nombre, r(4), r(5))
-        encontrado.Text = "Señal " & r(0)
+        encontrado.Text = "Encontrada: " & r(0)
     End Sub
 
     '----------------------------- HORARIOS PERMITIDOS -----------------------------

@@ -120,10 +120,10 @@ Public Class SenalesHorariosTests
                        l.Add(Prueba("E130", "002"))      'deshabilitada: ya no cuenta
                        Return l
                    End Function)
-        Assert.Equal({"Señal Personalizada de la cuenta", "Personalizada de la cuenta", "E130", "002", "ROBO LIVING", "LLAMAR CONTACTOS", "Zona 2 LIVING", "R130 002", "SOLO REGISTRAR"}, r(0))
-        Assert.Equal({"Señal Plantilla PLANTILLA RESIDENCIAL", "Plantilla PLANTILLA RESIDENCIAL", "E401", "001", "APERTURA", "SOLO REGISTRAR", "Usuario 1 Juan Perez", "R401 001", "SOLO REGISTRAR"}, r(1))
-        Assert.Equal({"Señal Estándar", "Estándar", "E602", "000", "TEST PERIODICO", "SOLO REGISTRAR", "", "", ""}, r(2))
-        Assert.Equal({"Señal Plantilla PLANTILLA COMERCIAL", "Plantilla PLANTILLA COMERCIAL", "E130", "001", "ALARMA DE ROBO", "AVISAR POLICIA", "Zona 1 PUERTA PRINCIPAL", "R130 001", "SOLO REGISTRAR"}, r(3))
+        Assert.Equal({"Encontrada: Personalizada de la cuenta", "Personalizada de la cuenta", "E130", "002", "ROBO LIVING", "LLAMAR CONTACTOS", "Zona 2 LIVING", "R130 002", "SOLO REGISTRAR"}, r(0))
+        Assert.Equal({"Encontrada: Plantilla PLANTILLA RESIDENCIAL", "Plantilla PLANTILLA RESIDENCIAL", "E401", "001", "APERTURA", "SOLO REGISTRAR", "Usuario 1 Juan Perez", "R401 001", "SOLO REGISTRAR"}, r(1))
+        Assert.Equal({"Encontrada: Estándar", "Estándar", "E602", "000", "TEST PERIODICO", "SOLO REGISTRAR", "", "", ""}, r(2))
+        Assert.Equal({"Encontrada: Plantilla PLANTILLA COMERCIAL", "Plantilla PLANTILLA COMERCIAL", "E130", "001", "ALARMA DE ROBO", "AVISAR POLICIA", "Zona 1 PUERTA PRINCIPAL", "R130 001", "SOLO REGISTRAR"}, r(3))
         Assert.Equal({"Señal no encontrada"}, r(4))
     End Sub
 
