@@ -154,7 +154,7 @@ Partial Public Class frmAltadeCuentas
 
     ''' <summary>
     ''' "Enviar SMS de Prueba": el SMS queda en sms_salientes para que lo envie el servidor;
-    ''' confirmacion_sms espera su confirmacion (Timer_confirmacion_sms).
+    ''' confirmacion_sms queda a la espera de que el servidor lo envie.
     ''' </summary>
     Private Sub Button12_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button12.Click
         If Not numero_DDN(txtTelefonoContacto.Text) Then
@@ -171,7 +171,6 @@ Partial Public Class frmAltadeCuentas
             Exit Sub
         End If
         confirmacion_sms.Visible = True
-        Timer_confirmacion_sms.Enabled = True
     End Sub
 
     '-------------------------------------------------------------------------------------------
