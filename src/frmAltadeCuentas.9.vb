@@ -235,41 +235,15 @@ Partial Public Class frmAltadeCuentas
                 chkDriverCambiado.Checked = o.chkDriverCambiado
                 chkNroTelCambiado.Checked = o.chkTelCambiado
 
-                Try
-                    llenarGrid_obj(tablaContactos, o.contactos)
-                Catch ex As Exception
-                    Debug.Print("contactos " & ex.Message)
-                End Try
-                Try
-                    llenarGrid_obj(tablaZonas, o.zonas)
-                Catch ex As Exception
-                    Debug.Print("zonas " & ex.Message)
-                End Try
-                Try
-                    llenarGrid_obj(tablaUsuarios, o.usuarios)
-                Catch ex As Exception
-                    Debug.Print("usuarios " & ex.Message)
-                End Try
-                Try
-                    llenarGrid_obj(Grilla_senales, o.senales)
-                Catch ex As Exception
-                    Debug.Print("senales " & ex.Message)
-                End Try
-                Try
-                    llenarGrid_obj(tablaHP, o.horariosEstados)
-                Catch ex As Exception
-                    Debug.Print("horarios estado " & ex.Message)
-                End Try
-                Try
-                    llenarGrid_obj(tmpHorarios, o.horariosPermitidos)
-                Catch ex As Exception
-                    Debug.Print("horarios permitidos " & ex.Message)
-                End Try
-                Try
-                    llenarGrid_obj(tablanotas, o.notas_detalle)
-                Catch ex As Exception
-                    Debug.Print("notas " & ex.Message)
-                End Try
+                Dim grillas() As DataGridView = {tablaContactos, tablaZonas, tablaUsuarios, Grilla_senales, tablaHP, tmpHorarios, tablanotas}
+                Dim tablas() As DataTable = {o.contactos, o.zonas, o.usuarios, o.senales, o.horariosEstados, o.horariosPermitidos, o.notas_detalle}
+                For g As Integer = 0 To grillas.Length - 1
+                    Try
+                        llenarGrid_obj(grillas(g), tablas(g))
+                    Catch ex As Exception
+                        Debug.Print(grillas(g).Name & " " & ex.Message)
+                    End Try
+                Next
                 formatoGrillas()
             Else
                 'cuenta nueva
@@ -327,29 +301,21 @@ Partial Public Class frmAltadeCuentas
     End Sub
 
     Private Function ConsultarTipoCuenta() As String
-        Dim valor As String = "0"
-        Try
-            For t As Integer = 0 To precarga.tipoCuenta.Length - 1
-                Try
-                    If cmbTipoCuenta.Text.Trim.Equals(precarga.tipoCuenta(t).Trim) Then
-                        valor = precarga.tipoCuenta_cod(t).ToString
-                        Exit For
-                    End If
-                Catch ex As Exception
-                End Try
-            Next
-        Catch
-        End Try
-        Return valor
+        Return codigoDe(cmbTipoCuenta.Text, precarga.tipoCuenta, precarga.tipoCuenta_cod)
     End Function
 
     Private Function ConsultarTipoAlarma() As String
+        Return codigoDe(cmbTipoAlarma.Text, precarga.tipoAlarma, precarga.tipoAlarma_cod)
+    End Function
+
+    ''' <summary>El codigo del nombre elegido segun las listas de precarga; "0" si no esta.</summary>
+    Private Function codigoDe(ByVal nombre As String, ByVal nombres() As String, ByVal codigos() As Integer) As String
         Dim valor As String = "0"
         Try
-            For t As Integer = 0 To precarga.tipoAlarma.Length - 1
+            For t As Integer = 0 To nombres.Length - 1
                 Try
-                    If cmbTipoAlarma.Text.Trim.Equals(precarga.tipoAlarma(t).Trim) Then
-                        valor = precarga.tipoAlarma_cod(t).ToString
+                    If nombre.Trim.Equals(nombres(t).Trim) Then
+                        valor = codigos(t).ToString
                         Exit For
                     End If
                 Catch ex As Exception

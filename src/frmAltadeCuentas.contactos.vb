@@ -10,7 +10,7 @@ Partial Public Class frmAltadeCuentas
     '-------------------------------------------------------------------------------------------
 
     Private Function marcado(ByVal valor As Object) As Boolean
-        Return valor & "" = "1" Or valor & "" = "SI"
+        Return Trim(valor & "") = "1" Or Trim(valor & "") = "SI"
     End Function
 
     Private Function unoCero(ByVal si As Boolean) As String

@@ -5,10 +5,6 @@ Partial Public Class frmAltadeCuentas
     ' Grilla_senales (como la lee btnGuardarCuenta_Click): 0 Hab, 1 accionar, 2 email, 3 sms, 4 codigo,
     ' 5 parametro, 6 R_codigo, 7 R_parametro, 8 TRestaura, 9 descripcion, 10 accion, 11 r_accion, 12 UZ.
 
-    Private Shared Function esSi(ByVal valor As Object) As Boolean
-        Return Trim("" & valor) = "SI" Or Trim("" & valor) = "1"
-    End Function
-
     ''' <summary>
     ''' La señal elegida a los cuadros de edicion. ultFilaSenales guarda su fila; vale "" mientras se
     ''' llenan los cuadros, asi sus eventos no escriben en la grilla.
@@ -23,9 +19,9 @@ Partial Public Class frmAltadeCuentas
             LlenaCombo_obj(cmbTipoParametro, precarga.tipoParametro)
         End If
         With Grilla_senales
-            chkaccionar.Checked = esSi(.Item(1, fila).Value)
-            chkemail.Checked = esSi(.Item(2, fila).Value)
-            chksms_senales.Checked = esSi(.Item(3, fila).Value)
+            chkaccionar.Checked = marcado(.Item(1, fila).Value)
+            chkemail.Checked = marcado(.Item(2, fila).Value)
+            chksms_senales.Checked = marcado(.Item(3, fila).Value)
             txt_sen_codigo.Text = "" & .Item(4, fila).Value
             txt_sen_parametro.Text = "" & .Item(5, fila).Value
             txt_sen_codrest.Text = "" & .Item(6, fila).Value

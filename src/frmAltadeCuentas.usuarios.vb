@@ -226,17 +226,7 @@ Partial Public Class frmAltadeCuentas
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
         If Not usuarioNumerico() Then Exit Sub
         calculaSalida()
-        Dim dias() As String
-        Select Case cmbDia.Text.Trim
-            Case "Lu-Vi"
-                dias = New String() {"Lu", "Ma", "Mi", "Ju", "Vi"}
-            Case "Sa,Do"
-                dias = New String() {"Sa", "Do"}
-            Case "Lu-Do"
-                dias = New String() {"Lu", "Ma", "Mi", "Ju", "Vi", "Sa", "Do"}
-            Case Else
-                dias = New String() {cmbDia.Text.Trim}
-        End Select
+        Dim dias() As String = diasHP(cmbDia.Text.Trim)
         Dim pos As Integer = tmpHorarios.Rows.Count
         For i As Integer = 0 To tmpHorarios.Rows.Count - 1
             If celda(tmpHorarios, 0, i).Trim = txtUsuarioNro.Text.Trim Then pos = i + 1
