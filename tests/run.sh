@@ -9,12 +9,12 @@ salida=tests/bin/Debug/net48
 runner=$(ls ~/.nuget/packages/xunit.runner.console/2.9.3/tools/net472/xunit.console.exe)
 # libgdiplus under Mono may abort natively (a double free when a font is freed) and Mono's crash
 # reporter may then hang: each run is bounded, and a run that ends without results runs again
-# from the seed (at most 3 times).
-for intento in 1 2 3; do
+# from the seed (at most 4 times).
+for intento in 1 2 3 4; do
   rm -f "$salida/resultados.xml"
   [ "$intento" = 1 ] || ZT_RESEED=1 bash stubs/start.sh || exit 1
   PATH="$PWD/stubs/notepad:$PATH" LANG=es_AR.UTF-8 MONO_IOMAP=all xvfb-run -a -s "-screen 0 1280x1024x24" \
-    timeout -k 10 600 mono "$runner" "$salida/ZalteTix.Tests.dll" -noshadow -noappdomain -parallel none -xml "$salida/resultados.xml" "$@"
+    timeout -k 10 400 mono "$runner" "$salida/ZalteTix.Tests.dll" -noshadow -noappdomain -parallel none -xml "$salida/resultados.xml" "$@"
   [ -s "$salida/resultados.xml" ] && break
   echo "run.sh: run $intento of the tests ended without results" >&2
 done
