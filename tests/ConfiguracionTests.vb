@@ -5,11 +5,6 @@
 ''' </summary>
 Public Class ConfiguracionTests
 
-    ''' <summary>Raises a control's event as a click of the user would (OnClick, OnCellContentClick).</summary>
-    Private Shared Sub Disparar(ByVal control As Control, ByVal metodo As String, ByVal args As EventArgs)
-        control.GetType().GetMethod(metodo, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance, Nothing, New Type() {args.GetType()}, Nothing).Invoke(control, New Object() {args})
-    End Sub
-
     ''' <summary>Picks an item of a combo as the user does (selection, then the combo's Click).</summary>
     Private Shared Sub Elegir(ByVal combo As ComboBox, ByVal item As String)
         combo.SelectedIndex = combo.Items.IndexOf(item)
@@ -100,110 +95,68 @@ Public Class ConfiguracionTests
         Assert.Equal("Rosario", Valor("select nombre from grupos where cod_grupo = '001'"))
     End Sub
 
-    ' -------------------------------------------------------------------------- Tipos de Cuenta
+    ' ----------------------------------------------------------- Tipos de Cuenta and Equipos
+    ''' <summary>
+    ''' Creates, views, renames and deletes an entry through a form of frmTiposDeCuentas' layout (new name and
+    ''' description + btnCrear; the combo; txtNombre/txtDescripcion + btnActualizar; btnEliminar), reading
+    ''' the table (sql gives the description of the name {0}) and the form opened again after a new login.
+    ''' </summary>
+    Private Shared Sub CreaVeRenombraYBorra(ByVal menu As Func(Of ToolStripMenuItem), ByVal forma As Func(Of Form), ByVal combo As String,
+                                            ByVal sql As String, ByVal nombre As String, ByVal nuevoNombre As String, ByVal descripcion As String)
+        Dim c = Function(n As String) forma().Controls.Find(n, True)(0)
+        Dim ver = Function(n As String) En(Function()
+                                                 menu().PerformClick()
+                                                 Elegir(c(combo), n)
+                                                 Return c("txtNombre").Text & "|" & c("txtDescripcion").Text
+                                             End Function)
+        Entrar("admin", "admin")
+        En(Sub()
+               menu().PerformClick()
+               c("txtNuevoNombre").Text = nombre
+               c("txtNuevoDescripcion").Text = descripcion
+               CType(c("btnCrear"), Button).PerformClick()
+               forma().Close()
+           End Sub)
+        Assert.Equal(descripcion, Valor(String.Format(sql, nombre.ToUpper)))
+
+        Entrar("admin", "admin")
+        Assert.Equal(nombre.ToUpper & "|" & descripcion, ver(nombre.ToUpper))
+        En(Sub()
+               c("txtNombre").Text = nuevoNombre
+               CType(c("btnActualizar"), Button).PerformClick()
+               forma().Close()
+           End Sub)
+        Assert.Equal(descripcion, Valor(String.Format(sql, nuevoNombre.ToUpper)))
+        Assert.Null(Valor(String.Format(sql, nombre.ToUpper)))
+
+        Entrar("admin", "admin")
+        Assert.Equal(nuevoNombre.ToUpper & "|" & descripcion, ver(nuevoNombre.ToUpper))
+        En(Sub()
+               CType(c("btnEliminar"), Button).PerformClick()
+               forma().Close()
+           End Sub)
+        Assert.Null(Valor(String.Format(sql, nuevoNombre.ToUpper)))
+        Entrar("admin", "admin")
+        Assert.DoesNotContain(nuevoNombre.ToUpper, En(Function()
+                                                          menu().PerformClick()
+                                                          Dim lista = Textos(c(combo))
+                                                          forma().Close()
+                                                          Return lista
+                                                      End Function))
+    End Sub
+
     <Fact>
     Public Sub TiposDeCuentaCreaVeRenombraYBorraUnTipo()
         Ejecuta("delete from tipo_cuenta where nom_tipo_cuenta in ('RURAL', 'AGRO')")
-        Entrar("admin", "admin")
-        En(Sub()
-               ZalteTix.My.MyProject.Forms.frmMain.TiposDeCuentaToolStripMenuItem.PerformClick()
-               Dim f = ZalteTix.My.MyProject.Forms.frmTiposDeCuentas
-               f.txtNuevoNombre.Text = "Rural"
-               f.txtNuevoDescripcion.Text = "Campo"
-               f.btnCrear.PerformClick()
-               f.Close()
-           End Sub)
-        Assert.Equal("Campo", Valor("select descripcion from tipo_cuenta where nom_tipo_cuenta = 'RURAL'"))
-
-        Entrar("admin", "admin")
-        Assert.Equal("RURAL|Campo", En(Function()
-                                            ZalteTix.My.MyProject.Forms.frmMain.TiposDeCuentaToolStripMenuItem.PerformClick()
-                                            Dim f = ZalteTix.My.MyProject.Forms.frmTiposDeCuentas
-                                            Elegir(f.cmbTiposdeCuentas, "RURAL")
-                                            Return f.txtNombre.Text & "|" & f.txtDescripcion.Text
-                                        End Function))
-        En(Sub()
-               Dim f = ZalteTix.My.MyProject.Forms.frmTiposDeCuentas
-               f.txtNombre.Text = "Agro"
-               f.btnActualizar.PerformClick()
-               f.Close()
-           End Sub)
-        Assert.Equal("Campo", Valor("select descripcion from tipo_cuenta where nom_tipo_cuenta = 'AGRO'"))
-        Assert.Null(Valor("select descripcion from tipo_cuenta where nom_tipo_cuenta = 'RURAL'"))
-
-        Entrar("admin", "admin")
-        Assert.Equal("AGRO|Campo", En(Function()
-                                           ZalteTix.My.MyProject.Forms.frmMain.TiposDeCuentaToolStripMenuItem.PerformClick()
-                                           Dim f = ZalteTix.My.MyProject.Forms.frmTiposDeCuentas
-                                           Elegir(f.cmbTiposdeCuentas, "AGRO")
-                                           Return f.txtNombre.Text & "|" & f.txtDescripcion.Text
-                                       End Function))
-        En(Sub()
-               Dim f = ZalteTix.My.MyProject.Forms.frmTiposDeCuentas
-               f.btnEliminar.PerformClick()
-               f.Close()
-           End Sub)
-        Assert.Null(Valor("select descripcion from tipo_cuenta where nom_tipo_cuenta = 'AGRO'"))
-        Entrar("admin", "admin")
-        Assert.DoesNotContain("AGRO", En(Function()
-                                             ZalteTix.My.MyProject.Forms.frmMain.TiposDeCuentaToolStripMenuItem.PerformClick()
-                                             Dim lista = Textos(ZalteTix.My.MyProject.Forms.frmTiposDeCuentas.cmbTiposdeCuentas)
-                                             ZalteTix.My.MyProject.Forms.frmTiposDeCuentas.Close()
-                                             Return lista
-                                         End Function))
+        CreaVeRenombraYBorra(Function() ZalteTix.My.MyProject.Forms.frmMain.TiposDeCuentaToolStripMenuItem, Function() ZalteTix.My.MyProject.Forms.frmTiposDeCuentas,
+                             "cmbTiposdeCuentas", "select descripcion from tipo_cuenta where nom_tipo_cuenta = '{0}'", "Rural", "Agro", "Campo")
     End Sub
 
-    ' ---------------------------------------------------------------------------------- Equipos
     <Fact>
     Public Sub EquiposCreaVeRenombraYBorraUnTipoDeAlarma()
         Ejecuta("delete from alarmas where nom_alarma in ('NAPCO 1000', 'NAPCO 2000')")
-        Entrar("admin", "admin")
-        En(Sub()
-               ZalteTix.My.MyProject.Forms.frmMain.EquiposToolStripMenuItem.PerformClick()
-               Dim f = ZalteTix.My.MyProject.Forms.frmTipoAlarma
-               f.txtNuevoNombre.Text = "Napco 1000"
-               f.txtNuevoDescripcion.Text = "Panel Napco"
-               f.btnCrear.PerformClick()
-               f.Close()
-           End Sub)
-        Assert.Equal("Panel Napco", Valor("select descripcion from alarmas where nom_alarma = 'NAPCO 1000'"))
-
-        Entrar("admin", "admin")
-        Assert.Equal("NAPCO 1000|Panel Napco", En(Function()
-                                                       ZalteTix.My.MyProject.Forms.frmMain.EquiposToolStripMenuItem.PerformClick()
-                                                       Dim f = ZalteTix.My.MyProject.Forms.frmTipoAlarma
-                                                       Elegir(f.cmbTiposDeAlarmas, "NAPCO 1000")
-                                                       Return f.txtNombre.Text & "|" & f.txtDescripcion.Text
-                                                   End Function))
-        En(Sub()
-               Dim f = ZalteTix.My.MyProject.Forms.frmTipoAlarma
-               f.txtNombre.Text = "Napco 2000"
-               f.btnActualizar.PerformClick()
-               f.Close()
-           End Sub)
-        Assert.Equal("Panel Napco", Valor("select descripcion from alarmas where nom_alarma = 'NAPCO 2000'"))
-        Assert.Null(Valor("select descripcion from alarmas where nom_alarma = 'NAPCO 1000'"))
-
-        Entrar("admin", "admin")
-        Assert.Equal("NAPCO 2000|Panel Napco", En(Function()
-                                                       ZalteTix.My.MyProject.Forms.frmMain.EquiposToolStripMenuItem.PerformClick()
-                                                       Dim f = ZalteTix.My.MyProject.Forms.frmTipoAlarma
-                                                       Elegir(f.cmbTiposDeAlarmas, "NAPCO 2000")
-                                                       Return f.txtNombre.Text & "|" & f.txtDescripcion.Text
-                                                   End Function))
-        En(Sub()
-               Dim f = ZalteTix.My.MyProject.Forms.frmTipoAlarma
-               f.btnEliminar.PerformClick()
-               f.Close()
-           End Sub)
-        Assert.Null(Valor("select descripcion from alarmas where nom_alarma = 'NAPCO 2000'"))
-        Entrar("admin", "admin")
-        Assert.DoesNotContain("NAPCO 2000", En(Function()
-                                                   ZalteTix.My.MyProject.Forms.frmMain.EquiposToolStripMenuItem.PerformClick()
-                                                   Dim lista = Textos(ZalteTix.My.MyProject.Forms.frmTipoAlarma.cmbTiposDeAlarmas)
-                                                   ZalteTix.My.MyProject.Forms.frmTipoAlarma.Close()
-                                                   Return lista
-                                               End Function))
+        CreaVeRenombraYBorra(Function() ZalteTix.My.MyProject.Forms.frmMain.EquiposToolStripMenuItem, Function() ZalteTix.My.MyProject.Forms.frmTipoAlarma,
+                             "cmbTiposDeAlarmas", "select descripcion from alarmas where nom_alarma = '{0}'", "Napco 1000", "Napco 2000", "Panel Napco")
     End Sub
 
     ' ------------------------------------------------------------------------------- Minoristas

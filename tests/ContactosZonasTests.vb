@@ -8,19 +8,6 @@ Public Class ContactosZonasTests
         Return ZalteTix.My.MyProject.Forms.frmAltadeCuentas
     End Function
 
-    ''' <summary>Logs in as admin, opens Admin cuentas, loads grupo-cuenta and opens the tab.</summary>
-    Private Shared Sub Abrir(ByVal grupo As String, ByVal cuenta As String, ByVal pestana As Integer)
-        Entrar("admin", "admin")
-        En(Sub()
-               ZalteTix.My.MyProject.Forms.frmMain.AdminCuentasToolStripMenuItem.PerformClick()
-               Dim f = Cuentas()
-               f.cmbGrupo.Text = grupo
-               f.txtCodCuenta.Text = cuenta
-               f.txtCodCuenta_LostFocus(Nothing, EventArgs.Empty)
-               f.sstab2.SelectedIndex = pestana
-           End Sub)
-    End Sub
-
     ''' <summary>A handler the user reaches by clicking a grid row or a check box (no PerformClick).</summary>
     Private Shared Sub Llamar(ByVal manejador As String)
         GetType(ZalteTix.frmAltadeCuentas).GetMethod(manejador, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance) _
@@ -69,7 +56,7 @@ Public Class ContactosZonasTests
     Public Sub ContactosAgregarEditarDeshabilitarYBorrarSeGraban()
         Resembrar()
         Try
-            Abrir("001", "0001", 1)
+            AbrirCuenta("001", "0001", 1)
             En(Sub()
                    Dim f = Cuentas()
                    Contacto("5", "Rosa", "Diaz", "341-666-7788", False)
@@ -100,7 +87,7 @@ Public Class ContactosZonasTests
             Assert.Equal(Today, CDate(base.Rows(3)("ultima_modificacion")))
             Assert.Equal("CLAVE5", Valor("select contrasena from contactos where nombre = 'Rosa'"))
 
-            Abrir("001", "0001", 1)
+            AbrirCuenta("001", "0001", 1)
             Assert.Equal(New List(Of String) From {"1|Juan|3415551234", "2|Laura|3415550000", "3|Carlos|3414447777|deshabilitado", "5|Rosa|341-666-7788"},
                          Filas(Function(f) f.tablaContactos, 1, 2, 4))
         Finally
@@ -112,7 +99,7 @@ Public Class ContactosZonasTests
     Public Sub UnaCuentaNuevaConTresContactosSeGrabaHabilitada()
         Resembrar()
         Try
-            Abrir("001", "0099", 0)
+            AbrirCuenta("001", "0099", 0)
             En(Sub()
                    Dim f = Cuentas()
                    f.txtNombre.Text = "Nora"
@@ -135,7 +122,7 @@ Public Class ContactosZonasTests
 
             Assert.Equal("HABILITADO", Valor("select e.nom_estado from cuentas c join cuenta_estados e on e.cod_estado = c.cod_estado where c.cod_grupo = '001' and c.cod_cuenta = '0099'"))
             Assert.Equal("3", Valor("select count(*) from contactos where cod_grupo = '001' and cod_cuenta = '0099' and chk_hab = 1"))
-            Abrir("001", "0099", 1)
+            AbrirCuenta("001", "0099", 1)
             Assert.Equal(New List(Of String) From {"1|Nora", "2|Luis", "3|Eva"}, Filas(Function(f) f.tablaContactos, 1, 2))
         Finally
             Resembrar()
@@ -146,7 +133,7 @@ Public Class ContactosZonasTests
     Public Sub ZonasAgregarEditarDeshabilitarYBorrarSeGraban()
         Resembrar()
         Try
-            Abrir("001", "0001", 2)
+            AbrirCuenta("001", "0001", 2)
             En(Sub()
                    Dim f = Cuentas()
                    f.btnCancelarZona.PerformClick()
@@ -187,7 +174,7 @@ Public Class ContactosZonasTests
                              "2|LIVING|Doble tecnologia living||1|1|0|1",
                              "4|PATIO|Barrera patio|CAM4|2|0|1|1"},
                          base.Rows.Cast(Of DataRow).Select(Function(r) String.Join("|", r.ItemArray)).ToList())
-            Abrir("001", "0001", 2)
+            AbrirCuenta("001", "0001", 2)
             Assert.Equal(New List(Of String) From {"1|PUERTA PRINCIPAL|deshabilitado", "2|LIVING", "4|PATIO"},
                          Filas(Function(f) f.tablaZonas, 1, 2))
         Finally
@@ -197,7 +184,7 @@ Public Class ContactosZonasTests
 
     <Fact>
     Public Sub ElSmsDePruebaLlegaAlServidor()
-        Abrir("002", "0002", 1)
+        AbrirCuenta("002", "0002", 1)
         Dim antes = CInt(Valor("select count(*) from sms_salientes"))
         En(Sub()
                Dim f = Cuentas()
@@ -220,7 +207,7 @@ Public Class ContactosZonasTests
 
     <Fact>
     Public Sub LosErroresDeCargaSeRechazanConSuMensaje()
-        Abrir("002", "0002", 1)
+        AbrirCuenta("002", "0002", 1)
         Dim filas = En(Function() Cuentas().tablaContactos.Rows.Count)
         ' a contact without a phone
         Dim m = MensajesDe(Sub() Contacto("2", "Sin", "Telefono", "", False))

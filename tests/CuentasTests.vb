@@ -69,8 +69,7 @@ Public Class CuentasTests
         Assert.Equal("001-0001", En(Function() b.tablaResultados.Item(0, 0).Value.ToString.Trim))
         En(Sub()
                b.tablaResultados.CurrentCell = b.tablaResultados.Item(0, 0)
-               GetType(Control).GetMethod("OnDoubleClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance) _
-                   .Invoke(b.tablaResultados, New Object() {EventArgs.Empty})
+               Disparar(b.tablaResultados, "OnDoubleClick")
            End Sub)
 
         Assert.False(En(Function() b.Visible))

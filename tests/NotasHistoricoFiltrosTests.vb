@@ -6,23 +6,10 @@ Imports ZalteTix.My
 ''' </summary>
 Public Class NotasHistoricoFiltrosTests
 
-    Private Shared Function Cuenta(Optional ByVal grupo As String = "001", Optional ByVal codigo As String = "0001") As ZalteTix.frmAltadeCuentas
-        Entrar("admin", "admin")
-        Return En(Function()
-                      MyProject.Forms.frmMain.AdminCuentasToolStripMenuItem.PerformClick()
-                      Dim f = MyProject.Forms.frmAltadeCuentas
-                      f.sstab2.SelectedIndex = 0
-                      f.cmbGrupo.Text = grupo
-                      f.txtCodCuenta.Text = codigo
-                      f.txtCodCuenta_LostFocus(f.txtCodCuenta, EventArgs.Empty)
-                      Return f
-                  End Function)
-    End Function
-
     ''' <summary>A user's click on a grid row.</summary>
     Private Shared Sub Clic(ByVal grilla As DataGridView, ByVal fila As Integer)
         grilla.CurrentCell = grilla.Item(0, fila)
-        GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(grilla, New Object() {EventArgs.Empty})
+        Disparar(grilla, "OnClick")
     End Sub
 
     Private Shared Function Columna(ByVal grilla As DataGridView, ByVal col As Integer) As List(Of String)
@@ -31,7 +18,7 @@ Public Class NotasHistoricoFiltrosTests
 
     <Fact>
     Public Sub UnaNotaTemporalSeAgregaSeEditaYSeBorran()
-        Dim f = Cuenta()
+        Dim f = AbrirCuenta("001", "0001")
         Try
             En(Sub()
                    f.btnNuevaNota.PerformClick()
@@ -57,7 +44,7 @@ Public Class NotasHistoricoFiltrosTests
             Assert.Equal("Hay obreros en el patio.", En(Function()
                                                             Dim fila = Columna(f.tablanotas, 0).IndexOf(cod)
                                                             Dim r = f.tablanotas.GetCellDisplayRectangle(2, fila, False)
-                                                            GetType(Control).GetMethod("OnMouseMove", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f.tablanotas, New Object() {New MouseEventArgs(MouseButtons.None, 0, r.X + 2, r.Y + 2, 0)})
+                                                            Disparar(f.tablanotas, "OnMouseMove", New MouseEventArgs(MouseButtons.None, 0, r.X + 2, r.Y + 2, 0))
                                                             Return f.tablanotas.Item(2, fila).ToolTipText
                                                         End Function))
 
@@ -88,13 +75,13 @@ Public Class NotasHistoricoFiltrosTests
 
     <Fact>
     Public Sub ElHistoricoMuestraLosEventosDelDiaYSusComentarios()
-        Dim f = Cuenta()
+        Dim f = AbrirCuenta("001", "0001")
         En(Sub() f.DTPicker.Value = Today.AddDays(-1))
         Assert.Equal(New List(Of String) From {"APERTURA USUARIO 1", "CIERRE USUARIO 1", "ALARMA DE ROBO LIVING"}, En(Function() Columna(f.historico, 3)))
         ' Loading an account shows its own history of the chosen day.
-        Cuenta("002", "0002")
+        AbrirCuenta("002", "0002")
         Assert.Equal(0, En(Function() f.historico.RowCount))
-        Cuenta()
+        AbrirCuenta("001", "0001")
         Assert.Equal(3, En(Function() f.historico.RowCount))
 
         ' Clicking the alarm shows its comment; clicking the comment shows its whole text.
@@ -119,7 +106,7 @@ Public Class NotasHistoricoFiltrosTests
 
     <Fact>
     Public Sub UnFiltroSeCargaSeListaYSeBorra()
-        Dim f = Cuenta()
+        Dim f = AbrirCuenta("001", "0001")
         Try
             Dim filtros = En(Function()
                                  f.Button2.PerformClick()
@@ -157,7 +144,7 @@ Public Class NotasHistoricoFiltrosTests
 
     <Fact>
     Public Sub LosErroresDelUsuarioSeRechazanConSuMensaje()
-        Dim f = Cuenta()
+        Dim f = AbrirCuenta("001", "0001")
         Dim notas = Valor("select count(*) from notas")
         Dim filtros = Valor("select count(*) from n_filtros")
 

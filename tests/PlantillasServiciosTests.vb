@@ -37,7 +37,7 @@ Public Class PlantillasServiciosTests
     Private Shared Sub ElegirFila(ByVal fila As Integer)
         Dim grilla = Servicios.tabla_service
         grilla.CurrentCell = grilla.Item(0, fila)
-        GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(grilla, New Object() {EventArgs.Empty})
+        Disparar(grilla, "OnClick")
     End Sub
 
     Private Shared Function FilaDelServicio(ByVal codigo As String) As Integer

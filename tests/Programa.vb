@@ -59,6 +59,12 @@ Public Module Programa
         Return En(Function() New List(Of String)(Mensajes))
     End Function
 
+    ''' <summary>Raises a control's event as the user's action would (OnClick, OnLostFocus, OnCellContentClick...).</summary>
+    Public Sub Disparar(ByVal control As Control, ByVal metodo As String, Optional ByVal args As EventArgs = Nothing)
+        If args Is Nothing Then args = EventArgs.Empty
+        control.GetType().GetMethod(metodo, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance, Nothing, New Type() {args.GetType()}, Nothing).Invoke(control, New Object() {args})
+    End Sub
+
     Private Sub CerrarMensajes(ByVal sender As Object, ByVal e As EventArgs)
         For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
             If (f.GetType().Name = "MessageBoxForm" Or f.GetType().Name = "ThreadExceptionDialog") AndAlso f.Visible Then

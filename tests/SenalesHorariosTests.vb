@@ -7,7 +7,6 @@ Public Class SenalesHorariosTests
 
     Public Sub New()
         Resembrar()
-        Entrar("admin", "admin")
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
@@ -17,21 +16,6 @@ Public Class SenalesHorariosTests
     Private Shared Function Cuentas() As ZalteTix.frmAltadeCuentas
         Return ZalteTix.My.MyProject.Forms.frmAltadeCuentas
     End Function
-
-    ''' <summary>Opens Admin cuentas (if needed) and loads 001-0001 as frmBusqueda does.</summary>
-    Private Shared Sub Cargar()
-        ZalteTix.My.MyProject.Forms.frmMain.AdminCuentasToolStripMenuItem.PerformClick()
-        Dim f = Cuentas()
-        f.btnCancelar.PerformClick()
-        f.cmbGrupo.Text = "001"
-        f.txtCodCuenta.Text = "0001"
-        f.txtCodCuenta_LostFocus(f.txtCodCuenta, EventArgs.Empty)
-    End Sub
-
-    ''' <summary>Raises a control's event as the user's action would (OnClick, OnLostFocus, ...).</summary>
-    Private Shared Sub Evento(ByVal c As Control, ByVal nombre As String)
-        GetType(Control).GetMethod(nombre, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(c, New Object() {EventArgs.Empty})
-    End Sub
 
     Private Shared Function Fila(ByVal grilla As DataGridView, ByVal columna As Integer, ByVal valor As String, Optional ByVal columna2 As Integer = -1, Optional ByVal valor2 As String = "") As Integer
         For i As Integer = 0 To grilla.RowCount - 1
@@ -44,7 +28,7 @@ Public Class SenalesHorariosTests
     Private Shared Sub ElegirSenal(ByVal codigo As String, ByVal parametro As String)
         Dim g = Cuentas().Grilla_senales
         g.CurrentCell = g.Item(4, Fila(g, 4, codigo, 5, parametro))
-        Evento(g, "OnClick")
+        Disparar(g, "OnClick")
     End Sub
 
     Private Shared Function Celdas(ByVal grilla As DataGridView, ByVal i As Integer) As String()
@@ -64,9 +48,8 @@ Public Class SenalesHorariosTests
     Public Sub UnaSenalPersonalizadaSeEditaSeDeshabilitaSeBorraYSeGraba()
         Ejecuta("insert into n_m_personalizada (cod_grupo, cod_cuenta, codigo, parametro, UZ, accionar, email, sms, cod_accion, r_cod_accion, " &
                 "descripcion, R_codigo, R_parametro, TRestaura) values ('001', '0001', 'E602', '000', 'N', 0, 0, 0, 3, 0, 'TEST', '', '', 0)")
+        Dim f = AbrirCuenta("001", "0001")
         En(Sub()
-               Cargar()
-               Dim f = Cuentas()
                f.sstab2.SelectedTab = f.TabPage4
                ElegirSenal("E602", "000")
                f.btn_borra_senal.PerformClick()
@@ -95,8 +78,8 @@ Public Class SenalesHorariosTests
         Assert.Equal(1, t.Rows.Count)
         Assert.Equal({"E130", "002", "0", "0", "1", "4", "2", "ROBO LIVING EDITADA", "R131", "012", "7", "Z"},
                      t.Rows(0).ItemArray.Select(Function(v) v.ToString).ToArray())
+        AbrirCuenta("001", "0001")
         Dim filas = En(Function()
-                           Cargar()
                            Dim g = Cuentas().Grilla_senales
                            Return Enumerable.Range(0, g.RowCount).Select(Function(i) String.Join("|", Celdas(g, i).Skip(1))).ToList()
                        End Function)
@@ -105,9 +88,8 @@ Public Class SenalesHorariosTests
 
     <Fact>
     Public Sub ProbarSenalMuestraComoLaTrataLaCuenta()
+        Dim f = AbrirCuenta("001", "0001")
         Dim r = En(Function()
-                       Cargar()
-                       Dim f = Cuentas()
                        f.sstab2.SelectedTab = f.TabPage4
                        Dim l As New List(Of String())
                        l.Add(Prueba("E130", "002"))      'personalizada, zona 2
@@ -129,9 +111,8 @@ Public Class SenalesHorariosTests
 
     <Fact>
     Public Sub HorariosPermitidosSeAgreganDeshabilitanBorranYSeGraban()
+        Dim f = AbrirCuenta("001", "0001")
         En(Sub()
-               Cargar()
-               Dim f = Cuentas()
                f.sstab2.SelectedTab = f.TabPage6
                f.cmbDiaHP.Text = "Sa,Do"
                f.dtdesdeHP.Value = Today.AddHours(9)
@@ -157,8 +138,8 @@ Public Class SenalesHorariosTests
         Dim t = Consulta("select dia, nro_dia, desde, horas, hasta, tolerancia, chk_hab+0 from horarios_estado where cod_grupo = '001' and cod_cuenta = '0001' order by nro_dia")
         Dim esperado = {"Lu|1|20:00|11|07:00|30|1", "Mi|3|20:00|12|08:00|30|1", "Ju|4|20:00|12|08:00|30|1", "Sa|6|09:00|4|13:00|20|1", "Do|7|09:00|4|13:00|20|1"}
         Assert.Equal(esperado, t.Rows.Cast(Of DataRow).Select(Function(d) String.Join("|", d(0), d(1), d(2), CDec(d(3)).ToString("0.##"), d(4), d(5), d(6))).ToArray())
+        AbrirCuenta("001", "0001")
         Dim filas = En(Function()
-                           Cargar()
                            Dim g = Cuentas().tablaHP
                            Return Enumerable.Range(0, g.RowCount).Select(Function(i) String.Join("|", g.Item(1, i).Value, g.Item(2, i).Value, Val(("" & g.Item(3, i).Value).Replace(",", ".")),
                                                                                           g.Item(4, i).Value, g.Item(5, i).Value, g.Item(0, i).Style.BackColor.Name)).ToArray()
@@ -169,15 +150,12 @@ Public Class SenalesHorariosTests
     <Fact>
     Public Sub LosErroresDeCargaSeRechazanConSuMensaje()
         Const HORAS = "Las horas permitidas deben ser más de 0 y hasta 24"
-        En(Sub()
-               Cargar()
-               Cuentas().sstab2.SelectedTab = Cuentas().TabPage6
-           End Sub)
-        Dim f = En(Function() Cuentas())
+        Dim f = AbrirCuenta("001", "0001")
+        En(Sub() f.sstab2.SelectedTab = f.TabPage6)
         ' hours out of range: typed, or with "+" past 24
         Assert.Equal({HORAS}, MensajesDe(Sub()
                                               f.horas_text.Text = "30"
-                                              Evento(f.horas_text, "OnLostFocus")
+                                              Disparar(f.horas_text, "OnLostFocus")
                                           End Sub))
         Assert.Equal("0", En(Function() f.horas_text.Text))
         Assert.Equal("24", En(Function()

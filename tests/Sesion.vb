@@ -53,4 +53,19 @@ Public Module Sesion
                               login.cmdOK.PerformClick()
                           End Sub)
     End Function
+
+    ''' <summary>Logs in as admin, opens Cuentas > Admin cuentas, loads grupo-cuenta as leaving the code field does and shows the tab.</summary>
+    Public Function AbrirCuenta(ByVal grupo As String, ByVal cuenta As String, Optional ByVal pestana As Integer = 0) As ZalteTix.frmAltadeCuentas
+        Entrar("admin", "admin")
+        Return En(Function()
+                      ZalteTix.My.MyProject.Forms.frmMain.AdminCuentasToolStripMenuItem.PerformClick()
+                      Dim f = ZalteTix.My.MyProject.Forms.frmAltadeCuentas
+                      f.btnCancelar.PerformClick()
+                      f.cmbGrupo.Text = grupo
+                      f.txtCodCuenta.Text = cuenta
+                      f.txtCodCuenta_LostFocus(f.txtCodCuenta, EventArgs.Empty)
+                      f.sstab2.SelectedIndex = pestana
+                      Return f
+                  End Function)
+    End Function
 End Module

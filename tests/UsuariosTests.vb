@@ -8,30 +8,12 @@ Public Class UsuariosTests
         Return ZalteTix.My.MyProject.Forms.frmAltadeCuentas
     End Function
 
-    ''' <summary>Logs in, opens Admin cuentas, loads 001-0001 and goes to the USUARIOS tab.</summary>
-    Private Shared Sub CargarCuenta()
-        Entrar("admin", "admin")
-        En(Sub()
-               ZalteTix.My.MyProject.Forms.frmMain.AdminCuentasToolStripMenuItem.PerformClick()
-               F.btnCancelar.PerformClick()
-               F.cmbGrupo.Text = "001"
-               F.txtCodCuenta.Text = "0001"
-               F.txtCodCuenta_LostFocus(Nothing, EventArgs.Empty)
-               F.sstab2.SelectedIndex = 3
-           End Sub)
-    End Sub
-
-    ''' <summary>A click on a control that has no PerformClick (grids, labels).</summary>
-    Private Shared Sub Clic(ByVal control As Control)
-        GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(control, New Object() {EventArgs.Empty})
-    End Sub
-
     ''' <summary>Clicks the grid's row whose column col holds valor.</summary>
     Private Shared Sub Elegir(ByVal grilla As DataGridView, ByVal col As Integer, ByVal valor As String)
         For Each fila As DataGridViewRow In grilla.Rows
             If Convert.ToString(fila.Cells(col).Value).Trim = valor Then
                 grilla.CurrentCell = fila.Cells(1)
-                Clic(grilla)
+                Disparar(grilla, "OnClick")
                 Return
             End If
         Next
@@ -56,7 +38,7 @@ Public Class UsuariosTests
     <Fact>
     Public Sub AltaEdicionDeshabilitarYBorrarUsuariosSeGraban()
         Resembrar()
-        CargarCuenta()
+        AbrirCuenta("001", "0001", 3)
         En(Sub()
                ' a new user with ISIS/BPM data
                F.txtUsuarioNro.Text = "3"
@@ -109,7 +91,7 @@ Public Class UsuariosTests
         Assert.Equal("2|Maria|Lopez Diaz|||3415552222||", String.Join("|", n.Rows(0).ItemArray))
         Assert.Equal("3|Ana|Gomez|30|4321|341-5550000|Ana Gomez|ANAB", String.Join("|", n.Rows(1).ItemArray))
 
-        CargarCuenta()
+        AbrirCuenta("001", "0001", 3)
         Assert.Null(FilaUsuario("1"))
         Assert.Equal(Drawing.Color.Red, En(Function() F.tablaUsuarios.Item(0, 0).Style.BackColor))
         En(Sub() Elegir(F.tablaUsuarios, 1, "3"))
@@ -123,7 +105,7 @@ Public Class UsuariosTests
     <Fact>
     Public Sub LosHorariosDeUnUsuarioSeGraban()
         Resembrar()
-        CargarCuenta()
+        AbrirCuenta("001", "0001", 3)
         En(Sub()
                ' Juan: Monday to Friday from 09:00, 4 hours
                Elegir(F.tablaUsuarios, 1, "1")
@@ -152,7 +134,7 @@ Public Class UsuariosTests
                       "2|Lu|1|08:00|18:00|10.00|15", "2|Ma|2|08:00|18:00|10.00|15", "2|Ju|4|08:00|18:00|10.00|15", "2|Vi|5|08:00|18:00|10.00|15"},
                      h.Rows.Cast(Of DataRow).Select(Function(r) String.Join("|", r.ItemArray.Select(Function(x) Convert.ToString(x, Globalization.CultureInfo.InvariantCulture)))).ToArray())
 
-        CargarCuenta()
+        AbrirCuenta("001", "0001", 3)
         En(Sub() Elegir(F.tablaUsuarios, 1, "1"))
         Assert.Equal({"Lu", "Ma", "Mi", "Ju", "Vi"}, En(Function() F.tablaHorarios.Rows.Cast(Of DataGridViewRow).Select(Function(r) CStr(r.Cells(1).Value)).ToArray()))
         En(Sub() Elegir(F.tablaUsuarios, 1, "2"))
@@ -163,7 +145,7 @@ Public Class UsuariosTests
     <Fact>
     Public Sub ElSmsDeBienvenidaLlegaAlServidor()
         Resembrar()
-        CargarCuenta()
+        AbrirCuenta("001", "0001", 3)
         MensajesDe(Sub()
                        Elegir(F.tablaUsuarios, 1, "1")
                        F.Bvenida.PerformClick()
@@ -179,7 +161,7 @@ Public Class UsuariosTests
 
     <Fact>
     Public Sub LosErroresDelOperadorSeRechazanConSuMensaje()
-        CargarCuenta()
+        AbrirCuenta("001", "0001", 3)
         Dim filas = En(Function() F.tablaUsuarios.Rows.Count)
         ' a user number that is not numeric, for the user and for a schedule
         Dim m = MensajesDe(Sub()
@@ -213,7 +195,7 @@ Public Class UsuariosTests
     <Fact>
     Public Sub ElPanelDeHorariosYElTipoDeUsuario()
         Resembrar()
-        CargarCuenta()
+        AbrirCuenta("001", "0001", 3)
         En(Sub()
                Elegir(F.tablaUsuarios, 1, "2")
                Elegir(F.tablaHorarios, 1, "Ma")
@@ -233,6 +215,6 @@ Public Class UsuariosTests
         En(Sub() F.btnCancelarUsuario.PerformClick())
         Assert.Equal("||SI|General|0", En(Function() F.txtUsuarioNro.Text & "|" & F.txtNombreUsuario.Text & "|" & F.cmbVigente.Text & "|" & F.CmbControlHorario.Text & "|" & F.tablaHorarios.Rows.Count))
         Assert.Equal({"El formato de teléfono debe ser:" & vbLf & "Código de Area + Telefono (sin el 15 para celulares)"},
-                     MensajesDe(Sub() Clic(F.Label111)).Select(Function(x) x.Replace(vbCr, "")).ToArray())
+                     MensajesDe(Sub() Disparar(F.Label111, "OnClick")).Select(Function(x) x.Replace(vbCr, "")).ToArray())
     End Sub
 End Class
