@@ -48,6 +48,11 @@ Partial Public Class frmAltadeCuentas
             Me.cmbMinorista.Enabled = True    'minorista total..!!
         End If
 
+        LlenaCombo_obj(cmb_tipo_usuario, precarga.tipoUsuario)
+        If tablaHorarios.ColumnCount < 7 Then tablaHorarios.ColumnCount = 7
+        iniTabla_obj(tablaHorarios, "Usuario,Día,Entrada,Horas,Salida,Tolerancia,", "0,40,55,45,55,65,0", "F,T,T,T,T,T,F")
+        calculaSalida()
+
         formatoGrillas()
         limpiar()
         cmbEstado.Text = "HABILITADO"

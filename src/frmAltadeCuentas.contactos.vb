@@ -18,6 +18,8 @@ Partial Public Class frmAltadeCuentas
         Return "0"
     End Function
 
+    Private Const formatoTelefono As String = "El formato de teléfono debe ser:" & vbNewLine & "Código de Area + Telefono (sin el 15 para celulares)"
+
     Private Sub btnGuardarContacto_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnGuardarContacto.Click
         Dim faltan As String = ""
         If txtOrden.Text.Trim = "" Then faltan = faltan & " Orden"
@@ -28,7 +30,7 @@ Partial Public Class frmAltadeCuentas
             Exit Sub
         End If
         If Not numero_DDN(txtTelefonoContacto.Text) Then
-            MsgBox("El formato de teléfono debe ser:" & vbNewLine & "Código de Area + Telefono (sin el 15 para celulares)", MsgBoxStyle.Critical, _
+            MsgBox(formatoTelefono, MsgBoxStyle.Critical, _
                    "Telefono de " & txtNombreContacto.Text & " " & txtApellidoContacto.Text & " mal cargado")
             Exit Sub
         End If
@@ -143,12 +145,13 @@ Partial Public Class frmAltadeCuentas
         Button12.Visible = chk_sms_contactos.Checked
     End Sub
 
-    Private Sub txtTelefonoContacto_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtTelefonoContacto.TextChanged
+    Private Sub txtTelefonoContacto_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtTelefonoContacto.TextChanged, isis_celular.TextChanged
         'solo numeros y separadores
-        Dim limpio As String = valida_telefono(txtTelefonoContacto.Text)
-        If limpio <> txtTelefonoContacto.Text Then
-            txtTelefonoContacto.Text = limpio
-            txtTelefonoContacto.SelectionStart = limpio.Length
+        Dim caja As TextBox = CType(sender, TextBox)
+        Dim limpio As String = valida_telefono(caja.Text)
+        If limpio <> caja.Text Then
+            caja.Text = limpio
+            caja.SelectionStart = limpio.Length
         End If
     End Sub
 
@@ -158,7 +161,7 @@ Partial Public Class frmAltadeCuentas
     ''' </summary>
     Private Sub Button12_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button12.Click
         If Not numero_DDN(txtTelefonoContacto.Text) Then
-            MsgBox("El formato de teléfono debe ser:" & vbNewLine & "Código de Area + Telefono (sin el 15 para celulares)", MsgBoxStyle.Critical, _
+            MsgBox(formatoTelefono, MsgBoxStyle.Critical, _
                    "Telefono de " & txtNombreContacto.Text & " " & txtApellidoContacto.Text & " mal cargado")
             Exit Sub
         End If

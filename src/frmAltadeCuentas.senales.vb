@@ -44,9 +44,9 @@ Partial Public Class frmAltadeCuentas
         Dim fila As Integer = CInt(ultFilaSenales)
         With Grilla_senales
             If fila >= .RowCount OrElse "" & .Item(4, fila).Value <> txt_sen_codigo.Text OrElse "" & .Item(5, fila).Value <> txt_sen_parametro.Text Then Exit Sub
-            .Item(1, fila).Value = IIf(chkaccionar.Checked, "1", "0")
-            .Item(2, fila).Value = IIf(chkemail.Checked, "1", "0")
-            .Item(3, fila).Value = IIf(chksms_senales.Checked, "1", "0")
+            .Item(1, fila).Value = unoCero(chkaccionar.Checked)
+            .Item(2, fila).Value = unoCero(chkemail.Checked)
+            .Item(3, fila).Value = unoCero(chksms_senales.Checked)
             .Item(6, fila).Value = txt_sen_codrest.Text.Trim
             .Item(7, fila).Value = txt_sen_parrest.Text.Trim
             .Item(8, fila).Value = CInt(Val(txt_sen_trestablec.Text)).ToString

@@ -4,13 +4,6 @@ Partial Public Class frmAltadeCuentas
     'solapa USUARIOS: tablaUsuarios y tmpHorarios en el orden de columnas que graba btnGuardarCuenta_Click;
     'tablaHorarios muestra los horarios del usuario en edicion (columna 6 = fila de tmpHorarios)
 
-    Private Sub usuarios_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        LlenaCombo_obj(cmb_tipo_usuario, precarga.tipoUsuario)
-        If tablaHorarios.ColumnCount < 7 Then tablaHorarios.ColumnCount = 7
-        iniTabla_obj(tablaHorarios, "Usuario,Día,Entrada,Horas,Salida,Tolerancia,", "0,40,55,45,55,65,0", "F,T,T,T,T,T,F")
-        calculaSalida()
-    End Sub
-
     Private Function celda(ByVal grilla As DataGridView, ByVal col As Integer, ByVal fila As Integer) As String
         Return Convert.ToString(grilla.Item(col, fila).Value)
     End Function
@@ -43,7 +36,7 @@ Partial Public Class frmAltadeCuentas
         cmbVigente.Text = celda(tablaUsuarios, 4, fila)
         CmbControlHorario.Text = celda(tablaUsuarios, 5, fila)
         txtClaveUsuario.Text = celda(tablaUsuarios, 6, fila)
-        cHKisis.Checked = (celda(tablaUsuarios, 7, fila) = "1" Or celda(tablaUsuarios, 7, fila) = "SI")
+        cHKisis.Checked = marcado(celda(tablaUsuarios, 7, fila))
         isis_celular.Text = celda(tablaUsuarios, 8, fila)
         isis_clave.Text = celda(tablaUsuarios, 9, fila)
         isis_tiempo.Text = celda(tablaUsuarios, 10, fila)
@@ -62,7 +55,7 @@ Partial Public Class frmAltadeCuentas
     Private Sub btnGuardarUsuario_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnGuardarUsuario.Click
         If Not usuarioNumerico() Then Exit Sub
         If cHKisis.Checked And Not numero_DDN(isis_celular.Text) Then
-            MsgBox("El formato de teléfono debe ser:" & vbNewLine & "Código de Area + Telefono (sin el 15 para celulares)", MsgBoxStyle.Information, "Celular BPM/ISIS mal cargado")
+            MsgBox(formatoTelefono, MsgBoxStyle.Information, "Celular BPM/ISIS mal cargado")
             Exit Sub
         End If
         Dim fila As Integer
@@ -83,7 +76,7 @@ Partial Public Class frmAltadeCuentas
         tablaUsuarios.Item(4, fila).Value = cmbVigente.Text
         tablaUsuarios.Item(5, fila).Value = CmbControlHorario.Text
         tablaUsuarios.Item(6, fila).Value = txtClaveUsuario.Text
-        tablaUsuarios.Item(7, fila).Value = IIf(cHKisis.Checked, "1", "0")
+        tablaUsuarios.Item(7, fila).Value = unoCero(cHKisis.Checked)
         tablaUsuarios.Item(8, fila).Value = isis_celular.Text.Trim
         tablaUsuarios.Item(9, fila).Value = isis_clave.Text
         tablaUsuarios.Item(10, fila).Value = isis_tiempo.Text
@@ -154,15 +147,7 @@ Partial Public Class frmAltadeCuentas
     End Sub
 
     Private Sub Label111_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Label111.Click
-        MsgBox("El formato de teléfono debe ser:" & vbNewLine & "Código de Area + Telefono (sin el 15 para celulares)", MsgBoxStyle.Information, "Celular BPM/ISIS")
-    End Sub
-
-    Private Sub isis_celular_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles isis_celular.TextChanged
-        Dim valido As String = valida_telefono(isis_celular.Text)
-        If valido <> isis_celular.Text Then
-            isis_celular.Text = valido
-            isis_celular.SelectionStart = valido.Length
-        End If
+        MsgBox(formatoTelefono, MsgBoxStyle.Information, "Celular BPM/ISIS")
     End Sub
 
     ''' <summary>
