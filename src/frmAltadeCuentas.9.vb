@@ -142,6 +142,7 @@ Partial Public Class frmAltadeCuentas
         Grilla_senales.Rows.Clear()
         tablaHP.Rows.Clear()
         tablanotas.Rows.Clear()
+        DTPicker_ValueChanged(DTPicker, EventArgs.Empty)
         btnCancelarContacto_Click(Nothing, Nothing)
         btnCancelarZona_Click(Nothing, Nothing)
 
@@ -175,6 +176,14 @@ Partial Public Class frmAltadeCuentas
             traerDatos = False
             Exit Sub
         End Try
+
+        If nueva.resultado = 2 Then
+            'existe, pero fuera de los grupos y minoristas del operador: ni se carga ni se da de alta
+            MsgBox("La cuenta " & grupo_ & "-" & cuenta_ & " no pertenece a sus grupos o minoristas", MsgBoxStyle.Critical, "Advertencia")
+            txtCodCuenta.Text = ""
+            traerDatos = False
+            Exit Sub
+        End If
 
         If basada Then
             'cuenta nueva basada en la cargada: se conservan los datos, el codigo debe ser nuevo
@@ -250,6 +259,8 @@ Partial Public Class frmAltadeCuentas
                     End Try
                 Next
                 formatoGrillas()
+                btnCancelarContacto_Click(Nothing, Nothing)
+                btnCancelarZona_Click(Nothing, Nothing)
             Else
                 'cuenta nueva
                 cmbEstado.Text = "HABILITADO"

@@ -18,6 +18,15 @@ Partial Public Class frmAltadeCuentas
         Return "0"
     End Function
 
+    ''' <summary>Uno mas que el mayor numero de la columna 1 (orden / nro_zona): lo nuevo no pisa otra fila.</summary>
+    Private Function siguienteNumero(ByVal grilla As DataGridView) As String
+        Dim mayor As Integer = 0
+        For i As Integer = 0 To grilla.Rows.Count - 1
+            mayor = Math.Max(mayor, CInt(Val(grilla.Item(1, i).Value & "")))
+        Next
+        Return (mayor + 1).ToString
+    End Function
+
     Private Const formatoTelefono As String = "El formato de teléfono debe ser:" & vbNewLine & "Código de Area + Telefono (sin el 15 para celulares)"
 
     Private Sub btnGuardarContacto_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnGuardarContacto.Click
@@ -65,7 +74,12 @@ Partial Public Class frmAltadeCuentas
 
     Private Sub btnCancelarContacto_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCancelarContacto.Click
         ultFilaContacto = ""
-        txtOrden.Text = (tablaContactos.Rows.Count + 1).ToString
+        txtOrden.Text = siguienteNumero(tablaContactos)
+        Dim emergencia As Boolean = False
+        For i As Integer = 0 To tablaContactos.Rows.Count - 1
+            If tablaContactos.Item(0, i).Style.BackColor <> Color.Red AndAlso marcado(tablaContactos.Item(20, i).Value) Then emergencia = True
+        Next
+        LABEL_CONTACTO_EMERGENCIA.Visible = Not emergencia
         txtNombreContacto.Text = ""
         txtApellidoContacto.Text = ""
         txtTelefonoContacto.Text = ""
@@ -219,7 +233,7 @@ Partial Public Class frmAltadeCuentas
 
     Private Sub btnCancelarZona_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCancelarZona.Click
         ultFilaZona = ""
-        txtNroZona.Text = (tablaZonas.Rows.Count + 1).ToString
+        txtNroZona.Text = siguienteNumero(tablaZonas)
         txtNombreZona.Text = ""
         txtDescripcionZona.Text = ""
         txtCamaraZona.Text = ""

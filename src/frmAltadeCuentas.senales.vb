@@ -66,6 +66,11 @@ Partial Public Class frmAltadeCuentas
         senalAFila()
     End Sub
 
+    ''' <summary>"Agregar / Grabar Señal": todos los cuadros de edicion a la fila elegida.</summary>
+    Private Sub btnAddFila_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnAddFila.Click
+        senalAFila()
+    End Sub
+
     ''' <summary>"Deshabilitar seleccionada": en rojo; al grabar se borra de n_m_personalizada.</summary>
     Private Sub btn_borra_senal_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btn_borra_senal.Click
         If Grilla_senales.CurrentRow Is Nothing Then Exit Sub

@@ -233,4 +233,39 @@ Public Class ContactosZonasTests
         Assert.Equal(1, En(Function() Cuentas().tablaZonas.Rows.Count))
         Assert.Equal("1", Valor("select count(*) from contactos where cod_grupo = '002' and cod_cuenta = '0002'"))
     End Sub
+    <Fact>
+    Public Sub ElNumeroPropuestoNoPisaOtraZonaNiOtroContacto()
+        Resembrar()
+        Try
+            ' Zones 1, 2, 3 and 5: one more than the count would be zone 5.
+            Ejecuta("insert into zonas (cod_grupo, cod_cuenta, nro_zona, nombre, chk_hab) values ('001', '0001', '5', 'SIRENA', 1)")
+            AbrirCuenta("001", "0001", 2)
+            Assert.Equal({"5", "6"}, En(Function() {Cuentas().txtOrden.Text, Cuentas().txtNroZona.Text}))
+            En(Sub()
+                   Cuentas().txtNombreZona.Text = "PATIO"
+                   Cuentas().btnGuardarZona.PerformClick()
+               End Sub)
+            Assert.Contains(Grabar(), Function(m) m.Contains("fué guardada satisfactoriamente"))
+            Assert.Equal({"1|PUERTA PRINCIPAL", "2|LIVING", "3|GARAGE", "5|SIRENA", "6|PATIO"}, Consulta("select concat(nro_zona, '|', nombre) from zonas where cod_grupo = '001' and cod_cuenta = '0001' order by nro_zona").Rows.Cast(Of DataRow).Select(Function(r) r(0).ToString))
+        Finally
+            Resembrar()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub ElAvisoDeContactoDeEmergenciaSigueALosContactosHabilitados()
+        AbrirCuenta("001", "0001", 1)
+        Dim avisos = En(Function()
+                            Dim f = Cuentas()
+                            Dim l As New List(Of Boolean) From {f.LABEL_CONTACTO_EMERGENCIA.Visible}
+                            For Each orden In {"1", "3"}
+                                Elegir(f.tablaContactos, orden, "tablaContactos_Click")
+                                f.btnBorrarContacto.PerformClick()
+                                l.Add(f.LABEL_CONTACTO_EMERGENCIA.Visible)
+                            Next
+                            Return l
+                        End Function)
+        Assert.Equal({False, False, True}, avisos)
+    End Sub
+
 End Class

@@ -283,4 +283,34 @@ Public Class CuentasTests
             Ejecuta("update cuentas set fecha_alta='" & fecha & "' where cod_grupo='001' and cod_cuenta='0001'")
         End Try
     End Sub
+    <Fact>
+    Public Sub UnaCuentaDeOtroMinoristaNoSeCargaNiSeDaDeAlta()
+        Dim antes = Valor("select concat(nombre, minorista) from cuentas where cod_grupo = '002' and cod_cuenta = '0002'")
+        Entrar("mino", "mino")
+        Try
+            Dim f = En(Function()
+                           ZalteTix.My.MyProject.Forms.frmMain.AdminCuentasToolStripMenuItem.PerformClick()
+                           ZalteTix.My.MyProject.Forms.frmAltadeCuentas.btnCancelar.PerformClick()
+                           Return ZalteTix.My.MyProject.Forms.frmAltadeCuentas
+                       End Function)
+            Dim rechazo = "La cuenta 002-0002 no pertenece a sus grupos o minoristas"
+            Assert.Contains(rechazo, MensajesDe(Sub() Cargar(f, "002", "0002")))
+            Assert.Equal({"", ""}, En(Function() {f.txtCodCuenta.Text, f.txtCodCuentaAnterior.Text}))
+            ' Base: a new account based on 001-0001 cannot take that code either.
+            Cargar(f, "001", "0001")
+            Dim mensajes = MensajesDe(Sub()
+                                      Disparar(f.Button15, "OnClick")
+                                      f.cmbGrupo.Text = "002"
+                                      f.txtCodCuenta.Text = "0002"
+                                      f.txtCodCuenta_LostFocus(f.txtCodCuenta, EventArgs.Empty)
+                                      f.btnGuardarCuenta.PerformClick()
+                                  End Sub)
+            Assert.Contains(rechazo, mensajes)
+            Assert.DoesNotContain(mensajes, Function(m) m.Contains("fué guardada"))
+            Assert.Equal(antes, Valor("select concat(nombre, minorista) from cuentas where cod_grupo = '002' and cod_cuenta = '0002'"))
+        Finally
+            Entrar("admin", "admin")
+        End Try
+    End Sub
+
 End Class

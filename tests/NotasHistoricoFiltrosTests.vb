@@ -179,4 +179,16 @@ Public Class NotasHistoricoFiltrosTests
         Assert.Equal(notas, Valor("select count(*) from notas"))
         Assert.Equal(filtros, Valor("select count(*) from n_filtros"))
     End Sub
+    <Fact>
+    Public Sub CancelarNoDejaElHistoricoDeLaCuentaAnterior()
+        Dim f = AbrirCuenta("001", "0001")
+        En(Sub()
+               f.DTPicker.Value = Today.AddDays(-1)
+               Clic(f.historico, 2)
+               Clic(f.tablaComentariosHistorico, 0)
+               f.btnCancelar.PerformClick()
+           End Sub)
+        Assert.Equal({"0", "0", ""}, En(Function() {f.historico.RowCount.ToString, f.tablaComentariosHistorico.RowCount.ToString, f.txtComentarioHistorico.Text}))
+    End Sub
+
 End Class

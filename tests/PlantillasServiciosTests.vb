@@ -201,10 +201,11 @@ Public Class PlantillasServiciosTests
 
     <Fact>
     Public Sub ImprimeEscribeElReporteDelServicioYLoAbreConNotepad()
-        Dim carpeta = IO.Path.Combine(IO.Path.GetTempPath(), "zt-reportes-servicios") & "/"
-        If IO.Directory.Exists(carpeta) Then IO.Directory.Delete(carpeta, True)
-        IO.Directory.CreateDirectory(carpeta)
-        IO.File.WriteAllText("ruta.cfg", """" & carpeta & """" & vbCrLf)
+        ' Run from the built program's folder, as the README starts it: its shipped ruta.cfg names REPORTES there.
+        Dim anterior = Environment.CurrentDirectory
+        Environment.CurrentDirectory = IO.Path.Combine(IO.Path.GetDirectoryName(GetType(PlantillasServiciosTests).Assembly.Location), "..", "..", "..", "..", "src", "bin", "Debug", "net48")
+        Dim carpeta = IO.Path.GetFullPath("REPORTES")
+        Array.ForEach(IO.Directory.GetFiles(carpeta, "001-0001 - *.txt"), AddressOf IO.File.Delete)
         Try
             AbrirServicios()
             Dim codigo = Valor("select min(cod_service) from services where cod_grupo = '001' and cod_cuenta = '0001'")
@@ -223,8 +224,8 @@ Public Class PlantillasServiciosTests
             Assert.Contains("motivo alta: Bateria baja", reporte)
             Assert.Contains("Zona Numero: 1  --- Zona Nombre: PUERTA PRINCIPAL", reporte)
         Finally
-            IO.File.Delete("ruta.cfg")
-            IO.Directory.Delete(carpeta, True)
+            Array.ForEach(IO.Directory.GetFiles(carpeta, "001-0001 - *.txt"), AddressOf IO.File.Delete)
+            Environment.CurrentDirectory = anterior
         End Try
     End Sub
 

@@ -183,4 +183,18 @@ Public Class SenalesHorariosTests
                                                                                  f.btn_probar_senal.PerformClick()
                                                                              End Sub))
     End Sub
+    <Fact>
+    Public Sub AgregarGrabarSenalLlevaCadaCuadroALaFila()
+        Dim f = AbrirCuenta("001", "0001")
+        En(Sub()
+               f.sstab2.SelectedTab = f.TabPage4
+               ElegirSenal("E401", "002")
+               f.txt_sen_trestablec.Text = "7"
+               f.chkemail.Checked = True
+               f.btnAddFila.PerformClick()
+           End Sub)
+        Assert.Contains(MensajesDe(Sub() f.btnGuardarCuenta.PerformClick()), Function(m) m.Contains("fué guardada satisfactoriamente"))
+        Assert.Equal("7|1", Valor("select concat(TRestaura, '|', email+0) from n_m_personalizada where cod_cuenta = '0001' and codigo = 'E401'"))
+    End Sub
+
 End Class

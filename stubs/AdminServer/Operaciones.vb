@@ -241,7 +241,7 @@ Module Operaciones
 
     ' --- traerDatosCuenta --------------------------------------------------------------------
     ' resultado 0 = found in the operator's scope; 1 = no such account (a new one); 2 = it exists
-    ' outside the scope (GUESS; the client treats every non-zero as new).
+    ' outside the scope (GUESS; the client then neither loads it nor starts it as new).
     Function traerDatosCuenta(grupo As String, cuenta As String, gr As String, mi As String, opMa As String) As Object_Cuenta
         Dim o As New Object_Cuenta
         Vaciar(o)
