@@ -11,19 +11,8 @@ Public Class ConfiguracionTests
         Disparar(combo, "OnClick", EventArgs.Empty)
     End Sub
 
-    ''' <summary>Clicks a row of a grid (its first visible cell).</summary>
-    Private Shared Sub ClicFila(ByVal grilla As DataGridView, ByVal fila As Integer, ByVal columna As Integer)
-        grilla.CurrentCell = grilla(columna, fila)
-        Disparar(grilla, "OnClick", EventArgs.Empty)
-        Disparar(grilla, "OnCellContentClick", New DataGridViewCellEventArgs(columna, fila))
-    End Sub
-
     Private Shared Function Textos(ByVal combo As ComboBox) As List(Of String)
         Return combo.Items.Cast(Of Object).Select(Function(i) i.ToString).ToList()
-    End Function
-
-    Private Shared Function Columna(ByVal grilla As DataGridView, ByVal col As Integer) As List(Of String)
-        Return grilla.Rows.Cast(Of DataGridViewRow).Select(Function(r) If(r.Cells(col).Value, "").ToString).ToList()
     End Function
 
     ' ---------------------------------------------------------------------------------------- Grupos
@@ -99,7 +88,7 @@ Public Class ConfiguracionTests
     ''' <summary>
     ''' Creates, views, renames and deletes an entry through a form of frmTiposDeCuentas' layout (new name and
     ''' description + btnCrear; the combo; txtNombre/txtDescripcion + btnActualizar; btnEliminar), reading
-    ''' the table (sql gives the description of the name {0}) and the form opened again after a new login.
+    ''' the table (sql gives the description of the name @p0) and the form opened again after a new login.
     ''' </summary>
     Private Shared Sub CreaVeRenombraYBorra(ByVal menu As Func(Of ToolStripMenuItem), ByVal forma As Func(Of Form), ByVal combo As String,
                                             ByVal sql As String, ByVal nombre As String, ByVal nuevoNombre As String, ByVal descripcion As String)
@@ -117,7 +106,7 @@ Public Class ConfiguracionTests
                CType(c("btnCrear"), Button).PerformClick()
                forma().Close()
            End Sub)
-        Assert.Equal(descripcion, Valor(String.Format(sql, nombre.ToUpper)))
+        Assert.Equal(descripcion, Valor(sql, nombre.ToUpper))
 
         Entrar("admin", "admin")
         Assert.Equal(nombre.ToUpper & "|" & descripcion, ver(nombre.ToUpper))
@@ -126,8 +115,8 @@ Public Class ConfiguracionTests
                CType(c("btnActualizar"), Button).PerformClick()
                forma().Close()
            End Sub)
-        Assert.Equal(descripcion, Valor(String.Format(sql, nuevoNombre.ToUpper)))
-        Assert.Null(Valor(String.Format(sql, nombre.ToUpper)))
+        Assert.Equal(descripcion, Valor(sql, nuevoNombre.ToUpper))
+        Assert.Null(Valor(sql, nombre.ToUpper))
 
         Entrar("admin", "admin")
         Assert.Equal(nuevoNombre.ToUpper & "|" & descripcion, ver(nuevoNombre.ToUpper))
@@ -135,7 +124,7 @@ Public Class ConfiguracionTests
                CType(c("btnEliminar"), Button).PerformClick()
                forma().Close()
            End Sub)
-        Assert.Null(Valor(String.Format(sql, nuevoNombre.ToUpper)))
+        Assert.Null(Valor(sql, nuevoNombre.ToUpper))
         Entrar("admin", "admin")
         Assert.DoesNotContain(nuevoNombre.ToUpper, En(Function()
                                                           menu().PerformClick()
@@ -149,14 +138,14 @@ Public Class ConfiguracionTests
     Public Sub TiposDeCuentaCreaVeRenombraYBorraUnTipo()
         Ejecuta("delete from tipo_cuenta where nom_tipo_cuenta in ('RURAL', 'AGRO')")
         CreaVeRenombraYBorra(Function() ZalteTix.My.MyProject.Forms.frmMain.TiposDeCuentaToolStripMenuItem, Function() ZalteTix.My.MyProject.Forms.frmTiposDeCuentas,
-                             "cmbTiposdeCuentas", "select descripcion from tipo_cuenta where nom_tipo_cuenta = '{0}'", "Rural", "Agro", "Campo")
+                             "cmbTiposdeCuentas", "select descripcion from tipo_cuenta where nom_tipo_cuenta = @p0", "Rural", "Agro", "Campo")
     End Sub
 
     <Fact>
     Public Sub EquiposCreaVeRenombraYBorraUnTipoDeAlarma()
         Ejecuta("delete from alarmas where nom_alarma in ('NAPCO 1000', 'NAPCO 2000')")
         CreaVeRenombraYBorra(Function() ZalteTix.My.MyProject.Forms.frmMain.EquiposToolStripMenuItem, Function() ZalteTix.My.MyProject.Forms.frmTipoAlarma,
-                             "cmbTiposDeAlarmas", "select descripcion from alarmas where nom_alarma = '{0}'", "Napco 1000", "Napco 2000", "Panel Napco")
+                             "cmbTiposDeAlarmas", "select descripcion from alarmas where nom_alarma = @p0", "Napco 1000", "Napco 2000", "Panel Napco")
     End Sub
 
     ' ------------------------------------------------------------------------------- Minoristas
@@ -310,10 +299,6 @@ Public Class ConfiguracionTests
     End Sub
 
     ' ------------------------------------------------------------------------ Operadores Parser
-    Private Shared Function FilaParser(ByVal usuario As String) As Integer
-        Return Columna(ZalteTix.My.MyProject.Forms.frmParser.UsuariosParser, 1).IndexOf(usuario)
-    End Function
-
     <Fact>
     Public Sub ParserAgregaGuardaBloqueaDesbloqueaReseteaYBorra()
         Ejecuta("delete from n_operadores_parser where username = 'tecnico9'")
@@ -339,7 +324,7 @@ Public Class ConfiguracionTests
         ' The list shows it; picking it fills the fields; a change is saved.
         En(Sub()
                Dim f = ZalteTix.My.MyProject.Forms.frmParser
-               ClicFila(f.UsuariosParser, FilaParser("tecnico9"), 1)
+               ElegirFila(f.UsuariosParser, 1, "tecnico9")
                f.txtNombreApellido.Text = "Tito Cambiado"
                f.Button2.PerformClick()
            End Sub)
@@ -350,7 +335,7 @@ Public Class ConfiguracionTests
         Try
             mensajes = MensajesDe(Sub()
                                       Dim f = ZalteTix.My.MyProject.Forms.frmParser
-                                      ClicFila(f.UsuariosParser, FilaParser("tecnico9"), 1)
+                                      ElegirFila(f.UsuariosParser, 1, "tecnico9")
                                       f.Button8.PerformClick()
                                   End Sub)
         Finally
@@ -362,7 +347,7 @@ Public Class ConfiguracionTests
                                          ZalteTix.My.MyProject.Forms.frmParser.Close()
                                          ZalteTix.My.MyProject.Forms.frmMain.OperadoresParserToolStripMenuItem.PerformClick()
                                          Dim f = ZalteTix.My.MyProject.Forms.frmParser
-                                         ClicFila(f.UsuariosParser, FilaParser("tecnico9"), 1)
+                                         ElegirFila(f.UsuariosParser, 1, "tecnico9")
                                          Return f.TxtEstado.Text
                                      End Function))
         mensajes = MensajesDe(Sub() ZalteTix.My.MyProject.Forms.frmParser.Button5.PerformClick())
@@ -373,7 +358,7 @@ Public Class ConfiguracionTests
         Ejecuta("update n_operadores_parser set imei = '356938035643809' where username = 'tecnico9'")
         mensajes = MensajesDe(Sub()
                                   Dim f = ZalteTix.My.MyProject.Forms.frmParser
-                                  ClicFila(f.UsuariosParser, FilaParser("tecnico9"), 1)
+                                  ElegirFila(f.UsuariosParser, 1, "tecnico9")
                                   f.Button6.PerformClick()
                               End Sub)
         Assert.Contains("Se ha reseteado el IMEI", mensajes)
@@ -382,7 +367,7 @@ Public Class ConfiguracionTests
                                                           ZalteTix.My.MyProject.Forms.frmParser.Close()
                                                           ZalteTix.My.MyProject.Forms.frmMain.OperadoresParserToolStripMenuItem.PerformClick()
                                                           Dim f = ZalteTix.My.MyProject.Forms.frmParser
-                                                          ClicFila(f.UsuariosParser, FilaParser("tecnico9"), 1)
+                                                          ElegirFila(f.UsuariosParser, 1, "tecnico9")
                                                           Return f.TxtEstado.Text & "|" & f.txtIMEI.Text & "|" & f.txtNombreApellido.Text
                                                       End Function))
 
@@ -398,7 +383,7 @@ Public Class ConfiguracionTests
         Assert.Equal(-1, En(Function()
                                 ZalteTix.My.MyProject.Forms.frmParser.Close()
                                 ZalteTix.My.MyProject.Forms.frmMain.OperadoresParserToolStripMenuItem.PerformClick()
-                                Dim fila = FilaParser("tecnico9")
+                                Dim fila = Columna(ZalteTix.My.MyProject.Forms.frmParser.UsuariosParser, 1).IndexOf("tecnico9")
                                 ZalteTix.My.MyProject.Forms.frmParser.Close()
                                 Return fila
                             End Function))
@@ -457,7 +442,7 @@ Public Class ConfiguracionTests
                                   f.Close()
                               End Sub)
         Assert.Contains("Actualizada con exito", mensajes)
-        Assert.Equal("DRV1|7778|001|0002", Valor("select concat(in_drv, '|', in_cuenta, '|', out_grupo, '|', out_cuenta) from equivalencias where id = " & id))
+        Assert.Equal("DRV1|7778|001|0002", Valor("select concat(in_drv, '|', in_cuenta, '|', out_grupo, '|', out_cuenta) from equivalencias where id = @p0", id))
 
         Assert.Equal("7778|001", En(Function()
                                          ZalteTix.My.MyProject.Forms.frmMain.EquivalenciasToolStripMenuItem.PerformClick()
@@ -472,7 +457,7 @@ Public Class ConfiguracionTests
                                   f.Close()
                               End Sub)
         Assert.Contains("Equivalencia eliminada", mensajes)
-        Assert.Null(Valor("select id from equivalencias where id = " & id))
+        Assert.Null(Valor("select id from equivalencias where id = @p0", id))
         Assert.DoesNotContain(id, En(Function()
                                          ZalteTix.My.MyProject.Forms.frmMain.EquivalenciasToolStripMenuItem.PerformClick()
                                          Dim ids = Columna(ZalteTix.My.MyProject.Forms.frmEquivalencias.DatosEquivalencias, 0)

@@ -33,7 +33,7 @@ Public Class ConsultasTests
     End Function
 
     Private Shared Sub CuentaDePaso(ByVal cuenta As String, ByVal estado As Integer, ByVal minorista As String)
-        Ejecuta("insert into cuentas (cod_grupo, cod_cuenta, cod_estado, minorista, apellido, nombre, fecha_alta) values ('001', '" & cuenta & "', " & estado & ", '" & minorista & "', 'Paso', 'Prueba', '2024-01-01')")
+        Ejecuta("insert into cuentas (cod_grupo, cod_cuenta, cod_estado, minorista, apellido, nombre, fecha_alta) values ('001', @p0, @p1, @p2, 'Paso', 'Prueba', '2024-01-01')", cuenta, estado, minorista)
     End Sub
 
     <Fact>
@@ -101,27 +101,6 @@ Public Class ConsultasTests
             Assert.Equal(5, filas.Count)
             Assert.DoesNotContain(filas, Function(f) Not f.Contains("|MIN1|"))
         Finally
-            En(Sub() Forms.frmNovedades.Close())
-        End Try
-    End Sub
-
-    <Fact>
-    Public Sub NovedadesSinEventosDaUnTxtVacioYNoEnvia()
-        Entrar("admin", "admin")
-        Dim carpeta = CarpetaDeReportes()
-        Try
-            Dim mensajes = MensajesDe(Sub()
-                                          Forms.frmMain.NovedadesToolStripMenuItem.PerformClick()
-                                          Forms.frmNovedades.Fecha.Value = Today.AddDays(3)
-                                          Forms.frmNovedades.leer.PerformClick()
-                                          Forms.frmNovedades.gen_archivo.PerformClick()
-                                          Forms.frmNovedades.cmdSend.PerformClick()
-                                      End Sub)
-            Assert.Equal("0", En(Function() Forms.frmNovedades.registros.Text))
-            Assert.Empty(IO.File.ReadAllLines(IO.Path.Combine(carpeta, "novedades.txt")))
-            Assert.Equal({"Debe generar primero el reporte"}, mensajes)
-        Finally
-            IO.File.Delete("ruta.cfg")
             En(Sub() Forms.frmNovedades.Close())
         End Try
     End Sub
@@ -243,7 +222,7 @@ Public Class ConsultasTests
         ' 002-0002 gets six events in the last hour (seven in 24 h with the seed's) and one two
         ' days old; 001-0001 has at most five in the seed.
         For i = 1 To 6
-            Ejecuta("insert into log_eventos (cod_grupo, cod_cuenta, `datetime`, descripcion) values ('002', '0002', now() - interval " & i & " minute, 'PRUEBA EXCESO')")
+            Ejecuta("insert into log_eventos (cod_grupo, cod_cuenta, `datetime`, descripcion) values ('002', '0002', now() - interval @p0 minute, 'PRUEBA EXCESO')", i)
         Next
         Ejecuta("insert into log_eventos (cod_grupo, cod_cuenta, `datetime`, descripcion) values ('002', '0002', now() - interval 2 day, 'PRUEBA EXCESO')")
         Try

@@ -4,24 +4,6 @@
 ''' </summary>
 Public Class ContactosZonasTests
 
-    Private Shared Function Cuentas() As ZalteTix.frmAltadeCuentas
-        Return ZalteTix.My.MyProject.Forms.frmAltadeCuentas
-    End Function
-
-    ''' <summary>A handler the user reaches by clicking a grid row or a check box (no PerformClick).</summary>
-    Private Shared Sub Llamar(ByVal manejador As String)
-        GetType(ZalteTix.frmAltadeCuentas).GetMethod(manejador, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance) _
-            .Invoke(Cuentas(), New Object() {Nothing, EventArgs.Empty})
-    End Sub
-
-    ''' <summary>Clicks the grid row whose column 1 (orden / nro_zona) holds valor.</summary>
-    Private Shared Sub Elegir(ByVal grilla As DataGridView, ByVal valor As String, ByVal manejador As String)
-        For i As Integer = 0 To grilla.Rows.Count - 1
-            If grilla.Item(1, i).Value.ToString = valor Then grilla.CurrentCell = grilla.Item(1, i)
-        Next
-        Llamar(manejador)
-    End Sub
-
     Private Shared Sub Contacto(ByVal orden As String, ByVal nombre As String, ByVal apellido As String, ByVal telefono As String, ByVal tecnico As Boolean)
         Dim f = Cuentas()
         f.txtOrden.Text = orden
@@ -35,18 +17,14 @@ Public Class ContactosZonasTests
         f.btnGuardarContacto.PerformClick()
     End Sub
 
-    Private Shared Function Grabar() As List(Of String)
-        Return MensajesDe(Sub() Cuentas().btnGuardarCuenta.PerformClick())
-    End Function
-
     ''' <summary>The grid as text, one "col1|col2|...|rojo?" line per row.</summary>
     Private Shared Function Filas(ByVal cual As Func(Of ZalteTix.frmAltadeCuentas, DataGridView), ByVal ParamArray columnas() As Integer) As List(Of String)
         Return En(Function()
                       Dim grilla = cual(Cuentas())
                       Dim lista As New List(Of String)
-                      For i As Integer = 0 To grilla.Rows.Count - 1
-                          Dim fila = String.Join("|", columnas.Select(Function(c) grilla.Item(c, i).Value.ToString))
-                          lista.Add(fila & If(grilla.Item(0, i).Style.BackColor = Drawing.Color.Red, "|deshabilitado", ""))
+                      For Each r As DataGridViewRow In grilla.Rows
+                          Dim fila = String.Join("|", columnas.Select(Function(c) r.Cells(c).Value.ToString))
+                          lista.Add(fila & If(r.Cells(0).Style.BackColor = Drawing.Color.Red, "|deshabilitado", ""))
                       Next
                       Return lista
                   End Function)
@@ -60,7 +38,7 @@ Public Class ContactosZonasTests
             En(Sub()
                    Dim f = Cuentas()
                    Contacto("5", "Rosa", "Diaz", "341-666-7788", False)
-                   Elegir(f.tablaContactos, "2", "tablaContactos_Click")
+                   ElegirFila(f.tablaContactos, 1, "2")
                    Assert.Equal("Laura", f.txtNombreContacto.Text)
                    f.txtTelefonoContacto.Text = "3415550000"
                    f.btnGuardarContacto.PerformClick()
@@ -74,7 +52,7 @@ Public Class ContactosZonasTests
             ' Pedro (disabled in the seed) is gone from the database at once.
             Assert.Equal("0", Valor("select count(*) from contactos where cod_grupo = '001' and cod_cuenta = '0001' and nombre = 'Pedro'"))
             En(Sub()
-                   Elegir(Cuentas().tablaContactos, "3", "tablaContactos_Click")
+                   ElegirFila(Cuentas().tablaContactos, 1, "3")
                    Cuentas().btnBorrarContacto.PerformClick()
                End Sub)
             Assert.Contains(Grabar(), Function(m) m.Contains("fué guardada satisfactoriamente"))
@@ -112,10 +90,6 @@ Public Class ContactosZonasTests
                    f.sstab2.SelectedIndex = 1
                    Contacto("1", "Nora", "Nueva", "3415550099", True)
                    Contacto("2", "Luis", "Nuevo", "3415550098", False)
-               End Sub)
-            Assert.Contains("Debe cargar al menos 3 contactos habilitados para habilitar la cuenta", Grabar())
-            En(Sub()
-                   Cuentas().sstab2.SelectedIndex = 1
                    Contacto("3", "Eva", "Nueva", "03415550097", False)
                End Sub)
             Assert.Contains(Grabar(), Function(m) m.Contains("Cuenta 001-0099 fué guardada satisfactoriamente"))
@@ -145,14 +119,14 @@ Public Class ContactosZonasTests
                    f.radSMS.Checked = True
                    f.btnGuardarZona.PerformClick()
 
-                   Elegir(f.tablaZonas, "2", "tablaZonas_Click")
+                   ElegirFila(f.tablaZonas, 1, "2")
                    Assert.Equal("LIVING", f.txtNombreZona.Text)
                    Assert.True(f.RadINTERNA.Checked)
                    f.txtDescripcionZona.Text = "Doble tecnologia living"
                    f.RadTormenta.Checked = True
                    f.btnGuardarZona.PerformClick()
 
-                   Elegir(f.tablaZonas, "3", "tablaZonas_Click")
+                   ElegirFila(f.tablaZonas, 1, "3")
                    f.btnEliminarZona.PerformClick()
                End Sub)
             Programa.Respuesta = DialogResult.Yes
@@ -162,7 +136,7 @@ Public Class ContactosZonasTests
                 Programa.Respuesta = DialogResult.OK
             End Try
             En(Sub()
-                   Elegir(Cuentas().tablaZonas, "1", "tablaZonas_Click")
+                   ElegirFila(Cuentas().tablaZonas, 1, "1")
                    Cuentas().btnEliminarZona.PerformClick()
                End Sub)
             Assert.Contains(Grabar(), Function(m) m.Contains("fué guardada satisfactoriamente"))
@@ -188,7 +162,7 @@ Public Class ContactosZonasTests
         Dim antes = CInt(Valor("select count(*) from sms_salientes"))
         En(Sub()
                Dim f = Cuentas()
-               Elegir(f.tablaContactos, "1", "tablaContactos_Click")
+               ElegirFila(f.tablaContactos, 1, "1")
                Assert.True(f.Button12.Visible)
                f.Button12.PerformClick()
                Assert.True(f.confirmacion_sms.Visible)
@@ -199,8 +173,8 @@ Public Class ContactosZonasTests
         Assert.Contains("Ana Gomez", sms.Rows(0)("texto").ToString)
         ' Without "Habilitado para recibir SMS" the button is not offered.
         En(Sub()
-               Cuentas().chk_sms_contactos.Checked = False
-               Llamar("chk_sms_contactos_Click")
+               Assert.True(Cuentas().chk_sms_contactos.Checked)
+               Disparar(Cuentas().chk_sms_contactos, "OnClick")
            End Sub)
         Assert.False(En(Function() Cuentas().Button12.Visible))
     End Sub

@@ -8,34 +8,6 @@ Imports System.Drawing
 ''' </summary>
 Public Class CuentasTests
 
-    ''' <summary>Logs in as admin (once) and opens Cuentas > Admin cuentas with a clear form.</summary>
-    Private Shared Function Cuentas() As frmAltadeCuentas
-        If Not En(Function() ZalteTix.My.MyProject.Forms.frmMain.Visible) Then Entrar("admin", "admin")
-        Respuesta = DialogResult.OK
-        Return En(Function()
-                      ZalteTix.My.MyProject.Forms.frmMain.AdminCuentasToolStripMenuItem.PerformClick()
-                      Dim f = ZalteTix.My.MyProject.Forms.frmAltadeCuentas
-                      f.Activate()
-                      f.btnCancelar.PerformClick()
-                      Return f
-                  End Function)
-    End Function
-
-    ''' <summary>Types group and code and leaves the field, as a user does.</summary>
-    Private Shared Sub Cargar(ByVal f As frmAltadeCuentas, ByVal grupo As String, ByVal cuenta As String)
-        Dim enfocado = En(Function()
-                              f.cmbGrupo.Text = grupo
-                              f.txtCodCuenta.Focus()
-                              f.txtCodCuenta.Text = cuenta
-                              Dim tenia = f.txtCodCuenta.Focused
-                              f.txtNombre.Focus()
-                              Return tenia
-                          End Function)
-        ' A window without input focus (xvfb, another form active) gets no focus events: leaving
-        ' the field is then the same handler called directly.
-        If Not enfocado Then En(Sub() f.txtCodCuenta_LostFocus(f.txtCodCuenta, EventArgs.Empty))
-    End Sub
-
     ''' <summary>A throw-away account 001-0999, HABILITADO, with 3 enabled contacts.</summary>
     Private Shared Sub CuentaDePrueba()
         Ejecuta("delete from cuentas where cod_grupo='001' and cod_cuenta='0999'")
@@ -46,13 +18,13 @@ Public Class CuentasTests
         Ejecuta("replace into testeos (cod_grupo, cod_cuenta) values ('001','0999')")
         For i = 1 To 3
             Ejecuta("insert into contactos (cod_grupo, cod_cuenta, orden, nombre, apellido, telefonos, chk_hab, chk_tecnico) values " &
-                    "('001','0999','" & i & "','C" & i & "','P','341555000" & i & "',1,1)")
+                    "('001','0999',@p0,@p1,'P',@p2,1,1)", i, "C" & i, "341555000" & i)
         Next
     End Sub
 
     <Fact>
     Public Sub BuscarYDobleClicCargaLaCuenta()
-        Dim f = Cuentas()
+        Dim f = AbrirCuenta()
         Dim b = En(Function()
                        f.btnBusqueda.PerformClick()
                        Dim busqueda = ZalteTix.My.MyProject.Forms.frmBusqueda
@@ -128,8 +100,7 @@ Public Class CuentasTests
 
     <Fact>
     Public Sub CargaPorCodigoYCodigoDesconocidoEsNueva()
-        Dim f = Cuentas()
-        Cargar(f, "001", "0001")
+        Dim f = AbrirCuenta("001", "0001")
         En(Sub()
                Assert.Equal("0001", f.txtCodCuentaAnterior.Text)
                Assert.Equal("Juan", f.txtNombre.Text)
@@ -141,9 +112,8 @@ Public Class CuentasTests
                Assert.True(f.chkNroTelCambiado.Checked)
                f.cmbTipoAlarma.SelectedIndex = 1
                Assert.True(f.chkDriverCambiado.Checked)
-               f.btnCancelar.PerformClick()
            End Sub)
-        Cargar(f, "001", "0777")
+        AbrirCuenta("001", "0777")
         En(Sub()
                Assert.Equal("001", f.txtCodGrupoAnterior.Text)
                Assert.Equal("0777", f.txtCodCuentaAnterior.Text)
@@ -156,10 +126,9 @@ Public Class CuentasTests
 
     <Fact>
     Public Sub GrabarUnCambioLoEscribeConSuAuditoria()
-        Dim f = Cuentas()
         Dim antes = CInt(Valor("select count(*) from auditoria where cod_grupo='001' and cod_cuenta='0001'"))
         Dim direccion = Valor("select direccion from cuentas where cod_grupo='001' and cod_cuenta='0001'")
-        Cargar(f, "001", "0001")
+        Dim f = AbrirCuenta("001", "0001")
         Dim mensajes = MensajesDe(Sub()
                                       f.txtDireccion.Text = "Av. Pellegrini 1600"
                                       f.btnGuardarCuenta.PerformClick()
@@ -186,15 +155,14 @@ Public Class CuentasTests
                    f.sstab2.SelectedIndex = 0
                End Sub)
         Finally
-            Ejecuta("update cuentas set direccion='" & direccion & "' where cod_grupo='001' and cod_cuenta='0001'")
+            Ejecuta("update cuentas set direccion = @p0 where cod_grupo='001' and cod_cuenta='0001'", direccion)
         End Try
     End Sub
 
     <Fact>
     Public Sub ElGrabarRechazaLoQueControla()
-        Dim f = Cuentas()
         ' fewer than 3 enabled contacts (the seed has 3 of 4; one more disabled)
-        Cargar(f, "001", "0001")
+        Dim f = AbrirCuenta("001", "0001")
         Dim mensajes = MensajesDe(Sub()
                                       f.tablaContactos.Item(0, 1).Style.BackColor = Color.Red
                                       f.btnGuardarCuenta.PerformClick()
@@ -203,8 +171,7 @@ Public Class CuentasTests
         Assert.Equal("1", Valor("select chk_hab+0 from contactos where cod_contacto=2"))
 
         ' missing minimum data
-        En(Sub() f.btnCancelar.PerformClick())
-        Cargar(f, "001", "0001")
+        AbrirCuenta("001", "0001")
         mensajes = MensajesDe(Sub()
                                   f.txtBarrio.Text = ""
                                   f.btnGuardarCuenta.PerformClick()
@@ -216,8 +183,7 @@ Public Class CuentasTests
         CuentaDePrueba()
         Dim borrados = CInt(Valor("select count(*) from auditoria where cod_grupo='001' and cod_cuenta='0999' and dato='BORRADO DE CUENTA'"))
         Dim clave = Valor("select valor from configuracion where clave='clave_borrado'")
-        En(Sub() f.btnCancelar.PerformClick())
-        Cargar(f, "001", "0999")
+        AbrirCuenta("001", "0999")
         mensajes = MensajesDe(Sub()
                                   f.cmbEstado.Text = "BORRADO"
                                   Assert.True(f.Clave_Baja.Visible)
@@ -245,11 +211,10 @@ Public Class CuentasTests
 
     <Fact>
     Public Sub CancelarActualizaFechaYResetConfiabilidad()
-        Dim f = Cuentas()
         Dim fecha = Valor("select date_format(fecha_alta,'%Y-%m-%d') from cuentas where cod_grupo='001' and cod_cuenta='0001'")
         Try
             Ejecuta("update testeos set confiabilidad = 7, confiabilidad2 = 8 where cod_grupo='001' and cod_cuenta='0001'")
-            Cargar(f, "001", "0001")
+            Dim f = AbrirCuenta("001", "0001")
             Assert.Equal("7", En(Function() f.txtConfiabilidad.Text))
             Assert.Equal("8", En(Function() f.txtconfiabilidad2.Text))
 
@@ -280,7 +245,7 @@ Public Class CuentasTests
                    Assert.False(f.Clave_Baja.Visible)
                End Sub)
         Finally
-            Ejecuta("update cuentas set fecha_alta='" & fecha & "' where cod_grupo='001' and cod_cuenta='0001'")
+            Ejecuta("update cuentas set fecha_alta = @p0 where cod_grupo='001' and cod_cuenta='0001'", fecha)
         End Try
     End Sub
 End Class

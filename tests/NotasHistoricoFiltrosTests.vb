@@ -6,16 +6,6 @@ Imports ZalteTix.My
 ''' </summary>
 Public Class NotasHistoricoFiltrosTests
 
-    ''' <summary>A user's click on a grid row.</summary>
-    Private Shared Sub Clic(ByVal grilla As DataGridView, ByVal fila As Integer)
-        grilla.CurrentCell = grilla.Item(0, fila)
-        Disparar(grilla, "OnClick")
-    End Sub
-
-    Private Shared Function Columna(ByVal grilla As DataGridView, ByVal col As Integer) As List(Of String)
-        Return Enumerable.Range(0, grilla.RowCount).Select(Function(r) CStr(grilla.Item(col, r).Value & "")).ToList()
-    End Function
-
     <Fact>
     Public Sub UnaNotaTemporalSeAgregaSeEditaYSeBorran()
         Dim f = AbrirCuenta("001", "0001")
@@ -50,15 +40,15 @@ Public Class NotasHistoricoFiltrosTests
 
             ' Edit: pick the note, change its title.
             En(Sub()
-                   Clic(f.tablanotas, Columna(f.tablanotas, 0).IndexOf(cod))
+                   ClicFila(f.tablanotas, Columna(f.tablanotas, 0).IndexOf(cod))
                    f.btnEditaNota.PerformClick()
                    Dim n = MyProject.Forms.frmNota
                    Assert.Equal("Hay obreros en el patio.", n.txtCuerpo.Text)
                    n.txtTitulo.Text = "Obra en el patio"
                    n.btnEnviar.PerformClick()
                End Sub)
-            Assert.Equal("Obra en el patio", Valor("select titulo from notas where cod_nota = " & cod))
-            Assert.Equal(Today.AddHours(8), CDate(Valor("select desde from notas where cod_nota = " & cod)))
+            Assert.Equal("Obra en el patio", Valor("select titulo from notas where cod_nota = @p0", cod))
+            Assert.Equal(Today.AddHours(8), CDate(Valor("select desde from notas where cod_nota = @p0", cod)))
             Assert.Equal("3", Valor("select count(*) from notas where cod_grupo = '001' and cod_cuenta = '0001'"))
 
             ' Delete the temporary notes: the permanent one stays.
@@ -86,8 +76,8 @@ Public Class NotasHistoricoFiltrosTests
 
         ' Clicking the alarm shows its comment; clicking the comment shows its whole text.
         En(Sub()
-               Clic(f.historico, 2)
-               Clic(f.tablaComentariosHistorico, 0)
+               ClicFila(f.historico, 2)
+               ClicFila(f.tablaComentariosHistorico, 0)
            End Sub)
         Assert.Equal(New List(Of String) From {"Oscar, Operador"}, En(Function() Columna(f.tablaComentariosHistorico, 1)))
         Assert.Equal("Se llamo al titular: falsa alarma del perro.", En(Function() f.txtComentarioHistorico.Text))
@@ -118,9 +108,9 @@ Public Class NotasHistoricoFiltrosTests
                              End Function)
             Dim operador = Valor("select cod_operador from n_operadores where username = 'admin'")
             Assert.Equal("1", Valor("select count(*) from n_filtros where cod_grupo = '001' and cod_cuenta = '0001' and cantidad = 45 and codigo = '?' " &
-                                    "and parametro = '?' and desc_codigo = 'TODAS' and desc_parametro = 'TODOS' and operador = " & operador))
+                                    "and parametro = '?' and desc_codigo = 'TODAS' and desc_parametro = 'TODOS' and operador = @p0", operador))
             Assert.Equal("1", Valor("select count(*) from log_drivers where cod_grupo = '001' and cod_cuenta = '0001' and codigo = 'E861' " &
-                                    "and parametro = '" & operador & "' and texto = 'Filtrado 45 minutos'"))
+                                    "and parametro = @p0 and texto = 'Filtrado 45 minutos'", operador))
 
             ' The timer lists the account's filters 5 s after the load.
             Threading.Thread.Sleep(6500)
@@ -130,7 +120,7 @@ Public Class NotasHistoricoFiltrosTests
 
             ' Mark the new filter and delete it.
             En(Sub()
-                   Clic(filtros.tablaFiltros, 0)
+                   ClicFila(filtros.tablaFiltros, 0)
                    filtros.btnEliminarFiltro.PerformClick()
                End Sub)
             Assert.Equal("E130", Valor("select group_concat(codigo) from n_filtros where cod_grupo = '001' and cod_cuenta = '0001'"))

@@ -33,18 +33,19 @@ Public Class PlantillasServiciosTests
         Abrir("admin", "frmModifServiciosTecnicos", Function() ZalteTix.My.MyProject.Forms.frmMain.ServicesToolStripMenuItem)
     End Sub
 
-    ''' <summary>Clicks a row of the services grid as the user does (the grid's Click handler).</summary>
-    Private Shared Sub ElegirFila(ByVal fila As Integer)
-        Dim grilla = Servicios.tabla_service
-        grilla.CurrentCell = grilla.Item(0, fila)
-        Disparar(grilla, "OnClick")
-    End Sub
-
-    Private Shared Function FilaDelServicio(ByVal codigo As String) As Integer
-        For Each r As DataGridViewRow In Servicios.tabla_service.Rows
-            If CStr(r.Cells(8).Value) = codigo Then Return r.Index
-        Next
-        Return -1
+    ''' <summary>Fills a new service of 001-0001 (MIN1, INSTALACION) with the state, reason and amount given and saves it; returns the messages.</summary>
+    Private Shared Function NuevoServicio(ByVal estado As String, ByVal motivo As String, Optional ByVal importe As String = "") As List(Of String)
+        Return MensajesDe(Sub()
+                              Servicios.cmdnuevoservice.PerformClick()
+                              Servicios.cuenta_buscar.Text = "001-0001"
+                              Servicios.txtcod_instalador.Text = "MIN1"
+                              Servicios.cmbMinorista.Text = "MIN1"
+                              Servicios.Txtcod_tipo_service.Text = "INSTALACION"
+                              Servicios.cmbEstado.Text = estado
+                              Servicios.Txtmotivo_alta.Text = motivo
+                              Servicios.Txtimporte.Text = importe
+                              Servicios.Cmdgrabaservice.PerformClick()
+                          End Sub)
     End Function
 
     ' ---- Plantillas ----------------------------------------------------------------------------
@@ -153,7 +154,7 @@ Public Class PlantillasServiciosTests
         Dim leido = En(Function()
                            Servicios.cuenta_buscar.Text = "001-0001"
                            Servicios.CmdBuscaServicio.PerformClick()
-                           ElegirFila(FilaDelServicio(codigo))
+                           ElegirFila(Servicios.tabla_service, 8, codigo)
                            Return String.Join("|", Servicios.Txtcod_service.Text, Servicios.txtNombre.Text, Servicios.Txtmotivo_alta.Text,
                                               Servicios.Txtcod_tipo_service.Text, Servicios.Txtcod_Tecnico.Text, Servicios.cmbEstado.Text)
                        End Function)
@@ -164,39 +165,29 @@ Public Class PlantillasServiciosTests
     Public Sub UnServicioNuevoSeGrabaSeModificaYSeBorra()
         AbrirServicios()
         Dim auditoria = CInt(Valor("select count(*) from auditoria where cod_grupo = '001' and cod_cuenta = '0001'"))
-        Dim mensajes = MensajesDe(Sub()
-                                      Servicios.cmdnuevoservice.PerformClick()
-                                      Servicios.cuenta_buscar.Text = "001-0001"
-                                      Servicios.txtcod_instalador.Text = "MIN1"
-                                      Servicios.cmbMinorista.Text = "MIN1"
-                                      Servicios.Txtcod_tipo_service.Text = "INSTALACION"
-                                      Servicios.cmbEstado.Text = "P"
-                                      Servicios.Txtmotivo_alta.Text = "Sensor nuevo en garage"
-                                      Servicios.Txtimporte.Text = "1500.50"
-                                      Servicios.Cmdgrabaservice.PerformClick()
-                                  End Sub)
+        Dim mensajes = NuevoServicio("P", "Sensor nuevo en garage", "1500.50")
         Assert.Contains(mensajes, Function(m) m.StartsWith("Seguro quiere grabar"))
         Dim codigo = Valor("select cod_service from services where motivo_alta = 'Sensor nuevo en garage'")
         Assert.NotNull(codigo)
-        Assert.Equal("001|0001|MIN1|INSTALACION|P|1500.50", Valor("select concat_ws('|', cod_grupo, cod_cuenta, cod_instalador, cod_tipo_service, cod_estado, importe) from services where cod_service = " & codigo))
+        Assert.Equal("001|0001|MIN1|INSTALACION|P|1500.50", Valor("select concat_ws('|', cod_grupo, cod_cuenta, cod_instalador, cod_tipo_service, cod_estado, importe) from services where cod_service = @p0", codigo))
         Assert.Equal(auditoria + 1, CInt(Valor("select count(*) from auditoria where cod_grupo = '001' and cod_cuenta = '0001'")))
 
         ' Modify: pick its row, change the state and the reason, save.
         En(Sub()
-               ElegirFila(FilaDelServicio(codigo))
+               ElegirFila(Servicios.tabla_service, 8, codigo)
                Servicios.cmbEstado.Text = "T"
                Servicios.Txtmotivo_baja.Text = "Instalado"
                Servicios.Cmdgrabaservice.PerformClick()
            End Sub)
-        Assert.Equal("T|Instalado|Sensor nuevo en garage", Valor("select concat_ws('|', cod_estado, motivo_baja, motivo_alta) from services where cod_service = " & codigo))
-        Assert.Equal("1", Valor("select count(*) from auditoria where dato like 'Nupdate services%' and dato like '%cod_service = " & codigo & "'"))
+        Assert.Equal("T|Instalado|Sensor nuevo en garage", Valor("select concat_ws('|', cod_estado, motivo_baja, motivo_alta) from services where cod_service = @p0", codigo))
+        Assert.Equal("1", Valor("select count(*) from auditoria where dato like 'Nupdate services%' and dato like concat('%cod_service = ', @p0)", codigo))
 
         ' Delete it.
         mensajes = MensajesDe(Sub() Servicios.cmdBorra.PerformClick())
         Assert.Contains(mensajes, Function(m) m.StartsWith("Seguro quiere borrar el servicio tecnico " & codigo))
-        Assert.Null(Valor("select cod_service from services where cod_service = " & codigo))
+        Assert.Null(Valor("select cod_service from services where cod_service = @p0", codigo))
         Assert.Equal(auditoria + 2, CInt(Valor("select count(*) from auditoria where cod_grupo = '001' and cod_cuenta = '0001'")))
-        Assert.Equal(-1, En(Function() FilaDelServicio(codigo)))
+        Assert.DoesNotContain(codigo, En(Function() Columna(Servicios.tabla_service, 8)))
     End Sub
 
     <Fact>
@@ -211,7 +202,7 @@ Public Class PlantillasServiciosTests
             Dim mensajes = MensajesDe(Sub()
                                           Servicios.cuenta_buscar.Text = "001-0001"
                                           Servicios.CmdBuscaServicio.PerformClick()
-                                          ElegirFila(FilaDelServicio(codigo))
+                                          ElegirFila(Servicios.tabla_service, 8, codigo)
                                           Servicios.imprime.PerformClick()
                                       End Sub)
             Assert.Contains(" archivo generado ", mensajes)
@@ -232,16 +223,7 @@ Public Class PlantillasServiciosTests
     Public Sub UnEstadoFueraDePTXCSeRechaza()
         AbrirServicios()
         Dim cantidad = Valor("select count(*) from services")
-        Dim mensajes = MensajesDe(Sub()
-                                      Servicios.cmdnuevoservice.PerformClick()
-                                      Servicios.cuenta_buscar.Text = "001-0001"
-                                      Servicios.txtcod_instalador.Text = "MIN1"
-                                      Servicios.cmbMinorista.Text = "MIN1"
-                                      Servicios.Txtcod_tipo_service.Text = "INSTALACION"
-                                      Servicios.cmbEstado.Text = "Z"
-                                      Servicios.Txtmotivo_alta.Text = "Estado mal puesto"
-                                      Servicios.Cmdgrabaservice.PerformClick()
-                                  End Sub)
+        Dim mensajes = NuevoServicio("Z", "Estado mal puesto")
         Assert.Empty(mensajes)
         Assert.Equal("Estado MAL CARGADO T/P ", En(Function() Servicios.MENSAJES.Text))
         Assert.Equal(cantidad, Valor("select count(*) from services"))

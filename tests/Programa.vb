@@ -65,6 +65,23 @@ Public Module Programa
         control.GetType().GetMethod(metodo, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance, Nothing, New Type() {args.GetType()}, Nothing).Invoke(control, New Object() {args})
     End Sub
 
+    ''' <summary>A user's click on a grid's cell: it becomes the current cell, then the grid's Click and CellContentClick.</summary>
+    Public Sub ClicFila(ByVal grilla As DataGridView, ByVal fila As Integer, Optional ByVal columna As Integer = 0)
+        grilla.CurrentCell = grilla(columna, fila)
+        Disparar(grilla, "OnClick")
+        Disparar(grilla, "OnCellContentClick", New DataGridViewCellEventArgs(columna, fila))
+    End Sub
+
+    ''' <summary>A user's click on the grid's row whose cell in column col holds valor.</summary>
+    Public Sub ElegirFila(ByVal grilla As DataGridView, ByVal col As Integer, ByVal valor As String)
+        ClicFila(grilla, Columna(grilla, col).IndexOf(valor), col)
+    End Sub
+
+    ''' <summary>The texts of a grid's column, row by row ("" for an empty cell).</summary>
+    Public Function Columna(ByVal grilla As DataGridView, ByVal col As Integer) As List(Of String)
+        Return grilla.Rows.Cast(Of DataGridViewRow).Select(Function(r) If(r.Cells(col).Value, "").ToString).ToList()
+    End Function
+
     Private Sub CerrarMensajes(ByVal sender As Object, ByVal e As EventArgs)
         For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
             If (f.GetType().Name = "MessageBoxForm" Or f.GetType().Name = "ThreadExceptionDialog") AndAlso f.Visible Then

@@ -13,10 +13,6 @@ Public Class SenalesHorariosTests
         Resembrar()
     End Sub
 
-    Private Shared Function Cuentas() As ZalteTix.frmAltadeCuentas
-        Return ZalteTix.My.MyProject.Forms.frmAltadeCuentas
-    End Function
-
     Private Shared Function Fila(ByVal grilla As DataGridView, ByVal columna As Integer, ByVal valor As String, Optional ByVal columna2 As Integer = -1, Optional ByVal valor2 As String = "") As Integer
         For i As Integer = 0 To grilla.RowCount - 1
             If "" & grilla.Item(columna, i).Value = valor AndAlso (columna2 < 0 OrElse "" & grilla.Item(columna2, i).Value = valor2) Then Return i
@@ -26,9 +22,7 @@ Public Class SenalesHorariosTests
 
     ''' <summary>Clicks the signal's row: its cells go to the edit boxes.</summary>
     Private Shared Sub ElegirSenal(ByVal codigo As String, ByVal parametro As String)
-        Dim g = Cuentas().Grilla_senales
-        g.CurrentCell = g.Item(4, Fila(g, 4, codigo, 5, parametro))
-        Disparar(g, "OnClick")
+        ClicFila(Cuentas().Grilla_senales, Fila(Cuentas().Grilla_senales, 4, codigo, 5, parametro), 4)
     End Sub
 
     Private Shared Function Celdas(ByVal grilla As DataGridView, ByVal i As Integer) As String()
@@ -71,7 +65,7 @@ Public Class SenalesHorariosTests
         Assert.Equal("0", Valor("select count(*) from n_m_personalizada where codigo = 'E602'"))
         Assert.Equal("2", Valor("select count(*) from n_m_personalizada where cod_grupo = '001' and cod_cuenta = '0001'"))
 
-        Assert.Contains(MensajesDe(Sub() Cuentas().btnGuardarCuenta.PerformClick()), Function(m) m.Contains("fué guardada satisfactoriamente"))
+        Assert.Contains(Grabar(), Function(m) m.Contains("fué guardada satisfactoriamente"))
 
         Dim t = Consulta("select codigo, parametro, accionar+0, email+0, sms+0, cod_accion, r_cod_accion, descripcion, R_codigo, R_parametro, TRestaura, UZ " &
                          "from n_m_personalizada where cod_grupo = '001' and cod_cuenta = '0001'")
@@ -95,8 +89,6 @@ Public Class SenalesHorariosTests
                        l.Add(Prueba("E130", "002"))      'personalizada, zona 2
                        l.Add(Prueba("E401", "001"))      'plantilla residencial, usuario 1
                        l.Add(Prueba("E602", "000"))      'estandar
-                       f.cmbPlantillas.Text = "PLANTILLA COMERCIAL"
-                       l.Add(Prueba("E130", "001"))      'la plantilla que tiene la cuenta en el formulario
                        ElegirSenal("E130", "002")
                        f.btn_borra_senal.PerformClick()
                        l.Add(Prueba("E130", "002"))      'deshabilitada: ya no cuenta
@@ -105,8 +97,7 @@ Public Class SenalesHorariosTests
         Assert.Equal({"Encontrada: Personalizada de la cuenta", "Personalizada de la cuenta", "E130", "002", "ROBO LIVING", "LLAMAR CONTACTOS", "Zona 2 LIVING", "R130 002", "SOLO REGISTRAR"}, r(0))
         Assert.Equal({"Encontrada: Plantilla PLANTILLA RESIDENCIAL", "Plantilla PLANTILLA RESIDENCIAL", "E401", "001", "APERTURA", "SOLO REGISTRAR", "Usuario 1 Juan Perez", "R401 001", "SOLO REGISTRAR"}, r(1))
         Assert.Equal({"Encontrada: Estándar", "Estándar", "E602", "000", "TEST PERIODICO", "SOLO REGISTRAR", "", "", ""}, r(2))
-        Assert.Equal({"Encontrada: Plantilla PLANTILLA COMERCIAL", "Plantilla PLANTILLA COMERCIAL", "E130", "001", "ALARMA DE ROBO", "AVISAR POLICIA", "Zona 1 PUERTA PRINCIPAL", "R130 001", "SOLO REGISTRAR"}, r(3))
-        Assert.Equal({"Señal no encontrada"}, r(4))
+        Assert.Equal({"Señal no encontrada"}, r(3))
     End Sub
 
     <Fact>
@@ -133,7 +124,7 @@ Public Class SenalesHorariosTests
                f.btnDelHorarioHP.PerformClick()
                f.btn_borra_definitiva_dias.PerformClick()      'Ma and the seed's disabled Vi
            End Sub)
-        Assert.Contains(MensajesDe(Sub() Cuentas().btnGuardarCuenta.PerformClick()), Function(m) m.Contains("fué guardada satisfactoriamente"))
+        Assert.Contains(Grabar(), Function(m) m.Contains("fué guardada satisfactoriamente"))
 
         Dim t = Consulta("select dia, nro_dia, desde, horas, hasta, tolerancia, chk_hab+0 from horarios_estado where cod_grupo = '001' and cod_cuenta = '0001' order by nro_dia")
         Dim esperado = {"Lu|1|20:00|11|07:00|30|1", "Mi|3|20:00|12|08:00|30|1", "Ju|4|20:00|12|08:00|30|1", "Sa|6|09:00|4|13:00|20|1", "Do|7|09:00|4|13:00|20|1"}

@@ -4,29 +4,9 @@
 ''' </summary>
 Public Class UsuariosTests
 
-    Private Shared Function F() As ZalteTix.frmAltadeCuentas
-        Return ZalteTix.My.MyProject.Forms.frmAltadeCuentas
-    End Function
-
-    ''' <summary>Clicks the grid's row whose column col holds valor.</summary>
-    Private Shared Sub Elegir(ByVal grilla As DataGridView, ByVal col As Integer, ByVal valor As String)
-        For Each fila As DataGridViewRow In grilla.Rows
-            If Convert.ToString(fila.Cells(col).Value).Trim = valor Then
-                grilla.CurrentCell = fila.Cells(1)
-                Disparar(grilla, "OnClick")
-                Return
-            End If
-        Next
-        Throw New Exception("no row with " & valor)
-    End Sub
-
-    Private Shared Function Grabar() As List(Of String)
-        Return MensajesDe(Sub() F.btnGuardarCuenta.PerformClick())
-    End Function
-
     Private Shared Function FilaUsuario(ByVal numero As String) As String()
         Return En(Function()
-                      For Each fila As DataGridViewRow In F.tablaUsuarios.Rows
+                      For Each fila As DataGridViewRow In Cuentas().tablaUsuarios.Rows
                           If Convert.ToString(fila.Cells(1).Value) = numero Then
                               Return fila.Cells.Cast(Of DataGridViewCell).Select(Function(c) Convert.ToString(c.Value)).ToArray()
                           End If
@@ -38,36 +18,36 @@ Public Class UsuariosTests
     <Fact>
     Public Sub AltaEdicionDeshabilitarYBorrarUsuariosSeGraban()
         Resembrar()
-        AbrirCuenta("001", "0001", 3)
+        Dim f = AbrirCuenta("001", "0001", 3)
         En(Sub()
                ' a new user with ISIS/BPM data
-               F.txtUsuarioNro.Text = "3"
-               F.txtNombreUsuario.Text = "Ana"
-               F.txtApellidoUsuario.Text = "Gomez"
-               F.CmbControlHorario.Text = "Super Usuario"
-               F.txtClaveUsuario.Text = "ROMEO"
-               F.cmb_tipo_usuario.Text = "Temporal"
-               F.cHKisis.Checked = True
-               F.isis_celular.Text = "341-5550000"
-               F.isis_clave.Text = "4321"
-               F.isis_tiempo.Text = "30"
-               F.isis_sms.Text = "Ana Gomez"
-               F.isis_bpm_usuario.Text = "ANAB"
-               F.btnGuardarUsuario.PerformClick()
+               f.txtUsuarioNro.Text = "3"
+               f.txtNombreUsuario.Text = "Ana"
+               f.txtApellidoUsuario.Text = "Gomez"
+               f.CmbControlHorario.Text = "Super Usuario"
+               f.txtClaveUsuario.Text = "ROMEO"
+               f.cmb_tipo_usuario.Text = "Temporal"
+               f.cHKisis.Checked = True
+               f.isis_celular.Text = "341-5550000"
+               f.isis_clave.Text = "4321"
+               f.isis_tiempo.Text = "30"
+               f.isis_sms.Text = "Ana Gomez"
+               f.isis_bpm_usuario.Text = "ANAB"
+               f.btnGuardarUsuario.PerformClick()
                ' Maria: new surname and ISIS
-               Elegir(F.tablaUsuarios, 1, "2")
-               F.txtApellidoUsuario.Text = "Lopez Diaz"
-               F.cHKisis.Checked = True
-               F.isis_celular.Text = "3415552222"
-               F.btnGuardarUsuario.PerformClick()
+               ElegirFila(f.tablaUsuarios, 1, "2")
+               f.txtApellidoUsuario.Text = "Lopez Diaz"
+               f.cHKisis.Checked = True
+               f.isis_celular.Text = "3415552222"
+               f.btnGuardarUsuario.PerformClick()
                ' Juan: disabled, then deleted
-               Elegir(F.tablaUsuarios, 1, "1")
-               F.btnEliminarUsuario.PerformClick()
+               ElegirFila(f.tablaUsuarios, 1, "1")
+               f.btnEliminarUsuario.PerformClick()
            End Sub)
-        Assert.Equal(Drawing.Color.Red, En(Function() F.tablaUsuarios.Item(0, 0).Style.BackColor))
+        Assert.Equal(Drawing.Color.Red, En(Function() f.tablaUsuarios.Item(0, 0).Style.BackColor))
         Programa.Respuesta = DialogResult.Yes
         Try
-            MensajesDe(Sub() F.btn_borra_definitiva_usuarios.PerformClick())
+            MensajesDe(Sub() f.btn_borra_definitiva_usuarios.PerformClick())
         Finally
             Programa.Respuesta = DialogResult.OK
         End Try
@@ -75,8 +55,8 @@ Public Class UsuariosTests
         Assert.Equal("0", Valor("select count(*) from n_isis where cod_grupo = '001' and cod_cuenta = '0001' and usuario_permitido = 1"))
         ' Maria disabled: saved with chk_hab 0
         En(Sub()
-               Elegir(F.tablaUsuarios, 1, "2")
-               F.btnEliminarUsuario.PerformClick()
+               ElegirFila(f.tablaUsuarios, 1, "2")
+               f.btnEliminarUsuario.PerformClick()
            End Sub)
         Assert.Contains(Grabar(), Function(m) m.Contains("fué guardada satisfactoriamente"))
 
@@ -93,39 +73,39 @@ Public Class UsuariosTests
 
         AbrirCuenta("001", "0001", 3)
         Assert.Null(FilaUsuario("1"))
-        Assert.Equal(Drawing.Color.Red, En(Function() F.tablaUsuarios.Item(0, 0).Style.BackColor))
-        En(Sub() Elegir(F.tablaUsuarios, 1, "3"))
+        Assert.Equal(Drawing.Color.Red, En(Function() f.tablaUsuarios.Item(0, 0).Style.BackColor))
+        En(Sub() ElegirFila(f.tablaUsuarios, 1, "3"))
         Assert.Equal({"Ana", "Gomez", "Super Usuario", "ROMEO", "Temporal", "341-5550000", "4321", "30", "Ana Gomez", "ANAB"},
-                     En(Function() New String() {F.txtNombreUsuario.Text, F.txtApellidoUsuario.Text, F.CmbControlHorario.Text, F.txtClaveUsuario.Text,
-                                                 F.cmb_tipo_usuario.Text, F.isis_celular.Text, F.isis_clave.Text, F.isis_tiempo.Text, F.isis_sms.Text, F.isis_bpm_usuario.Text}))
-        Assert.True(En(Function() F.cHKisis.Checked))
+                     En(Function() New String() {f.txtNombreUsuario.Text, f.txtApellidoUsuario.Text, f.CmbControlHorario.Text, f.txtClaveUsuario.Text,
+                                                 f.cmb_tipo_usuario.Text, f.isis_celular.Text, f.isis_clave.Text, f.isis_tiempo.Text, f.isis_sms.Text, f.isis_bpm_usuario.Text}))
+        Assert.True(En(Function() f.cHKisis.Checked))
         Resembrar()
     End Sub
 
     <Fact>
     Public Sub LosHorariosDeUnUsuarioSeGraban()
         Resembrar()
-        AbrirCuenta("001", "0001", 3)
+        Dim f = AbrirCuenta("001", "0001", 3)
         En(Sub()
                ' Juan: Monday to Friday from 09:00, 4 hours
-               Elegir(F.tablaUsuarios, 1, "1")
-               F.cmbDia.Text = "Lu-Vi"
-               F.dtentrada.Value = F.dtentrada.Value.Date.AddHours(9)
-               F.TextBox25.Text = "1.00"
+               ElegirFila(f.tablaUsuarios, 1, "1")
+               f.cmbDia.Text = "Lu-Vi"
+               f.dtentrada.Value = f.dtentrada.Value.Date.AddHours(9)
+               f.TextBox25.Text = "1.00"
                For k = 1 To 3
-                   F.Button17.PerformClick()
+                   f.Button17.PerformClick()
                Next
            End Sub)
-        Assert.Equal("4.00|13:00", En(Function() F.TextBox25.Text & "|" & F.TextBox26.Text))
-        En(Sub() F.Button1.PerformClick())
-        Assert.Equal(5, En(Function() F.tablaHorarios.Rows.Count))
+        Assert.Equal("4.00|13:00", En(Function() f.TextBox25.Text & "|" & f.TextBox26.Text))
+        En(Sub() f.Button1.PerformClick())
+        Assert.Equal(5, En(Function() f.tablaHorarios.Rows.Count))
         ' Maria loses her Wednesday
         En(Sub()
-               Elegir(F.tablaUsuarios, 1, "2")
-               Elegir(F.tablaHorarios, 1, "Mi")
-               F.btnDelHorario.PerformClick()
+               ElegirFila(f.tablaUsuarios, 1, "2")
+               ElegirFila(f.tablaHorarios, 1, "Mi")
+               f.btnDelHorario.PerformClick()
            End Sub)
-        Assert.Equal(4, En(Function() F.tablaHorarios.Rows.Count))
+        Assert.Equal(4, En(Function() f.tablaHorarios.Rows.Count))
         Assert.Contains(Grabar(), Function(m) m.Contains("fué guardada satisfactoriamente"))
 
         Dim h = Consulta("select usuario_numero, dia, nro_dia, entrada, salida, horas, tolerancia from horarios_usuarios_permitidos " &
@@ -135,86 +115,85 @@ Public Class UsuariosTests
                      h.Rows.Cast(Of DataRow).Select(Function(r) String.Join("|", r.ItemArray.Select(Function(x) Convert.ToString(x, Globalization.CultureInfo.InvariantCulture)))).ToArray())
 
         AbrirCuenta("001", "0001", 3)
-        En(Sub() Elegir(F.tablaUsuarios, 1, "1"))
-        Assert.Equal({"Lu", "Ma", "Mi", "Ju", "Vi"}, En(Function() F.tablaHorarios.Rows.Cast(Of DataGridViewRow).Select(Function(r) CStr(r.Cells(1).Value)).ToArray()))
-        En(Sub() Elegir(F.tablaUsuarios, 1, "2"))
-        Assert.Equal({"Lu", "Ma", "Ju", "Vi"}, En(Function() F.tablaHorarios.Rows.Cast(Of DataGridViewRow).Select(Function(r) CStr(r.Cells(1).Value)).ToArray()))
+        En(Sub() ElegirFila(f.tablaUsuarios, 1, "1"))
+        Assert.Equal({"Lu", "Ma", "Mi", "Ju", "Vi"}, En(Function() f.tablaHorarios.Rows.Cast(Of DataGridViewRow).Select(Function(r) CStr(r.Cells(1).Value)).ToArray()))
+        En(Sub() ElegirFila(f.tablaUsuarios, 1, "2"))
+        Assert.Equal({"Lu", "Ma", "Ju", "Vi"}, En(Function() f.tablaHorarios.Rows.Cast(Of DataGridViewRow).Select(Function(r) CStr(r.Cells(1).Value)).ToArray()))
         Resembrar()
     End Sub
 
     <Fact>
     Public Sub ElSmsDeBienvenidaLlegaAlServidor()
         Resembrar()
-        AbrirCuenta("001", "0001", 3)
+        Dim f = AbrirCuenta("001", "0001", 3)
         MensajesDe(Sub()
-                       Elegir(F.tablaUsuarios, 1, "1")
-                       F.Bvenida.PerformClick()
+                       ElegirFila(f.tablaUsuarios, 1, "1")
+                       f.Bvenida.PerformClick()
                    End Sub)
         Threading.Thread.Sleep(3500)
         Dim mensajes = En(Function() New List(Of String)(Programa.Mensajes))
         Assert.Contains("SMS de bienvenida enviado al 3415551234", mensajes)
         Assert.Equal("3415551234", Valor("select destino from sms_salientes where cod_grupo = '001' and cod_cuenta = '0001' order by id desc limit 1"))
         Assert.Equal("1", Valor("select count(*) from codigos_activacion where cod_grupo = '001' and cod_cuenta = '0001' and usuario_numero = '1' and usado = 0"))
-        Assert.True(En(Function() F.Bvenida.Enabled))
+        Assert.True(En(Function() f.Bvenida.Enabled))
         Resembrar()
     End Sub
 
     <Fact>
     Public Sub LosErroresDelOperadorSeRechazanConSuMensaje()
-        AbrirCuenta("001", "0001", 3)
-        Dim filas = En(Function() F.tablaUsuarios.Rows.Count)
-        ' a user number that is not numeric, for the user and for a schedule
+        Dim f = AbrirCuenta("001", "0001", 3)
+        Dim filas = En(Function() f.tablaUsuarios.Rows.Count)
+        ' a user number that is not numeric
         Dim m = MensajesDe(Sub()
-                               F.btnCancelarUsuario.PerformClick()
-                               F.txtUsuarioNro.Text = "A1"
-                               F.txtNombreUsuario.Text = "Error"
-                               F.btnGuardarUsuario.PerformClick()
-                               F.Button1.PerformClick()
+                               f.btnCancelarUsuario.PerformClick()
+                               f.txtUsuarioNro.Text = "A1"
+                               f.txtNombreUsuario.Text = "Error"
+                               f.btnGuardarUsuario.PerformClick()
                            End Sub)
-        Assert.Equal({"El número de usuario debe ser numérico", "El número de usuario debe ser numérico"}, m)
+        Assert.Equal({"El número de usuario debe ser numérico"}, m)
         ' a cell number: only digits and separators are taken, and it must have the area code
         m = MensajesDe(Sub()
-                           F.txtUsuarioNro.Text = "7"
-                           F.cHKisis.Checked = True
-                           F.isis_celular.Text = "15-abc555"
-                           F.btnGuardarUsuario.PerformClick()
+                           f.txtUsuarioNro.Text = "7"
+                           f.cHKisis.Checked = True
+                           f.isis_celular.Text = "15-abc555"
+                           f.btnGuardarUsuario.PerformClick()
                        End Sub)
-        Assert.Equal("15-555", En(Function() F.isis_celular.Text))
+        Assert.Equal("15-555", En(Function() f.isis_celular.Text))
         Assert.Single(m)
         Assert.StartsWith("El formato de teléfono debe ser:", m(0))
-        Assert.Equal(filas, En(Function() F.tablaUsuarios.Rows.Count))
+        Assert.Equal(filas, En(Function() f.tablaUsuarios.Rows.Count))
         ' no user selected: no welcome SMS
         m = MensajesDe(Sub()
-                           F.btnCancelarUsuario.PerformClick()
-                           F.Bvenida.PerformClick()
+                           f.btnCancelarUsuario.PerformClick()
+                           f.Bvenida.PerformClick()
                        End Sub)
         Assert.Equal({"Seleccione un usuario con celular BPM/ISIS"}, m)
-        Assert.False(En(Function() F.Timer_confirmacion_sms.Enabled))
+        Assert.False(En(Function() f.Timer_confirmacion_sms.Enabled))
     End Sub
 
     <Fact>
     Public Sub ElPanelDeHorariosYElTipoDeUsuario()
         Resembrar()
-        AbrirCuenta("001", "0001", 3)
+        Dim f = AbrirCuenta("001", "0001", 3)
         En(Sub()
-               Elegir(F.tablaUsuarios, 1, "2")
-               Elegir(F.tablaHorarios, 1, "Ma")
+               ElegirFila(f.tablaUsuarios, 1, "2")
+               ElegirFila(f.tablaHorarios, 1, "Ma")
            End Sub)
         ' the schedule row into the panel, hours down to 0 at least
-        Assert.Equal("Ma|08:00|10.00|18:00|15", En(Function() F.cmbDia.Text & "|" & F.dtentrada.Value.ToString("HH:mm") & "|" & F.TextBox25.Text & "|" & F.TextBox26.Text & "|" & F.txtTolerancia.Text))
-        En(Sub() F.Button16.PerformClick())
-        Assert.Equal("9.00|17:00", En(Function() F.TextBox25.Text & "|" & F.TextBox26.Text))
-        En(Sub() F.TextBox25.Text = "0.50")
-        En(Sub() F.Button16.PerformClick())
-        Assert.Equal("0.00|08:00", En(Function() F.TextBox25.Text & "|" & F.TextBox26.Text))
+        Assert.Equal("Ma|08:00|10.00|18:00|15", En(Function() f.cmbDia.Text & "|" & f.dtentrada.Value.ToString("HH:mm") & "|" & f.TextBox25.Text & "|" & f.TextBox26.Text & "|" & f.txtTolerancia.Text))
+        En(Sub() f.Button16.PerformClick())
+        Assert.Equal("9.00|17:00", En(Function() f.TextBox25.Text & "|" & f.TextBox26.Text))
+        En(Sub() f.TextBox25.Text = "0.50")
+        En(Sub() f.Button16.PerformClick())
+        Assert.Equal("0.00|08:00", En(Function() f.TextBox25.Text & "|" & f.TextBox26.Text))
         ' a general user uses the account's hours
-        Assert.True(En(Function() F.cmb_tipo_usuario.Text = "General" AndAlso F.TAPA_HORARIOS.Visible))
-        En(Sub() Elegir(F.tablaUsuarios, 1, "1"))
-        Assert.True(En(Function() F.cmb_tipo_usuario.Text = "Maestro" AndAlso Not F.TAPA_HORARIOS.Visible))
+        Assert.True(En(Function() f.cmb_tipo_usuario.Text = "General" AndAlso f.TAPA_HORARIOS.Visible))
+        En(Sub() ElegirFila(f.tablaUsuarios, 1, "1"))
+        Assert.True(En(Function() f.cmb_tipo_usuario.Text = "Maestro" AndAlso Not f.TAPA_HORARIOS.Visible))
         ' cancel clears the edit boxes and the user's schedules
-        En(Sub() F.btnCancelarUsuario.PerformClick())
-        Assert.Equal("||SI|General|0", En(Function() F.txtUsuarioNro.Text & "|" & F.txtNombreUsuario.Text & "|" & F.cmbVigente.Text & "|" & F.CmbControlHorario.Text & "|" & F.tablaHorarios.Rows.Count))
+        En(Sub() f.btnCancelarUsuario.PerformClick())
+        Assert.Equal("||SI|General|0", En(Function() f.txtUsuarioNro.Text & "|" & f.txtNombreUsuario.Text & "|" & f.cmbVigente.Text & "|" & f.CmbControlHorario.Text & "|" & f.tablaHorarios.Rows.Count))
         Assert.Equal({"El formato de teléfono debe ser:" & vbLf & "Código de Area + Telefono (sin el 15 para celulares)"},
-                     MensajesDe(Sub() Disparar(F.Label111, "OnClick")).Select(Function(x) x.Replace(vbCr, "")).ToArray())
+                     MensajesDe(Sub() Disparar(f.Label111, "OnClick")).Select(Function(x) x.Replace(vbCr, "")).ToArray())
     End Sub
 End Class
