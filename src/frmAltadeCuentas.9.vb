@@ -177,22 +177,23 @@ Partial Public Class frmAltadeCuentas
             Exit Sub
         End Try
 
+        'fuera de los grupos y minoristas del operador (2) ni se carga ni se da de alta; una cuenta
+        'basada en la cargada necesita un codigo nuevo
+        Dim rechazo As String = ""
         If nueva.resultado = 2 Then
-            'existe, pero fuera de los grupos y minoristas del operador: ni se carga ni se da de alta
-            MsgBox("La cuenta " & grupo_ & "-" & cuenta_ & " no pertenece a sus grupos o minoristas", MsgBoxStyle.Critical, "Advertencia")
+            rechazo = " no pertenece a sus grupos o minoristas"
+        ElseIf basada And nueva.resultado = 0 Then
+            rechazo = " ya existe, elija otro código"
+        End If
+        If rechazo <> "" Then
+            MsgBox("La cuenta " & grupo_ & "-" & cuenta_ & rechazo, MsgBoxStyle.Critical, "Advertencia")
             txtCodCuenta.Text = ""
             traerDatos = False
             Exit Sub
         End If
 
         If basada Then
-            'cuenta nueva basada en la cargada: se conservan los datos, el codigo debe ser nuevo
-            If nueva.resultado = 0 Then
-                MsgBox("La cuenta " & grupo_ & "-" & cuenta_ & " ya existe, elija otro código", MsgBoxStyle.Critical, "Advertencia")
-                txtCodCuenta.Text = ""
-                traerDatos = False
-                Exit Sub
-            End If
+            'cuenta nueva basada en la cargada: se conservan los datos
             o = nueva
             txtCodGrupoAnterior.Text = grupo_
             txtCodCuentaAnterior.Text = cuenta_

@@ -260,12 +260,12 @@ Public Class CuentasTests
             ' Base: a new account based on 001-0001 cannot take that code either.
             AbrirCuenta("001", "0001", 0, "mino")
             Dim mensajes = MensajesDe(Sub()
-                                      Disparar(f.Button15, "OnClick")
-                                      f.cmbGrupo.Text = "002"
-                                      f.txtCodCuenta.Text = "0002"
-                                      f.txtCodCuenta_LostFocus(f.txtCodCuenta, EventArgs.Empty)
-                                      f.btnGuardarCuenta.PerformClick()
-                                  End Sub)
+                                          Disparar(f.Button15, "OnClick")
+                                          f.cmbGrupo.Text = "002"
+                                          f.txtCodCuenta.Text = "0002"
+                                          f.txtCodCuenta_LostFocus(f.txtCodCuenta, EventArgs.Empty)
+                                          f.btnGuardarCuenta.PerformClick()
+                                      End Sub)
             Assert.Contains(rechazo, mensajes)
             Assert.DoesNotContain(mensajes, Function(m) m.Contains("fué guardada"))
             Assert.Equal(antes, Valor("select concat(nombre, minorista) from cuentas where cod_grupo = '002' and cod_cuenta = '0002'"))

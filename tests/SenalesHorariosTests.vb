@@ -185,7 +185,7 @@ Public Class SenalesHorariosTests
                f.chkemail.Checked = True
                f.btnAddFila.PerformClick()
            End Sub)
-        Assert.Contains(MensajesDe(Sub() f.btnGuardarCuenta.PerformClick()), Function(m) m.Contains("fué guardada satisfactoriamente"))
+        Assert.Contains(Grabar(), Function(m) m.Contains("fué guardada satisfactoriamente"))
         Assert.Equal("7|1", Valor("select concat(TRestaura, '|', email+0) from n_m_personalizada where cod_cuenta = '0001' and codigo = 'E401'"))
     End Sub
 

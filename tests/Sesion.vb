@@ -76,7 +76,7 @@ Public Module Sesion
         Entrar(operador, operador)
         Return En(Function()
                       ZalteTix.My.MyProject.Forms.frmMain.AdminCuentasToolStripMenuItem.PerformClick()
-                      Dim f = ZalteTix.My.MyProject.Forms.frmAltadeCuentas
+                      Dim f = Cuentas()
                       f.btnCancelar.PerformClick()
                       f.cmbGrupo.Text = grupo
                       f.txtCodCuenta.Text = cuenta
