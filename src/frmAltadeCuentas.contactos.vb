@@ -72,7 +72,7 @@ Partial Public Class frmAltadeCuentas
         btnCancelarContacto_Click(sender, e)
     End Sub
 
-    Private Sub btnCancelarContacto_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCancelarContacto.Click
+    Private Sub btnCancelarContacto_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCancelarContacto.Click, Button6.Click
         ultFilaContacto = ""
         txtOrden.Text = siguienteNumero(tablaContactos)
         Dim emergencia As Boolean = False
@@ -231,7 +231,7 @@ Partial Public Class frmAltadeCuentas
         btnCancelarZona_Click(sender, e)
     End Sub
 
-    Private Sub btnCancelarZona_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCancelarZona.Click
+    Private Sub btnCancelarZona_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCancelarZona.Click, Button7.Click
         ultFilaZona = ""
         txtNroZona.Text = siguienteNumero(tablaZonas)
         txtNombreZona.Text = ""

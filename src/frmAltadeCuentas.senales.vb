@@ -13,11 +13,9 @@ Partial Public Class frmAltadeCuentas
         If Grilla_senales.CurrentRow Is Nothing Then Exit Sub
         Dim fila As Integer = Grilla_senales.CurrentRow.Index
         ultFilaSenales = ""
-        If senales_acciones.Items.Count = 0 Then
-            LlenaCombo_obj(senales_acciones, precarga.accion)
-            LlenaCombo_obj(rest_senales_acciones, precarga.accion)
-            LlenaCombo_obj(cmbTipoParametro, precarga.tipoParametro)
-        End If
+        combosSenales()
+        txt_sen_codigo.ReadOnly = True
+        txt_sen_parametro.ReadOnly = True
         With Grilla_senales
             chkaccionar.Checked = marcado(.Item(1, fila).Value)
             chkemail.Checked = marcado(.Item(2, fila).Value)
@@ -33,6 +31,31 @@ Partial Public Class frmAltadeCuentas
             cmbTipoParametro.SelectedIndex = Array.IndexOf(precarga.tipoParametro_cod, Trim("" & .Item(12, fila).Value))
         End With
         ultFilaSenales = fila.ToString
+    End Sub
+
+    Private Sub combosSenales()
+        If senales_acciones.Items.Count = 0 Then
+            LlenaCombo_obj(senales_acciones, precarga.accion)
+            LlenaCombo_obj(rest_senales_acciones, precarga.accion)
+            LlenaCombo_obj(cmbTipoParametro, precarga.tipoParametro)
+        End If
+    End Sub
+
+    ''' <summary>"Nuevo...": Señal Personalizada vacia, sin fila elegida, con codigo y parametro para escribir.</summary>
+    Private Sub btnNuevo_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnNuevo.Click
+        ultFilaSenales = ""
+        combosSenales()
+        chkaccionar.Checked = False
+        chkemail.Checked = False
+        chksms_senales.Checked = False
+        For Each cuadro As TextBox In New TextBox() {txt_sen_codigo, txt_sen_parametro, txt_sen_codrest, txt_sen_parrest, txt_sen_trestablec, txt_sen_descripcion}
+            cuadro.Text = ""
+        Next
+        senales_acciones.SelectedIndex = -1
+        rest_senales_acciones.SelectedIndex = -1
+        cmbTipoParametro.SelectedIndex = -1
+        txt_sen_codigo.ReadOnly = False
+        txt_sen_parametro.ReadOnly = False
     End Sub
 
     ''' <summary>
@@ -66,9 +89,26 @@ Partial Public Class frmAltadeCuentas
         senalAFila()
     End Sub
 
-    ''' <summary>"Agregar / Grabar Señal": todos los cuadros de edicion a la fila elegida.</summary>
+    ''' <summary>
+    ''' "Agregar / Grabar Señal": todos los cuadros de edicion a la fila de ese codigo y parametro; si no
+    ''' la hay, a una fila nueva en verde, que btnGuardarCuenta_Click graba en n_m_personalizada.
+    ''' </summary>
     Private Sub btnAddFila_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnAddFila.Click
+        txt_sen_codigo.Text = txt_sen_codigo.Text.Trim
+        txt_sen_parametro.Text = txt_sen_parametro.Text.Trim
+        If txt_sen_codigo.Text = "" Then
+            MsgBox("Ingrese el código de la señal", MsgBoxStyle.Critical, "Señales personalizadas")
+            Exit Sub
+        End If
+        Dim fila As Integer = -1
+        For i As Integer = 0 To Grilla_senales.RowCount - 1
+            If "" & Grilla_senales.Item(4, i).Value = txt_sen_codigo.Text AndAlso "" & Grilla_senales.Item(5, i).Value = txt_sen_parametro.Text Then fila = i
+        Next
+        Dim nueva As Boolean = fila < 0
+        If nueva Then fila = Grilla_senales.Rows.Add("", "", "", "", txt_sen_codigo.Text, txt_sen_parametro.Text, "", "", "", "", "", "", "")
+        ultFilaSenales = fila.ToString
         senalAFila()
+        If nueva Then Grilla_senales.Item(0, fila).Style.BackColor = Color.Green
     End Sub
 
     ''' <summary>"Deshabilitar seleccionada": en rojo; al grabar se borra de n_m_personalizada.</summary>
@@ -261,6 +301,14 @@ Partial Public Class frmAltadeCuentas
             tablaHP.Item(5, fila).Value = txtToleranciaHP.Text.Trim
             tablaHP.Item(0, fila).Style.BackColor = Color.Yellow
         Next
+    End Sub
+
+    ''' <summary>"Nuevo..." y "Cancelar Edición": los cuadros de edicion vacios; la grilla no cambia.</summary>
+    Private Sub btncancelarhorarios_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btncancelarhorarios.Click, Button10.Click
+        cmbDiaHP.SelectedIndex = -1
+        dtdesdeHP.Value = Today
+        horas_text.Text = ""
+        txtToleranciaHP.Text = ""
     End Sub
 
     ''' <summary>"Deshabilitar seleccionados": en rojo; se graban con chk_hab = 0.</summary>

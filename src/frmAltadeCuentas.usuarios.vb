@@ -87,7 +87,7 @@ Partial Public Class frmAltadeCuentas
         btnCancelarUsuario_Click(sender, e)
     End Sub
 
-    Private Sub btnCancelarUsuario_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCancelarUsuario.Click
+    Private Sub btnCancelarUsuario_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCancelarUsuario.Click, Button8.Click
         ultFilaUsuario = ""
         txtUsuarioNro.Text = ""
         txtNombreUsuario.Text = ""

@@ -243,4 +243,29 @@ Public Class ContactosZonasTests
         Assert.Equal({False, False, True}, avisos)
     End Sub
 
+    <Fact>
+    Public Sub NuevoVaciaLosCuadrosDeCadaPestanaSinTocarLaGrilla()
+        Dim f = AbrirCuenta("001", "0001", 1)
+        Dim r = En(Function()
+                       Dim grillas() As DataGridView = {f.tablaContactos, f.tablaZonas, f.tablaUsuarios, f.tablaHP}
+                       Dim antes = grillas.Select(Function(g) g.RowCount).ToArray()
+                       ElegirFila(f.tablaContactos, 1, "2")
+                       f.Button6.PerformClick()
+                       f.sstab2.SelectedTab = f.TabPage1
+                       ElegirFila(f.tablaZonas, 1, "2")
+                       f.Button7.PerformClick()
+                       f.sstab2.SelectedTab = f.TabPage3
+                       ElegirFila(f.tablaUsuarios, 1, "1")
+                       f.Button8.PerformClick()
+                       f.sstab2.SelectedTab = f.TabPage6
+                       ClicFila(f.tablaHP, 0, 1)
+                       f.Button10.PerformClick()
+                       Return New Object() {String.Join("|", f.txtOrden.Text, f.txtNombreContacto.Text, f.txtTelefonoContacto.Text, f.txtNroZona.Text, f.txtNombreZona.Text,
+                                                        f.txtNombreUsuario.Text, f.txtClaveUsuario.Text, f.cmbDiaHP.Text, f.horas_text.Text, f.txtToleranciaHP.Text),
+                                            antes.SequenceEqual(grillas.Select(Function(g) g.RowCount))}
+                   End Function)
+        Assert.Equal("5|||4||||||", r(0))
+        Assert.True(CBool(r(1)))
+    End Sub
+
 End Class

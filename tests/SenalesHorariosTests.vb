@@ -167,7 +167,14 @@ Public Class SenalesHorariosTests
                                                         f.btnAgregarHorarioHP.PerformClick()
                                                     End Sub))
         Assert.Equal(filas, En(Function() f.tablaHP.RowCount))
-        ' Probar Señal needs a code
+        ' Agregar / Grabar Señal and Probar Señal need a code
+        Dim senales = En(Function() f.Grilla_senales.RowCount)
+        Assert.Equal({"Ingrese el código de la señal"}, MensajesDe(Sub()
+                                                                        f.sstab2.SelectedTab = f.TabPage4
+                                                                        f.btnNuevo.PerformClick()
+                                                                        f.btnAddFila.PerformClick()
+                                                                    End Sub))
+        Assert.Equal(senales, En(Function() f.Grilla_senales.RowCount))
         Assert.Equal({"Ingrese el código de la señal a probar"}, MensajesDe(Sub()
                                                                                  f.sstab2.SelectedTab = f.TabPage4
                                                                                  f.txt_sen_pruebacod.Text = ""
@@ -187,6 +194,35 @@ Public Class SenalesHorariosTests
            End Sub)
         Assert.Contains(Grabar(), Function(m) m.Contains("fué guardada satisfactoriamente"))
         Assert.Equal("7|1", Valor("select concat(TRestaura, '|', email+0) from n_m_personalizada where cod_cuenta = '0001' and codigo = 'E401'"))
+    End Sub
+
+    <Fact>
+    Public Sub UnaSenalNuevaSeAgregaYSeGraba()
+        Dim f = AbrirCuenta("001", "0001", 4)
+        Dim soloLectura = En(Function()
+                                 f.btnNuevo.PerformClick()
+                                 f.txt_sen_codigo.Text = "E150"
+                                 f.txt_sen_parametro.Text = "003"
+                                 f.txt_sen_codrest.Text = "R150"
+                                 f.txt_sen_parrest.Text = "003"
+                                 f.txt_sen_trestablec.Text = "5"
+                                 f.chkemail.Checked = True
+                                 f.senales_acciones.Text = "AVISAR POLICIA"
+                                 f.rest_senales_acciones.Text = "SOLO REGISTRAR"
+                                 f.cmbTipoParametro.Text = "Zona"
+                                 f.txt_sen_descripcion.Text = "PANICO GARAGE"
+                                 f.btnAddFila.PerformClick()
+                                 ElegirSenal("E130", "002")
+                                 Return f.txt_sen_codigo.ReadOnly AndAlso f.txt_sen_parametro.ReadOnly
+                             End Function)
+        Assert.True(soloLectura)
+        Assert.Contains(Grabar(), Function(m) m.Contains("fué guardada satisfactoriamente"))
+        Assert.Equal("0|1|0|4|3|PANICO GARAGE|R150|003|5|Z",
+                     Valor("select concat_ws('|', accionar+0, email+0, sms+0, cod_accion, r_cod_accion, descripcion, R_codigo, R_parametro, TRestaura, UZ) " &
+                           "from n_m_personalizada where cod_grupo = '001' and cod_cuenta = '0001' and codigo = 'E150' and parametro = '003'"))
+        AbrirCuenta("001", "0001", 4)
+        Dim senal = En(Function() String.Join("|", Celdas(Cuentas().Grilla_senales, Fila(Cuentas().Grilla_senales, 4, "E150", 5, "003")).Skip(1)))
+        Assert.Equal("0|1|0|E150|003|R150|003|5|PANICO GARAGE|AVISAR POLICIA|SOLO REGISTRAR|Z", senal)
     End Sub
 
 End Class
