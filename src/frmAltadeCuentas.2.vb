@@ -26,7 +26,6 @@ Partial Public Class frmAltadeCuentas
                 Exit Sub
             End If
         End If
-        modificado = False
         Try
             Dim cod_cuenta_ As String
             valida()
@@ -91,7 +90,7 @@ Partial Public Class frmAltadeCuentas
             Dim lun_x As Integer
             Dim grupo_anterior As String
             Dim cod_cuen As String
-            cod_cuen = Me.txtCodGrupoAnterior.Text
+            cod_cuen = sqlTexto(Me.txtCodGrupoAnterior.Text)
             'verifico que el estado sea valido, de lo contrario me hago el gil ;)
             If Me.cmbEstado.SelectedIndex < 1 Then
                 MsgBox("Estado no válido", MsgBoxStyle.Critical, "Error...")
@@ -101,23 +100,23 @@ Partial Public Class frmAltadeCuentas
                 If cmbEstado.Text = "BORRADO" Then
                     If Clave_Baja.Text = clave_borrado Then
                         MsgBox("BORRANDO... Pres Enter", MsgBoxStyle.OkOnly)
-                        strsql = "delete from cuentas where cod_grupo='" & cod_cuen & "' and cod_cuenta ='" & txtCodCuentaAnterior.Text & "'"
+                        strsql = "delete from cuentas where cod_grupo='" & cod_cuen & "' and cod_cuenta ='" & sqlTexto(txtCodCuentaAnterior.Text) & "'"
                         mysql_execute(strsql)
-                        strsql = "delete from testeos where cod_grupo='" & cod_cuen & "' and cod_cuenta ='" & txtCodCuentaAnterior.Text & "'"
+                        strsql = "delete from testeos where cod_grupo='" & cod_cuen & "' and cod_cuenta ='" & sqlTexto(txtCodCuentaAnterior.Text) & "'"
                         mysql_execute(strsql)
-                        strsql = "delete from contactos where cod_grupo='" & cod_cuen & "' and cod_cuenta ='" & txtCodCuentaAnterior.Text & "'"
+                        strsql = "delete from contactos where cod_grupo='" & cod_cuen & "' and cod_cuenta ='" & sqlTexto(txtCodCuentaAnterior.Text) & "'"
                         mysql_execute(strsql)
-                        strsql = "delete from usuarios_permitidos where cod_grupo='" & cod_cuen & "' and cod_cuenta ='" & txtCodCuentaAnterior.Text & "'"
+                        strsql = "delete from usuarios_permitidos where cod_grupo='" & cod_cuen & "' and cod_cuenta ='" & sqlTexto(txtCodCuentaAnterior.Text) & "'"
                         mysql_execute(strsql)
-                        strsql = "delete from zonas where cod_grupo='" & cod_cuen & "' and cod_cuenta ='" & txtCodCuentaAnterior.Text & "'"
+                        strsql = "delete from zonas where cod_grupo='" & cod_cuen & "' and cod_cuenta ='" & sqlTexto(txtCodCuentaAnterior.Text) & "'"
                         mysql_execute(strsql)
-                        strsql = "delete from horarios_estado where cod_grupo='" & cod_cuen & "' and cod_cuenta ='" & txtCodCuentaAnterior.Text & "'"
+                        strsql = "delete from horarios_estado where cod_grupo='" & cod_cuen & "' and cod_cuenta ='" & sqlTexto(txtCodCuentaAnterior.Text) & "'"
                         mysql_execute(strsql)
-                        strsql = "delete from horarios_usuarios_permitidos where cod_grupo='" & cod_cuen & "' and cod_cuenta ='" & txtCodCuentaAnterior.Text & "'"
+                        strsql = "delete from horarios_usuarios_permitidos where cod_grupo='" & cod_cuen & "' and cod_cuenta ='" & sqlTexto(txtCodCuentaAnterior.Text) & "'"
                         mysql_execute(strsql)
-                        strsql = "delete from horarios_usuarios_permitidos where cod_grupo='" & cod_cuen & "' and cod_cuenta ='" & txtCodCuentaAnterior.Text & "'"
+                        strsql = "delete from horarios_usuarios_permitidos where cod_grupo='" & cod_cuen & "' and cod_cuenta ='" & sqlTexto(txtCodCuentaAnterior.Text) & "'"
                         mysql_execute(strsql)
-                        strsql = "insert into auditoria(cod_grupo,cod_cuenta,operador,fecha,dato) values ('" & cod_cuen & "','" & txtCodCuentaAnterior.Text & "','" & OPname & "','" & Format(Now, "yyyy-MM-dd HH:mm:ss") & "','BORRADO DE CUENTA')"
+                        strsql = "insert into auditoria(cod_grupo,cod_cuenta,operador,fecha,dato) values ('" & cod_cuen & "','" & sqlTexto(txtCodCuentaAnterior.Text) & "','" & OPname & "','" & Format(Now, "yyyy-MM-dd HH:mm:ss") & "','BORRADO DE CUENTA')"
                         mysql_execute(strsql)
                         MsgBox("BORRADO...Pres Enter", MsgBoxStyle.OkOnly)
                         btnCancelar_Click(sender, e)
@@ -132,17 +131,17 @@ Partial Public Class frmAltadeCuentas
                         Exit Sub
                     End If
                 ElseIf cmbEstado.Text = "HABILITADO" Then
-                    strsql = "insert into auditoria(cod_grupo,cod_cuenta,operador,fecha,dato) values ('" & cod_cuen & "','" & txtCodCuentaAnterior.Text & "','" & OPname & "','" & Format(Now, "yyyy-MM-dd HH:mm:ss") & "','HABILITACION DE CUENTA')"
+                    strsql = "insert into auditoria(cod_grupo,cod_cuenta,operador,fecha,dato) values ('" & cod_cuen & "','" & sqlTexto(txtCodCuentaAnterior.Text) & "','" & OPname & "','" & Format(Now, "yyyy-MM-dd HH:mm:ss") & "','HABILITACION DE CUENTA')"
                     mysql_execute(strsql)
                 ElseIf cmbEstado.Text <> "HABILITADO" Then
                     If Clave_Baja.Text <> clave_habilitado Then
                         MsgBox("Clave incorrecta, o estado incorrecto", MsgBoxStyle.OkOnly)
                         Exit Sub
                     End If
-                    strsql = "insert into auditoria(cod_grupo,cod_cuenta,operador,fecha,dato) values ('" & cod_cuen & "','" & txtCodCuentaAnterior.Text & "','" & OPname & "','" & Format(Now, "yyyy-MM-dd HH:mm:ss") & "','CAMBIO ESTADO DE CUENTA " & cmbEstado.Text & "')"
+                    strsql = "insert into auditoria(cod_grupo,cod_cuenta,operador,fecha,dato) values ('" & cod_cuen & "','" & sqlTexto(txtCodCuentaAnterior.Text) & "','" & OPname & "','" & Format(Now, "yyyy-MM-dd HH:mm:ss") & "','CAMBIO ESTADO DE CUENTA " & cmbEstado.Text & "')"
                     mysql_execute(strsql)
                     If cmbEstado.Text = "NO HABILITADO" Or cmbEstado.Text = "SUSPENDIDO" Then
-                        strsql = "update cuentas set fecha_baja = now() where cod_grupo='" & cod_cuen & "' and cod_cuenta ='" & txtCodCuentaAnterior.Text & "'"
+                        strsql = "update cuentas set fecha_baja = now() where cod_grupo='" & cod_cuen & "' and cod_cuenta ='" & sqlTexto(txtCodCuentaAnterior.Text) & "'"
                         mysql_execute(strsql)
                     End If
                 End If
@@ -179,7 +178,7 @@ Partial Public Class frmAltadeCuentas
             End If
             Dim otabla As New DataTable
             Audit.Text = ""
-            grupo_anterior = Me.txtCodGrupoAnterior.Text
+            grupo_anterior = sqlTexto(Me.txtCodGrupoAnterior.Text)
             If Me.txtCodCuentaAnterior.Text.Trim = "" Or Me.txtNombre.Text.Trim = "" Or _
                 Me.txtTelefono.Text.Trim = "" Or Me.txtDireccion.Text.Trim = "" Or Me.txtClave.Text.Trim = "" Or Me.txtBarrio.Text.Trim = "" Or Me.txtLocalidad.Text.Trim = "" Or Me.txtApellido.Text.Trim = "" Then
                 If cmbEstado.Text <> "DISPONIBLE" Then
@@ -243,7 +242,7 @@ Partial Public Class frmAltadeCuentas
             For l As Integer = 0 To Me.Grilla_senales.RowCount - 1
                 Try
                     If Me.Grilla_senales.Item(0, l).Style.BackColor = Color.Red Or Me.Grilla_senales.Item(0, l).Value.ToString = "0" Then
-                        strsql = "delete from n_m_personalizada where codigo = '" & Me.Grilla_senales.Item(4, l).Value.ToString & "' and parametro = '" & Me.Grilla_senales.Item(5, l).Value.ToString & "' and cod_grupo = '" & grupo_anterior & "' and cod_cuenta= '" & Me.txtCodCuentaAnterior.Text.Trim & "'"
+                        strsql = "delete from n_m_personalizada where codigo = '" & Me.Grilla_senales.Item(4, l).Value.ToString & "' and parametro = '" & Me.Grilla_senales.Item(5, l).Value.ToString & "' and cod_grupo = '" & grupo_anterior & "' and cod_cuenta= '" & sqlTexto(Me.txtCodCuentaAnterior.Text.Trim) & "'"
                         mysql_execute(strsql)
                     End If
                 Catch
@@ -318,7 +317,7 @@ Partial Public Class frmAltadeCuentas
                                     cod_accion & "," & r_cod_accion & ",'" & .Item(9, i).Value.ToString.Trim & "','" & _
                                     .Item(6, i).Value.ToString.Trim & "','" & .Item(7, i).Value.ToString.Trim & "'," & _
                                     .Item(8, i).Value.ToString.Trim & ",'" & grupo_anterior & "','" & _
-                                    Me.txtCodCuentaAnterior.Text.Trim & "')"
+                                    sqlTexto(Me.txtCodCuentaAnterior.Text.Trim) & "')"
                             Audit.Text = Audit.Text & vbNewLine & strsql & ";"
 
                             resp_respuesta = mysql_execute(strsql)
@@ -332,7 +331,7 @@ Partial Public Class frmAltadeCuentas
                             End While
                         End If
 
-                    Catch
+                    Catch When resp_respuesta <> -1
                     End Try
                 Next
             End With
@@ -414,16 +413,16 @@ Partial Public Class frmAltadeCuentas
             If o.resultado <> 0 Then      'se entra por aca cuando es una cuenta nueva
                 strsql = "replace into cuentas(chk_cambio_driver, chk_horario,cod_cuenta,cod_grupo,tipo_alarma,nombre,apellido,tipo_doc,nro_doc,direccion,localidad,barrio,cod_postal," & _
                 "provincia,pais,telefonos,email,area,clave,claveop,fecha_alta,tipo_cuenta,cod_estado,notas,protocolo,test,test2,minorista,grupo_senales,intellitest,chk_cambio_telefono,verificar, contactar, camaraWeb, camaraUser, camaraPass" & campos_GPS & ")" & _
-                "values (" & t_r & "," & chk_hor & ",'" & txtCodCuentaAnterior.Text & "','" & grupo_anterior & "'," & _
-                    Laenlace & ",'" & txtNombre.Text & "','" & txtApellido.Text & "','" & "D.N.I.'" & ",'" & "0" & "','" & txtDireccion.Text & "','" & _
-                    txtLocalidad.Text & "','" & txtBarrio.Text & "','" & txtCodPostal.Text & "','" & txtProvincia.Text & "','" & "Argentina" & "','" & _
-                    _NroTexto & "','" & txtMail.Text.Replace(";", "|") & "','" & txtArea.Text & "','" & txtClave.Text & "','" & txtclaveOP.Text & "','" & _
+                "values (" & t_r & "," & chk_hor & ",'" & sqlTexto(txtCodCuentaAnterior.Text) & "','" & grupo_anterior & "'," & _
+                    Laenlace & ",'" & sqlTexto(txtNombre.Text) & "','" & sqlTexto(txtApellido.Text) & "','" & "D.N.I.'" & ",'" & "0" & "','" & sqlTexto(txtDireccion.Text) & "','" & _
+                    sqlTexto(txtLocalidad.Text) & "','" & sqlTexto(txtBarrio.Text) & "','" & sqlTexto(txtCodPostal.Text) & "','" & sqlTexto(txtProvincia.Text) & "','" & "Argentina" & "','" & _
+                    sqlTexto(_NroTexto) & "','" & sqlTexto(txtMail.Text.Replace(";", "|")) & "','" & sqlTexto(txtArea.Text) & "','" & sqlTexto(txtClave.Text) & "','" & sqlTexto(txtclaveOP.Text) & "','" & _
                     Format(Now(), "yyyy-MM-dd") & "'," & tipo_cuenta & "," & _
-                    estado_cuenta & ",'" & txtNotas.Text & "',' ',"
+                    estado_cuenta & ",'" & sqlTexto(txtNotas.Text) & "',' ',"
                 strsql = strsql & txtTest1.Text & "," & txtTest2.Text & _
-                    ",'" & cmbMinorista.Text & "','" & grupo_senal & "','" & _
-                    intellitest & "','" & t_rd & "'," & verificar & "," & contactar & ",'" & txtWebCamarasZonas.Text.Trim & "','" & txtUsuarioCamarasZonas.Text.Trim _
-                    & "','" & txtContrasenaCamarasZonas.Text.Trim & "'" & valores_GPS & ")"
+                    ",'" & sqlTexto(cmbMinorista.Text) & "','" & grupo_senal & "','" & _
+                    intellitest & "','" & t_rd & "'," & verificar & "," & contactar & ",'" & sqlTexto(txtWebCamarasZonas.Text.Trim) & "','" & sqlTexto(txtUsuarioCamarasZonas.Text.Trim) _
+                    & "','" & sqlTexto(txtContrasenaCamarasZonas.Text.Trim) & "'" & valores_GPS & ")"
                 Audit.Text = Audit.Text & vbNewLine & strsql & ";"
 
                 resp_respuesta = mysql_execute(strsql)
@@ -435,29 +434,29 @@ Partial Public Class frmAltadeCuentas
                             Throw New Exception("Error al grabar datos de la cuenta")
                     End Select
                 End While
-                strsql = "replace into testeos(cod_cuenta,cod_grupo) values('" & Trim(Me.txtCodCuentaAnterior.Text) & "','" & grupo_anterior & "')"
+                strsql = "replace into testeos(cod_cuenta,cod_grupo) values('" & sqlTexto(Trim(Me.txtCodCuentaAnterior.Text)) & "','" & grupo_anterior & "')"
                 Audit.Text = Audit.Text & vbNewLine & strsql & ";"
                 mysql_execute(strsql)
             Else
                 'modificar:
                 Dim act As String
 
-                act = "chk_horario=" & chk_hor & ",chk_cambio_driver=" & t_r & ",tipo_alarma=" & Laenlace & ",nombre='" & txtNombre.Text & "',apellido='" & txtApellido.Text & "',tipo_doc='D.N.I.',nro_doc=0 ,direccion='" _
-                  & txtDireccion.Text & "',localidad='" & txtLocalidad.Text & "',provincia='" & txtProvincia.Text & "', pais='Argentina', telefonos='" _
-                  & _NroTexto & "', email='" & txtMail.Text.Replace(";", "|") & "', barrio='" & txtBarrio.Text & "', area='" & txtArea.Text & "', cod_postal='" _
-                      & txtCodPostal.Text & "', clave='" & txtClave.Text & "', claveop='" & txtclaveOP.Text & "', fecha_baja='" & Me.FechaBaja.Text & "', cod_estado=" & estado_cuenta & ", tipo_cuenta=" & tipo_cuenta _
-                      & ", notas='" & txtNotas.Text & "', test=" & txtTest1.Text & " , test2=" & txtTest2.Text & " , protocolo=' ', minorista='" & cmbMinorista.Text & "', grupo_senales = '" & grupo_senal _
-                      & "', intellitest = '" & intellitest & "', chk_cambio_telefono = " & t_rd & ", verificar = " & verificar & ", contactar = " & contactar & ",camaraWeb = '" & txtWebCamarasZonas.Text.Trim _
-                      & "', camaraUser = '" & txtUsuarioCamarasZonas.Text.Trim & "', camaraPass = '" & txtContrasenaCamarasZonas.Text.Trim & "'" & actualizado_GPS
+                act = "chk_horario=" & chk_hor & ",chk_cambio_driver=" & t_r & ",tipo_alarma=" & Laenlace & ",nombre='" & sqlTexto(txtNombre.Text) & "',apellido='" & sqlTexto(txtApellido.Text) & "',tipo_doc='D.N.I.',nro_doc=0 ,direccion='" _
+                  & sqlTexto(txtDireccion.Text) & "',localidad='" & sqlTexto(txtLocalidad.Text) & "',provincia='" & sqlTexto(txtProvincia.Text) & "', pais='Argentina', telefonos='" _
+                  & sqlTexto(_NroTexto) & "', email='" & sqlTexto(txtMail.Text.Replace(";", "|")) & "', barrio='" & sqlTexto(txtBarrio.Text) & "', area='" & sqlTexto(txtArea.Text) & "', cod_postal='" _
+                      & sqlTexto(txtCodPostal.Text) & "', clave='" & sqlTexto(txtClave.Text) & "', claveop='" & sqlTexto(txtclaveOP.Text) & "', fecha_baja='" & sqlTexto(Me.FechaBaja.Text) & "', cod_estado=" & estado_cuenta & ", tipo_cuenta=" & tipo_cuenta _
+                      & ", notas='" & sqlTexto(txtNotas.Text) & "', test=" & txtTest1.Text & " , test2=" & txtTest2.Text & " , protocolo=' ', minorista='" & sqlTexto(cmbMinorista.Text) & "', grupo_senales = '" & grupo_senal _
+                      & "', intellitest = '" & intellitest & "', chk_cambio_telefono = " & t_rd & ", verificar = " & verificar & ", contactar = " & contactar & ",camaraWeb = '" & sqlTexto(txtWebCamarasZonas.Text.Trim) _
+                      & "', camaraUser = '" & sqlTexto(txtUsuarioCamarasZonas.Text.Trim) & "', camaraPass = '" & sqlTexto(txtContrasenaCamarasZonas.Text.Trim) & "'" & actualizado_GPS
 
-                Modificar("cuentas", act, "cod_grupo='" & grupo_anterior & "' and cod_cuenta='" & txtCodCuentaAnterior.Text & "' ")
+                Modificar("cuentas", act, "cod_grupo='" & grupo_anterior & "' and cod_cuenta='" & sqlTexto(txtCodCuentaAnterior.Text) & "' ")
             End If
 
 
             If verifica_policia = "1" Then
-                strsql = "update cuentas set fecha_alta_policia = now(), chk_policia = 1 where chk_policia = 0 and cod_grupo = '" & grupo_anterior & "' and cod_cuenta = '" & txtCodCuentaAnterior.Text & "'"
+                strsql = "update cuentas set fecha_alta_policia = now(), chk_policia = 1 where chk_policia = 0 and cod_grupo = '" & grupo_anterior & "' and cod_cuenta = '" & sqlTexto(txtCodCuentaAnterior.Text) & "'"
             Else
-                strsql = "update cuentas set fecha_baja_policia = now(), chk_policia = 0 where chk_policia = 1 and cod_grupo = '" & grupo_anterior & "' and cod_cuenta = '" & txtCodCuentaAnterior.Text & "'"
+                strsql = "update cuentas set fecha_baja_policia = now(), chk_policia = 0 where chk_policia = 1 and cod_grupo = '" & grupo_anterior & "' and cod_cuenta = '" & sqlTexto(txtCodCuentaAnterior.Text) & "'"
             End If
             Audit.Text = Audit.Text & vbNewLine & strsql & ";"
             If mysql_execute(strsql) = -1 Then Throw New Exception("Error al cambiar estado de policia.")
@@ -519,20 +518,20 @@ Partial Public Class frmAltadeCuentas
                                     cod_contacto = tablaContactos.Item(17, i).Value.ToString
                                 Catch
                                 End Try
-                                nombre = Mid(nombre, 1, 20)
-                                apellido = Mid(apellido, 1, 20)
-                                telefonos = Mid(telefonos, 1, 30)
-                                contrasena = Mid(contrasena, 1, 30)
-                                direccion = Mid(direccion, 1, 30)
+                                nombre = sqlTexto(Mid(nombre, 1, 20))
+                                apellido = sqlTexto(Mid(apellido, 1, 20))
+                                telefonos = sqlTexto(Mid(telefonos, 1, 30))
+                                contrasena = sqlTexto(Mid(contrasena, 1, 30))
+                                direccion = sqlTexto(Mid(direccion, 1, 30))
                                 If Val(cod_contacto) = 0 Then
                                     strsql = "insert into contactos(orden,nombre,apellido,telefonos,contrasena,cod_cuenta,cod_grupo,chk_email,chk_sms,chk_llamar, chk_hab, chk_general, chk_emergencia, chk_tecnico, ultima_modificacion,direccion)values ('" & codigo_contacto & "','" & nombre & "','" &
-                                        apellido & "','" & telefonos & "','" & contrasena & "','" & txtCodCuentaAnterior.Text & "','" & grupo_anterior & "'," & _
+                                        apellido & "','" & telefonos & "','" & contrasena & "','" & sqlTexto(txtCodCuentaAnterior.Text) & "','" & grupo_anterior & "'," & _
                                         email & "," & sms & ", " & llamadas & "," & habilitado & ", " & emer & ", " & tecnico & ", " & sms_tecnico & ",'" & fecha_baja _
                                         & "','" & direccion & "')"
                                 Else
                                     id_contacto = tablaContactos.Item(17, i).Value.ToString.Trim
                                     strsql = "replace into contactos(cod_contacto,orden,nombre,apellido,telefonos,contrasena,cod_cuenta,cod_grupo,chk_email,chk_sms,chk_llamar, chk_hab, chk_general, chk_emergencia, chk_tecnico, ultima_modificacion,direccion)values (" & id_contacto & ",'" & codigo_contacto & "','" & nombre & "','" &
-                                    apellido & "','" & telefonos & "','" & contrasena & "','" & txtCodCuentaAnterior.Text & "','" & grupo_anterior & "'," & _
+                                    apellido & "','" & telefonos & "','" & contrasena & "','" & sqlTexto(txtCodCuentaAnterior.Text) & "','" & grupo_anterior & "'," & _
                                     email & "," & sms & ", " & llamadas & "," & habilitado & ", " & emer & ", " & tecnico & ", " & sms_tecnico & ",'" & fecha_baja _
                                     & "','" & direccion & "')"
                                 End If
@@ -550,10 +549,11 @@ Partial Public Class frmAltadeCuentas
                                 contactos_pendientes = 0
 
                             End If
-                        Catch
+                        Catch When resp_respuesta <> -1
                         End Try
                     Next
                 End If
+                contactos_pendientes = 0
             End While
 
             '--------
@@ -578,10 +578,10 @@ Partial Public Class frmAltadeCuentas
                             habilitado = "1"
                             '----
 
-                            nombre = Mid(nombre, 1, 30)
-                            descripcion = Mid(descripcion, 1, 100)
+                            nombre = sqlTexto(Mid(nombre, 1, 30))
+                            descripcion = sqlTexto(Mid(descripcion, 1, 100))
                             externa = Mid(externa, 1, 1)
-                            pertenece_a = Mid(pertenece_a, 1, 30)
+                            pertenece_a = sqlTexto(Mid(pertenece_a, 1, 30))
 
 
 
@@ -601,7 +601,7 @@ Partial Public Class frmAltadeCuentas
                             End If
 
                             strsql = "replace into zonas(chk_hab,nro_zona,nombre,descripcion,cod_cuenta,cod_grupo,procede,camara,interna, externa) values (" & habilitado & ",'" &
-                                Lazona & "','" & nombre & "','" & descripcion & "','" & txtCodCuentaAnterior.Text & "','" & grupo_anterior & "','" & externa & "','" & pertenece_a & "','" & camara & "','" & interna & "')"
+                                Lazona & "','" & nombre & "','" & descripcion & "','" & sqlTexto(txtCodCuentaAnterior.Text) & "','" & grupo_anterior & "','" & externa & "','" & pertenece_a & "','" & camara & "','" & interna & "')"
                             Audit.Text = Audit.Text & vbNewLine & strsql & ";"
 
                             resp_respuesta = mysql_execute(strsql)
@@ -618,7 +618,7 @@ Partial Public Class frmAltadeCuentas
                                 End Select
                             End While
                         End If
-                    Catch
+                    Catch When resp_respuesta <> -1
                     End Try
                 Next
 
@@ -653,10 +653,10 @@ Partial Public Class frmAltadeCuentas
 
 
                             '----
-                            nombre = Mid(nombre, 1, 50)
-                            apellido = Mid(apellido, 1, 50)
+                            nombre = sqlTexto(Mid(nombre, 1, 50))
+                            apellido = sqlTexto(Mid(apellido, 1, 50))
                             notas_ = Mid(notas_, 1, 2)
-                            contrasena = Mid(contrasena, 1, 30)
+                            contrasena = sqlTexto(Mid(contrasena, 1, 30))
 
 
                             If habilitado = "1" Then
@@ -676,11 +676,11 @@ Partial Public Class frmAltadeCuentas
                             End Try
                             If Val(indice) = 0 Then
                                 strsql = "insert into usuarios_permitidos(usuario_numero,nombre,apellido,vigente,control_horario,palabra_secreta,cod_cuenta,cod_grupo,chk_hab,tipo_usuario) values (" & _
-                                    codigo_usuario & ",'" & nombre & "','" & apellido & "','" & notas_ & "','" & siempre_habilitado & "','" & contrasena & "','" & txtCodCuentaAnterior.Text & "','" & grupo_anterior _
+                                    codigo_usuario & ",'" & nombre & "','" & apellido & "','" & notas_ & "','" & siempre_habilitado & "','" & contrasena & "','" & sqlTexto(txtCodCuentaAnterior.Text) & "','" & grupo_anterior _
                                     & "'," & habilitado & ",'" & tipo_usuario & "')"
                             Else
                                 strsql = "replace into usuarios_permitidos(cod_usuario_permitido,usuario_numero,nombre,apellido,vigente,control_horario,palabra_secreta,cod_cuenta,cod_grupo,chk_hab,tipo_usuario) values ( " & _
-                                    indice & "," & codigo_usuario & ",'" & nombre & "','" & apellido & "','" & notas_ & "','" & siempre_habilitado & "','" & contrasena & "','" & txtCodCuentaAnterior.Text & "','" & grupo_anterior _
+                                    indice & "," & codigo_usuario & ",'" & nombre & "','" & apellido & "','" & notas_ & "','" & siempre_habilitado & "','" & contrasena & "','" & sqlTexto(txtCodCuentaAnterior.Text) & "','" & grupo_anterior _
                                     & "'," & habilitado & ",'" & tipo_usuario & "')"
                             End If
 
@@ -722,7 +722,7 @@ Partial Public Class frmAltadeCuentas
                                 If oid = "0" Then
                                     strsql = "insert into n_isis (usuario_permitido,nombre,apellido,periodo,claveDTMF,Caller_Id,texto,linea_entrada,cod_cuenta,cod_grupo,imei, bpm_usuario) values (" & codigo_usuario & ",'" & nombre & " ','" &
                                         apellido & " ','" & ext_x & "','" & clave_dtmf & "','" & texis & "','" & erconum & "','" & lid & "','" & _
-                                        txtCodCuentaAnterior.Text & "','" & grupo_anterior & "','" & demodo & "','" & mi_bpm_user & "')"
+                                        sqlTexto(txtCodCuentaAnterior.Text) & "','" & grupo_anterior & "','" & demodo & "','" & mi_bpm_user & "')"
                                 Else
                                     strsql = "update n_isis set usuario_permitido = " & codigo_usuario & ", nombre = '" & nombre & "', apellido = '" & _
                                         apellido & "', periodo = '" & ext_x & "', claveDTMF = '" & clave_dtmf & "', Caller_Id = '" & texis & "', texto = '" & _
@@ -742,7 +742,7 @@ Partial Public Class frmAltadeCuentas
                                 tmpDatosCuenta.Clear()
                             End If
                         End If
-                    Catch
+                    Catch When resp_respuesta <> -1
                     End Try
                 Next
             End If
@@ -764,7 +764,7 @@ Partial Public Class frmAltadeCuentas
 
                             codigo_usuario = tmpHorarios.Item(0, i).Value.ToString
                             If usu_x <> codigo_usuario Then
-                                strsql = "delete from horarios_usuarios_permitidos where cod_grupo='" & grupo_anterior & "' and cod_cuenta='" & txtCodCuentaAnterior.Text & "' and usuario_numero=" & codigo_usuario
+                                strsql = "delete from horarios_usuarios_permitidos where cod_grupo='" & grupo_anterior & "' and cod_cuenta='" & sqlTexto(txtCodCuentaAnterior.Text) & "' and usuario_numero=" & codigo_usuario
                                 usu_x = codigo_usuario
                                 Audit.Text = Audit.Text & vbNewLine & strsql & ";"
                                 mysql_execute(strsql)
@@ -807,7 +807,7 @@ Partial Public Class frmAltadeCuentas
 
                             strsql = "insert into horarios_usuarios_permitidos(horas, usuario_numero,dia,entrada,salida,tolerancia,cod_cuenta,cod_grupo,nro_dia) values (" & nota & "," & codigo_usuario & ",'" & nombre & "','" & _
                                 apellido & "','" & email & "','" & _
-                                if_cu & "','" & txtCodCuentaAnterior.Text & "','" & grupo_anterior & "'," & nro_dia & ")"
+                                if_cu & "','" & sqlTexto(txtCodCuentaAnterior.Text) & "','" & grupo_anterior & "'," & nro_dia & ")"
                             If nombre <> "*" Then
                                 Audit.Text = Audit.Text & vbNewLine & strsql & ";"
                                 resp_respuesta = mysql_execute(strsql)
@@ -822,13 +822,13 @@ Partial Public Class frmAltadeCuentas
                             End If
 
                         End If
-                    Catch
+                    Catch When resp_respuesta <> -1
                     End Try
                 Next
             End If
 
             '---guardo el horario activo
-            strsql = "update horarios_estado set chk_hab = 2 where cod_grupo='" & grupo_anterior & "' and cod_cuenta='" & txtCodCuentaAnterior.Text & "'"
+            strsql = "update horarios_estado set chk_hab = 2 where cod_grupo='" & grupo_anterior & "' and cod_cuenta='" & sqlTexto(txtCodCuentaAnterior.Text) & "'"
             mysql_execute(strsql)
             Audit.Text = Audit.Text & vbNewLine & strsql & ";"
 
@@ -898,7 +898,7 @@ Partial Public Class frmAltadeCuentas
 
                         strsql = "replace into horarios_estado(dia,nro_dia,horas, desde,hasta,tolerancia,cod_cuenta,cod_grupo,desdeAV,hastaAV,chk_hab) values ('" & nombre & "','" & _
                             nro_dia & "'," & nota.Replace(",", ".") & ",'" & apellido & "','" & email & "','" & _
-                            if_cu & "','" & txtCodCuentaAnterior.Text & "','" & grupo_anterior & "'," & _
+                            if_cu & "','" & sqlTexto(txtCodCuentaAnterior.Text) & "','" & grupo_anterior & "'," & _
                             fds_x & "," & lun_x & "," & habilitado & ")"
                         Audit.Text = Audit.Text & vbNewLine & strsql & ";"
 
@@ -912,10 +912,10 @@ Partial Public Class frmAltadeCuentas
                             End Select
                         End While
                     End If
-                Catch
+                Catch When resp_respuesta <> -1
                 End Try
             Next
-            strsql = "delete from horarios_estado where cod_grupo='" & grupo_anterior & "' and cod_cuenta='" & txtCodCuentaAnterior.Text & "' and chk_hab = 2"
+            strsql = "delete from horarios_estado where cod_grupo='" & grupo_anterior & "' and cod_cuenta='" & sqlTexto(txtCodCuentaAnterior.Text) & "' and chk_hab = 2"
             mysql_execute(strsql)
 
             Try
@@ -927,12 +927,13 @@ Partial Public Class frmAltadeCuentas
             Audit.Text = Replace(Audit.Text, """", "")
             Audit.Text = Replace(Audit.Text, "`", "")
             Audit.Text = Replace(Audit.Text, Chr(180), "")
-            Audit.Text = Replace(Audit.Text, "'", "\'")
+            Audit.Text = sqlTexto(Audit.Text)
             grupox = Me.txtCodGrupoAnterior.Text
             cuentax = txtCodCuentaAnterior.Text
-            strsql = "insert into auditoria(cod_grupo,cod_cuenta,operador,fecha,dato) values ('" & grupox & "','" & cuentax & "','" & OPname & "','" & cuando__ & "','" & Audit.Text & "')"
+            strsql = "insert into auditoria(cod_grupo,cod_cuenta,operador,fecha,dato) values ('" & sqlTexto(grupox) & "','" & sqlTexto(cuentax) & "','" & OPname & "','" & cuando__ & "','" & Audit.Text & "')"
             mysql_execute(strsql)
 
+            modificado = False
             MsgBox(vbNewLine & "Cuenta " & grupo_anterior & "-" & txtCodCuentaAnterior.Text & " fué guardada satisfactoriamente" & vbNewLine, MsgBoxStyle.Information, "Operación finalizada.")
             sstab2.SelectedIndex = 0
             sstab2.TabPages.Item(0).Text = "ABONADO "
@@ -949,6 +950,7 @@ Partial Public Class frmAltadeCuentas
             Me.txtCodCuenta.Enabled = True
 
         Catch ex As Exception
+            Me.Cursor = Cursors.Default
             MsgBox("No se han grabado correctamente los datos : " & ex.Message.ToString)
         End Try
         Clave_Baja.Text = ""

@@ -268,4 +268,34 @@ Public Class ContactosZonasTests
         Assert.True(CBool(r(1)))
     End Sub
 
+    <Fact>
+    Public Sub ElGrabarNoDaPorGrabadoLoQueNoGrabo()
+        Resembrar()
+        Try
+            ' a row that is not written and whose retry is declined fails the save
+            Programa.Respuesta = DialogResult.No
+            For Each tabla In {"contactos", "zonas", "usuarios_permitidos"}
+                AbrirCuenta("001", "0001")
+                Ejecuta("rename table " & tabla & " to " & tabla & "_x")
+                Try
+                    Dim mensajes = Grabar()
+                    Assert.Contains(mensajes, Function(m) m.StartsWith("No se han grabado correctamente los datos"))
+                    Assert.DoesNotContain(mensajes, Function(m) m.Contains("fué guardada satisfactoriamente"))
+                Finally
+                    Ejecuta("rename table " & tabla & "_x to " & tabla)
+                End Try
+            Next
+            Programa.Respuesta = DialogResult.OK
+            ' contacts without Orden are skipped, not waited for
+            Ejecuta("update contactos set orden = '' where cod_grupo = '001' and cod_cuenta = '0001'")
+            AbrirCuenta("001", "0001")
+            Dim grabado = Threading.Tasks.Task.Run(Function() Grabar())
+            Assert.True(grabado.Wait(60000), "Grabar did not end")
+            Assert.Contains(grabado.Result, Function(m) m.Contains("fué guardada satisfactoriamente"))
+        Finally
+            Programa.Respuesta = DialogResult.OK
+            Resembrar()
+        End Try
+    End Sub
+
 End Class

@@ -128,14 +128,20 @@ Public Class CuentasTests
     Public Sub GrabarUnCambioLoEscribeConSuAuditoria()
         Dim antes = CInt(Valor("select count(*) from auditoria where cod_grupo='001' and cod_cuenta='0001'"))
         Dim direccion = Valor("select direccion from cuentas where cod_grupo='001' and cod_cuenta='0001'")
+        Dim notas = Valor("select notas from cuentas where cod_grupo='001' and cod_cuenta='0001'")
         Dim f = AbrirCuenta("001", "0001")
+        ' No to a retry prompt: a write that fails ends the save with its error
+        Programa.Respuesta = DialogResult.No
         Dim mensajes = MensajesDe(Sub()
                                       f.txtDireccion.Text = "Av. Pellegrini 1600"
+                                      f.txtNotas.Text = "Llaves con D'Angelo"
                                       f.btnGuardarCuenta.PerformClick()
                                   End Sub)
+        Programa.Respuesta = DialogResult.OK
         Try
             Assert.Contains(mensajes, Function(m) m.Contains("fué guardada satisfactoriamente"))
             Assert.Equal("Av. Pellegrini 1600", Valor("select direccion from cuentas where cod_grupo='001' and cod_cuenta='0001'"))
+            Assert.Equal("Llaves con D'Angelo", Valor("select notas from cuentas where cod_grupo='001' and cod_cuenta='0001'"))
             Assert.True(CInt(Valor("select count(*) from auditoria where cod_grupo='001' and cod_cuenta='0001'")) > antes)
             Assert.Contains("Av. Pellegrini 1600", Valor("select dato from auditoria where cod_grupo='001' and cod_cuenta='0001' order by id desc limit 1"))
             ' the grids went back as they came: nothing lost or duplicated
@@ -155,7 +161,7 @@ Public Class CuentasTests
                    f.sstab2.SelectedIndex = 0
                End Sub)
         Finally
-            Ejecuta("update cuentas set direccion = @p0 where cod_grupo='001' and cod_cuenta='0001'", direccion)
+            Ejecuta("update cuentas set direccion = @p0, notas = @p1 where cod_grupo='001' and cod_cuenta='0001'", direccion, notas)
         End Try
     End Sub
 
