@@ -101,6 +101,7 @@ Public Class frmFeriados
             End If
 
         Catch
+            MsgBox("Hubo un error al grabar", MsgBoxStyle.Critical)
         End Try
         txtID.Text = "0"
         actualizar()
@@ -120,6 +121,7 @@ Public Class frmFeriados
                 End If
 
             Catch
+                MsgBox("Hubo un error al grabar", MsgBoxStyle.Critical)
             End Try
         Else
             MsgBox("Debe seleccionar un día")

@@ -20,8 +20,8 @@ Public Class frmFiltros
                 txtFcantidad.Focus()
                 Exit Sub
             Else
-                ' viene keeps the text as typed. The log text, the lookup and the stored cantidad
-                ' all use this same string.
+                ' viene keeps the text as typed. The log text and the lookup use this same string;
+                ' the stored cantidad is its number in invariant form (a decimal comma would split it).
                 viene = txtFcantidad.Text
             End If
         Catch
@@ -51,13 +51,15 @@ Public Class frmFiltros
             sqlTexto(frmAltadeCuentas.txtCodCuenta.Text) & "','E861','" & OPcode & "','13',0," & OPcode & ",'Filtrado " & _
             viene & " minutos')"
 
-        ' Up to three attempts. Setting intento to 1 on success pushes the counter past -1, so
-        ' Next ends the loop.
+        ' Up to three attempts; when the third fails the user is asked whether to try again.
+        ' Setting intento to 1 on success pushes the counter past -1, so Next ends the loop.
         For intento = -3 To -1
             rsx.Clear()
+            Dim resultado As Integer = 0
             Try
-                ' Insert errors are swallowed; success is judged only by the lookup that follows.
-                mysql_execute(strsql)
+                ' Insert exceptions are swallowed; an insert the service reports failed (-1) fails
+                ' the attempt, otherwise the lookup that follows decides.
+                resultado = mysql_execute(strsql)
             Catch ex As Exception
             End Try
             Try
@@ -68,12 +70,12 @@ Public Class frmFiltros
             End Try
 
             ' Any row with this code, operator and minutes text counts as success, whatever the
-            ' account.
+            ' account, unless the insert was reported failed.
             OpenRS_A(rsx, "Select id from log_drivers where codigo = 'E861' and parametro = '" & OPcode & "' and texto = 'Filtrado " & viene & " minutos'")
-            If rsx.Rows.Count > 0 Then
+            If rsx.Rows.Count > 0 And resultado <> -1 Then
                 intento = 1
             End If
-            If intento = 0 Then
+            If intento = -1 Then
                 Select Case MsgBox("Error al grabar en Log_Drivers, ¿ Intenta nuevamente ?", vbYesNo, "Error")
                     Case MsgBoxResult.Yes
                     Case MsgBoxResult.No
@@ -88,14 +90,15 @@ Public Class frmFiltros
         strsql = "insert into n_filtros(cod_grupo,cod_cuenta,creacion,cantidad,codigo,parametro,operador,desc_codigo, desc_parametro) values('" & _
             sqlTexto(frmAltadeCuentas.cmbGrupo.Text) & "','" & _
             sqlTexto(frmAltadeCuentas.txtCodCuenta.Text) & "',now()," & _
-            viene & ",'" & sqlTexto(Trim(codigos(0))) & "','" & sqlTexto(Trim(parametros(0))) & "'," & _
+            CDbl(viene).ToString(Globalization.CultureInfo.InvariantCulture) & ",'" & sqlTexto(Trim(codigos(0))) & "','" & sqlTexto(Trim(parametros(0))) & "'," & _
             OPcode & ",'" & sqlTexto(Trim(codigos(1))) & "','" & sqlTexto(Trim(parametros(1))) & "')"
 
         For intento = -3 To -1
 
             rsx.Clear()
+            Dim resultado As Integer = 0
             Try
-                mysql_execute(strsql)
+                resultado = mysql_execute(strsql)
             Catch ex As Exception
             End Try
             Try
@@ -104,13 +107,13 @@ Public Class frmFiltros
             End Try
 
             ' Confirms by account and operator only, so any earlier filter by this operator on
-            ' this account also counts.
+            ' this account also counts, unless the insert was reported failed.
             OpenRS_A(rsx, "Select cod_cuenta from n_filtros where cod_cuenta = '" & _
                 sqlTexto(frmAltadeCuentas.txtCodCuenta.Text) & "' and operador = " & OPcode)
-            If rsx.Rows.Count > 0 Then
+            If rsx.Rows.Count > 0 And resultado <> -1 Then
                 intento = 1
             End If
-            If intento = 0 Then
+            If intento = -1 Then
                 Select Case MsgBox("Error al grabar el Filtro, ¿ Intenta nuevamente ?", vbYesNo, "Error")
                     Case MsgBoxResult.Yes
                     Case MsgBoxResult.No
@@ -150,10 +153,10 @@ Public Class frmFiltros
                     "parametro='" & sqlTexto(parametros(0)) & "' and " & _
                     "cantidad='" & sqlTexto(Trim(tablaFiltros.Item(1, ren).Value)) & "'"
                     Try
-                        mysql_execute(strsql)
+                        If mysql_execute(strsql) = -1 Then Throw New Exception("Error al eliminar el filtro.")
 
                     Catch ex As Exception
-
+                        MsgBox(ex.Message)
                     End Try
                 End If
             Next

@@ -6,6 +6,7 @@ Public Class frmFiltrosVer
             Minorista_actual.BackColor = Color.Red
         Else
             Minorista_actual.BackColor = Color.Black
+            Minorista_actual.ForeColor = Color.White
         End If
         iniTabla(tablaFiltros, "Creado,cuenta, Cant,Señal,Parametro,Cargado por,Minorista", "160,70,50,170,170,160,70", "")
         actualizar()

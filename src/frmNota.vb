@@ -53,10 +53,13 @@ Friend Class frmNota
 
                 End If
             End If
-            ' A write that throws does not stop the reload and close below.
+            ' A write that fails is told and keeps the form open with the note, without the reload
+            ' and close below.
             Try
-                mysql_execute(strSql)
+                If mysql_execute(strSql) = -1 Then Throw New Exception("Error al grabar la nota.")
             Catch ex As Exception
+                MsgBox(ex.Message, MsgBoxStyle.Critical)
+                Exit Sub
             End Try
             Try
                 Dim rs As DataTable

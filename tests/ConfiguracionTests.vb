@@ -505,6 +505,21 @@ Public Class ConfiguracionTests
                                                           ZalteTix.My.MyProject.Forms.frmFeriados.Close()
                                                           Return l
                                                       End Function))
+
+        ' With the service out of reach a new day is told as not saved.
+        Dim url = ZalteTix.WebService.Url
+        Try
+            Assert.Equal(New List(Of String) From {"Hubo un error al grabar"}, MensajesDe(Sub()
+                                                                                             ZalteTix.My.MyProject.Forms.frmMain.FeriadosNacionalesToolStripMenuItem.PerformClick()
+                                                                                             Dim f = ZalteTix.My.MyProject.Forms.frmFeriados
+                                                                                             ZalteTix.WebService.Url = "http://127.0.0.1:1/Admin/Admin.asmx"
+                                                                                             f.txtDescripcion.Text = "Dia de la Bandera"
+                                                                                             f.Button3.PerformClick()
+                                                                                             f.Close()
+                                                                                         End Sub))
+        Finally
+            ZalteTix.WebService.Url = url
+        End Try
     End Sub
 
     <Fact>

@@ -57,6 +57,16 @@ Public Class NotasHistoricoFiltrosTests
             Programa.Respuesta = DialogResult.OK
             Assert.Equal("Llaves", Valor("select group_concat(titulo) from notas where cod_grupo = '001' and cod_cuenta = '0001'"))
             Assert.Equal(New List(Of String) From {"Llaves"}, En(Function() Columna(f.tablanotas, 2)))
+
+            ' A note the database refuses is told and stays in its form.
+            Ejecuta("create trigger rechaza_nota before insert on notas for each row signal sqlstate '45000'")
+            Assert.Equal(New List(Of String) From {"Error al grabar la nota."}, MensajesDe(Sub()
+                                                                                              f.btnNuevaNota.PerformClick()
+                                                                                              MyProject.Forms.frmNota.txtTitulo.Text = "Obra"
+                                                                                              MyProject.Forms.frmNota.btnEnviar.PerformClick()
+                                                                                          End Sub))
+            Assert.Equal("Obra", En(Function() If(MyProject.Forms.frmNota.Visible, MyProject.Forms.frmNota.txtTitulo.Text, "")))
+            En(Sub() MyProject.Forms.frmNota.Close())
         Finally
             Programa.Respuesta = DialogResult.OK
             Resembrar()
@@ -111,6 +121,13 @@ Public Class NotasHistoricoFiltrosTests
                                     "and parametro = '?' and desc_codigo = 'TODAS' and desc_parametro = 'TODOS' and operador = @p0", operador))
             Assert.Equal("1", Valor("select count(*) from log_drivers where cod_grupo = '001' and cod_cuenta = '0001' and codigo = 'E861' " &
                                     "and parametro = @p0 and texto = 'Filtrado 45 minutos'", operador))
+            ' Saves the database refuses, while that filter and log line stand, are offered again.
+            Ejecuta("create trigger rechaza_filtro before insert on n_filtros for each row signal sqlstate '45000'")
+            Ejecuta("create trigger rechaza_log before insert on log_drivers for each row signal sqlstate '45000'")
+            Assert.Equal(New List(Of String) From {"Error al grabar en Log_Drivers, ¿ Intenta nuevamente ?", "Error al grabar el Filtro, ¿ Intenta nuevamente ?"},
+                         MensajesDe(Sub() filtros.btnfcargar.PerformClick()))
+            Ejecuta("drop trigger rechaza_filtro")
+            Ejecuta("drop trigger rechaza_log")
 
             ' The timer lists the account's filters 5 s after the load.
             Threading.Thread.Sleep(6500)
@@ -118,14 +135,24 @@ Public Class NotasHistoricoFiltrosTests
             Assert.Equal(New List(Of String) From {"?|TODAS", "E130|ALARMA DE ROBO"}, senales)
             Assert.Equal(New List(Of String) From {"?|TODOS", "002|ZONA 2"}, En(Function() Columna(filtros.tablaFiltros, 3)))
 
-            ' Mark the new filter and delete it.
-            En(Sub()
-                   ClicFila(filtros.tablaFiltros, 0)
-                   filtros.btnEliminarFiltro.PerformClick()
-               End Sub)
+            ' Mark the new filter and delete it; a delete the database refuses is told.
+            Ejecuta("create trigger rechaza_borrado before delete on n_filtros for each row signal sqlstate '45000'")
+            Assert.Equal(New List(Of String) From {"Error al eliminar el filtro."}, MensajesDe(Sub()
+                                                                                                  ClicFila(filtros.tablaFiltros, 0)
+                                                                                                  filtros.btnEliminarFiltro.PerformClick()
+                                                                                              End Sub))
+            Ejecuta("drop trigger rechaza_borrado")
+            En(Sub() filtros.btnEliminarFiltro.PerformClick())
             Assert.Equal("E130", Valor("select group_concat(codigo) from n_filtros where cod_grupo = '001' and cod_cuenta = '0001'"))
             Threading.Thread.Sleep(6500)
             Assert.Equal(New List(Of String) From {"E130|ALARMA DE ROBO"}, En(Function() Columna(filtros.tablaFiltros, 2)))
+
+            ' A quantity with a decimal comma is stored as its number.
+            En(Sub()
+                   filtros.txtFcantidad.Text = "2,5"
+                   filtros.btnfcargar.PerformClick()
+               End Sub)
+            Assert.Equal("1", Valor("select count(*) from n_filtros where cod_grupo = '001' and cod_cuenta = '0001' and codigo = '?'"))
         Finally
             En(Sub() MyProject.Forms.frmFiltros.Close())
             Resembrar()
