@@ -51,10 +51,14 @@ Public Class frmNovedades
 
         Catch ex As Exception
             Debug.Print(ex.ToString)
+            ' The waiting message is cleared so that no export takes it for a report, and leer
+            ' stays available to try again.
+            faltadetest.Rows.Clear()
+            leer.Enabled = True
+            MsgBox("Error al consultar las novedades", MsgBoxStyle.Critical, "Error")
+            Exit Sub
         End Try
 
-        ' If the web call threw, recset is still the empty table created above, so this shows 0
-        ' instead of failing.
         registros.Text = recset.Rows.Count
 
 
@@ -62,7 +66,11 @@ Public Class frmNovedades
             llenarGrid_obj(faltadetest, recset)
             iniTabla_obj(faltadetest, "Cuenta,Estado,Fecha,Restablecido,Descrip.,Estado,Minor,Nombre,Correo,Ultima Señal,Per. Test", "90,190,150,150,260,80,50,170,340,340,90", "", "")
 
-        Catch
+        Catch ex As Exception
+            Debug.Print(ex.ToString)
+            leer.Enabled = True
+            MsgBox("Error al mostrar las novedades", MsgBoxStyle.Critical, "Error")
+            Exit Sub
         End Try
 
         ' The TXT export is available only after a query has filled the grid.
@@ -166,9 +174,6 @@ Public Class frmNovedades
         Dim objxl As Microsoft.Office.Interop.Excel.Application
 
 
-        objxl = New Microsoft.Office.Interop.Excel.Application()
-
-
         objxl = CreateObject("Excel.Application")
         encabezado_xls(objxl)
         Me.Cursor = Cursors.Default
@@ -198,6 +203,7 @@ Public Class frmNovedades
             FileClose(1)
 
         Catch
+            FileClose(1)
         End Try
 
         pusodirec = direc
@@ -224,8 +230,8 @@ Public Class frmNovedades
                 Min = Mid(Fechah, 11, 2)
                 Fechar = Mid(Fechah, 1, 4) & "-" & Mid(Fechah, 5, 2) & "-" & Mid(Fechah, 7, 2)
             Else
-                Hrr = Format(Mid(Fechah, 9, 2), "00")
-                Min = Format(Mid(Fechah, 11, 2), "00")
+                Hrr = Format(Mid(Fechah, 12, 2), "00")
+                Min = Format(Mid(Fechah, 15, 2), "00")
                 Fechar = Mid(Fechah, 1, 4) & "-" & Mid(Fechah, 6, 2) & "-" & Mid(Fechah, 9, 2)
             End If
             Fechah = Fechar & " " & Hrr & ":" & Min
@@ -501,6 +507,7 @@ Public Class frmNovedades
             Input(1, pusodirec)
             FileClose(1)
         Catch
+            FileClose(1)
         End Try
 
 
