@@ -83,7 +83,7 @@ Public Class frmAbonadosEntorno
         Dim fila_rs As Integer
         Dim fila_tabla As Integer
         Dim muestra_linea As Boolean
-        Consultar.Enabled = True
+        Consultar.Enabled = False
         cancelar = False
         dias_hasta = "00"
         cod_grupo = "00"
@@ -261,7 +261,7 @@ Public Class frmAbonadosEntorno
             objxl = New Excel.Application
             objxl.Visible = True
             objxl.Workbooks.Add()
-            objxl.Range("A1:G1").Select()
+            objxl.Range("A1:H1").Select()
             objxl.Selection.Font.Bold = True
             objxl.Selection.Interior.ColorIndex = 1
             objxl.Selection.Interior.Pattern = 1
@@ -346,6 +346,7 @@ Public Class frmAbonadosEntorno
                 Input(1, ruta_reportes) '-- lee el valor de la variable que se ha definido
                 FileClose(1)
             Catch
+                FileClose(1)
             End Try
 
             carpeta = ruta_reportes
@@ -375,9 +376,11 @@ Public Class frmAbonadosEntorno
             objxl.Quit()
             objxl = Nothing
         Catch ex As Exception
-            ' Any failure is only written to debug output. The button stays disabled until the
-            ' next query.
+            ' Any failure is only written to debug output, and Excel is closed. The button stays
+            ' disabled until the next query.
             Debug.Print("Error al generar archivo de excel " + ex.ToString)
+            If objxl IsNot Nothing Then objxl.Quit()
+            objxl = Nothing
         End Try
     End Sub
 End Class
