@@ -174,6 +174,8 @@ Public Class frmNovedades
         Dim objxl As Microsoft.Office.Interop.Excel.Application
 
 
+        objxl = New Microsoft.Office.Interop.Excel.Application()
+        objxl.Quit()
         objxl = CreateObject("Excel.Application")
         encabezado_xls(objxl)
         Me.Cursor = Cursors.Default
