@@ -46,8 +46,8 @@ Public Class frmOperadores
             strsql = "update n_operadores set username='" & EscaparSql(txtUsername.Text) & "',clave='" & EscaparSql(txtClave.Text) & "',nom_operador='" & EscaparSql(txtNombre.Text) & "',ape_operador='" & EscaparSql(txtApellido.Text) & "',dir_operador='" & EscaparSql(txtDireccion.Text) & "',tel_operador='" & EscaparSql(txtTelefono.Text) & "',activo='" & EscaparSql(cmbActivo.Text) & "' where username='" & EscaparSql(txtUsername.Text) & "'"
             mysql_execute(strsql)
 
-            'AUDITORIA
-            audit.Text = strsql
+            'AUDITORIA (sin la clave)
+            audit.Text = Replace(strsql, ",clave='" & EscaparSql(txtClave.Text) & "'", "")
             grupox = "000"
             cuentax = "0000"
             audit.Text = Replace(audit.Text, "'", "")

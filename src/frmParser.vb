@@ -166,7 +166,7 @@ Public Class frmParser
             If MsgBox("Esta seguro que quiere borrar el usuario " + ultimo_Username_Seleccionado.ToUpper, MsgBoxStyle.YesNoCancel, Nothing) = MsgBoxResult.Yes Then
                 mysql_execute("update n_operadores_parser set chk_hab=0 where cod_operador = " + txtCodigo.Text)
                 limpia()
-                LlenarGrid(UsuariosParser, "n_operadores_parser", "cod_operador;username;nombre_apellido;telefono;clave", filtro, "")
+                actualiza_listado()
                 MsgBox("Usuario borrado")
             End If
         Else
@@ -185,8 +185,9 @@ Public Class frmParser
         txtIMEI.Text = ""
         TxtEstado.Text = ""
         txtNombreApellido.Text = ""
-        cmbGrupo.Text = ""
-        cmbMinorista.Text = ""
+        ' A retailer's login keeps its own group and retailer, preset in the load.
+        cmbGrupo.Text = If(Minorista_loged.Trim <> "", Codigo_grupo, "")
+        cmbMinorista.Text = If(Minorista_loged.Trim <> "", Minorista_loged, "")
 
         chk0.Checked = False
         chk1.Checked = False
@@ -247,9 +248,8 @@ Public Class frmParser
             sqlquery = sqlquery + "values "
             sqlquery = sqlquery + "('" + MySqlHelper.EscapeString(username) + "','" + MySqlHelper.EscapeString(clave) + "','" + MySqlHelper.EscapeString(nombre_apellido) + "','" + MySqlHelper.EscapeString(telefono) + "',0,now(),now(),0,'" + MySqlHelper.EscapeString(grupo) + "','" + MySqlHelper.EscapeString(minorista) + "','??',0," + dias.ToString + ",'" + hora_inicio + "','" + hora_final + "')"
         Else
-            sqlquery = " replace into n_operadores_parser (grupo,cod_operador, username, clave, nombre_apellido, telefono, dias, hora_inicio, hora_final, minorista) "
-            sqlquery = sqlquery + "values "
-            sqlquery = sqlquery + "('" + MySqlHelper.EscapeString(grupo) + "'," + cod_operador + ",'" + MySqlHelper.EscapeString(username) + "','" + MySqlHelper.EscapeString(clave) + "','" + MySqlHelper.EscapeString(nombre_apellido) + "','" + MySqlHelper.EscapeString(telefono) + "'," + dias.ToString + ",'" + hora_inicio + "','" + hora_final + "','" + MySqlHelper.EscapeString(minorista) + "')"
+            sqlquery = " update n_operadores_parser set grupo='" + MySqlHelper.EscapeString(grupo) + "', username='" + MySqlHelper.EscapeString(username) + "', clave='" + MySqlHelper.EscapeString(clave) + "', nombre_apellido='" + MySqlHelper.EscapeString(nombre_apellido) + "', telefono='" + MySqlHelper.EscapeString(telefono) + "'"
+            sqlquery = sqlquery + ", dias=" + dias.ToString + ", hora_inicio='" + hora_inicio + "', hora_final='" + hora_final + "', minorista='" + MySqlHelper.EscapeString(minorista) + "' where cod_operador = " + cod_operador
         End If
 
         mysql_execute(sqlquery)

@@ -266,6 +266,9 @@ Public Class ConfiguracionTests
                               End Sub)
         Assert.Contains("Datos Actualizados con éxito", mensajes)
         Assert.Equal("Cambiada|NO", Valor("select concat(ape_operador, '|', activo) from n_operadores where username = 'oper9'"))
+        ' The audit keeps the change without the password.
+        Assert.Contains("ape_operador=Cambiada", Valor("select dato from auditoria order by id desc limit 1"))
+        Assert.DoesNotContain("nueve", Valor("select dato from auditoria order by id desc limit 1"))
         Assert.Equal("Cambiada|NO", En(Function()
                                             ZalteTix.My.MyProject.Forms.frmMain.OperadoresToolStripMenuItem.PerformClick()
                                             Dim f = ZalteTix.My.MyProject.Forms.frmOperadores
@@ -321,7 +324,8 @@ Public Class ConfiguracionTests
         Dim cod = Valor("select cod_operador from n_operadores_parser where username = 'tecnico9'")
         Assert.Equal("12345|Tito Tecnico|001|MIN1|63|0", Valor("select concat(clave, '|', nombre_apellido, '|', grupo, '|', minorista, '|', dias, '|', bloqueado) from n_operadores_parser where username = 'tecnico9'"))
 
-        ' The list shows it; picking it fills the fields; a change is saved.
+        ' The list shows it; picking it fills the fields; a change is saved, keeping the columns the form does not edit.
+        Ejecuta("update n_operadores_parser set imei = '356938035643809', token = 7 where username = 'tecnico9'")
         En(Sub()
                Dim f = ZalteTix.My.MyProject.Forms.frmParser
                ElegirFila(f.UsuariosParser, 1, "tecnico9")
@@ -329,6 +333,7 @@ Public Class ConfiguracionTests
                f.Button2.PerformClick()
            End Sub)
         Assert.Equal("Tito Cambiado", Valor("select nombre_apellido from n_operadores_parser where username = 'tecnico9'"))
+        Assert.Equal("356938035643809|7", Valor("select concat(imei, '|', token) from n_operadores_parser where username = 'tecnico9'"))
 
         ' Block (confirmed), then unblock.
         Programa.Respuesta = DialogResult.Yes
@@ -387,6 +392,21 @@ Public Class ConfiguracionTests
                                 ZalteTix.My.MyProject.Forms.frmParser.Close()
                                 Return fila
                             End Function))
+        Ejecuta("delete from n_operadores_parser where username = 'tecnico9'")
+
+        ' A retailer's operator keeps its retailer and group (preset, not editable) and saves its user with them.
+        Entrar("mino", "mino")
+        Assert.Equal("MIN1|001", En(Function()
+                                        ZalteTix.My.MyProject.Forms.frmMain.OperadoresParserToolStripMenuItem.PerformClick()
+                                        Dim f = ZalteTix.My.MyProject.Forms.frmParser
+                                        f.txtUsuario.Text = "tecnico9"
+                                        f.txtContrasenia.Text = "12345"
+                                        f.txtTelefono.Text = "3415550009"
+                                        Return f.cmbMinorista.Text & "|" & f.cmbGrupo.Text
+                                    End Function))
+        MensajesDe(Sub() ZalteTix.My.MyProject.Forms.frmParser.Button2.PerformClick())
+        En(Sub() ZalteTix.My.MyProject.Forms.frmParser.Close())
+        Assert.Equal("MIN1|001", Valor("select concat(minorista, '|', grupo) from n_operadores_parser where username = 'tecnico9'"))
         Ejecuta("delete from n_operadores_parser where username = 'tecnico9'")
     End Sub
 
