@@ -476,6 +476,7 @@ Module Module1
             Kill(".\*.$$$")
         Catch ex As FileNotFoundException
         Catch ex As Exception
+            flag_actualizando = False
             Exit Sub
         End Try
         frmMain.Grupo_actualizacion.Visible = True
@@ -668,6 +669,7 @@ Module Module1
             Debug.Print("NULO")
         Catch ex As Exception
             Debug.Print("Error 1 " & ex.ToString)
+            MsgBox("No se pudo consultar el servidor: " & ex.Message, MsgBoxStyle.Critical, Nothing)
             Exit Sub
         End Try
     End Sub
@@ -680,6 +682,7 @@ Module Module1
             Debug.Print("NULO")
         Catch ex As Exception
             Debug.Print("Error 1 " & ex.ToString)
+            MsgBox("No se pudo consultar el servidor: " & ex.Message, MsgBoxStyle.Critical, Nothing)
             Exit Sub
         End Try
     End Sub

@@ -29,5 +29,13 @@ Public Class LoginTests
         Assert.Equal(1, tabla.Rows.Count)
         Assert.Equal("0001", tabla.Rows(0)("cod_cuenta").ToString)
         Assert.Equal(-1, En(Function() mysql_execute("update tabla_que_no_existe set x = 1")))
+        ' A call that does not reach the service is told to the user, not shown as an empty result.
+        Dim url = En(Function() WebService.Url)
+        Dim mensajes = MensajesDe(Sub()
+                                      WebService.Url = "http://127.0.0.1:1/Admin/Admin.asmx"
+                                      OpenRS(tabla, "select cod_grupo from cuentas")
+                                      WebService.Url = url
+                                  End Sub)
+        Assert.Contains(mensajes, Function(m) m.StartsWith("No se pudo consultar el servidor"))
     End Sub
 End Class
