@@ -2,6 +2,11 @@ Public Class modificaserver
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
         Dim linea As String
         Try
+            ' A ";" inside a value would shift every later field of the file: such a value is not saved.
+            If InStr(server.Text & port.Text & user.Text & password.Text & database.Text & server2.Text & server3.Text & txtCodMinorista.Text, ";") > 0 Then
+                MsgBox("Los datos no pueden contener "";""", MsgBoxStyle.Exclamation, "ADVERTENCIA")
+                Exit Sub
+            End If
 
             ' Output mode replaces the whole file.
             FileOpen(1, ".\db.ini", OpenMode.Output)

@@ -51,6 +51,15 @@ Public Class OperadorTests
             Assert.DoesNotContain("zaltetix", IO.File.ReadAllText("db.ini"))
             Dim leido As String() = En(Function() CType(ReadConfig("db.ini"), String()))
             Assert.Equal({"127.0.0.1", "3307", "zaltetix", "clave", "zaltetix", "127.0.0.2", "127.0.0.3", "MIN1"}, leido.Take(8).ToArray())
+            ' A ";" in a value is refused: the file keeps what it held.
+            mensajes = MensajesDe(Sub()
+                                      Dim f = ZalteTix.My.MyProject.Forms.modificaserver
+                                      f.password.Text = "cla;ve"
+                                      f.Button1.PerformClick()
+                                  End Sub)
+            Assert.Contains("Los datos no pueden contener "";""", mensajes)
+            leido = En(Function() CType(ReadConfig("db.ini"), String()))
+            Assert.Equal({"127.0.0.1", "3307", "zaltetix", "clave", "zaltetix", "127.0.0.2", "127.0.0.3", "MIN1"}, leido.Take(8).ToArray())
         Finally
             Environment.CurrentDirectory = carpeta
         End Try
