@@ -214,7 +214,7 @@ Public Class frmLogin
         End If
     End Sub
 
-    Private Sub txtPassword_KeyUp(ByVal sender As Object, ByVal e As KeyEventArgs) Handles txtPassword.KeyUp
+    Private Sub txtPassword_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs) Handles txtPassword.KeyDown
         If e.KeyCode = Keys.Enter Then
             Call cmdOK_Click(sender, e)
         End If

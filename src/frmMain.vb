@@ -42,6 +42,7 @@ Public Class frmMain
             FileClose(1) 'Cerramos el archivo
         Catch
             MsgBox("No se encontró el archivo: " & vbCrLf & My.Application.Info.DirectoryPath & "\" & filename, vbCritical, "No se pudo abrir el archivo de configuración")
+            FileClose(1)
         End Try
 
     End Function
