@@ -529,14 +529,15 @@ Public Class ConfiguracionTests
         ' With the service out of reach a new day is told as not saved.
         Dim url = ZalteTix.WebService.Url
         Try
-            Assert.Equal(New List(Of String) From {"Hubo un error al grabar"}, MensajesDe(Sub()
+            ' (the reload that follows tells that the list could not be read: the text before the error)
+            Assert.Equal(New List(Of String) From {"Hubo un error al grabar", "No se pudo consultar el servidor"}, MensajesDe(Sub()
                                                                                              ZalteTix.My.MyProject.Forms.frmMain.FeriadosNacionalesToolStripMenuItem.PerformClick()
                                                                                              Dim f = ZalteTix.My.MyProject.Forms.frmFeriados
                                                                                              ZalteTix.WebService.Url = "http://127.0.0.1:1/Admin/Admin.asmx"
                                                                                              f.txtDescripcion.Text = "Dia de la Bandera"
                                                                                              f.Button3.PerformClick()
                                                                                              f.Close()
-                                                                                         End Sub))
+                                                                                         End Sub).Select(Function(m) m.Split(":"c)(0)))
         Finally
             ZalteTix.WebService.Url = url
         End Try
