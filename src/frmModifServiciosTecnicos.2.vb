@@ -226,7 +226,8 @@ Partial Public Class frmModifServiciosTecnicos
             If C_minorista.Trim = "" Then
                 strsql = "select cod_grupo, cod_cuenta,  DATE_FORMAT(fechapedido, '%Y%m%d%H%i%s') as fechapedido, cod_instalador, cod_tecnico, comentarios, motivo_alta, motivo_baja, cod_estado, cod_service   from services  where " & filtro & " cod_cuenta = '" & MySqlHelper.EscapeString(cuenta_filtro) & "' and cod_grupo = '" & MySqlHelper.EscapeString(grupo_filtro) & "' order by cod_service desc LIMIT 500 "
             Else
-                strsql = "select cod_grupo, cod_cuenta,  DATE_FORMAT(fechapedido, '%Y%m%d%H%i%s') as fechapedido, cod_instalador, cod_tecnico, comentarios, motivo_alta, motivo_baja, cod_estado, cod_service   from services  where " & filtro & " cod_cuenta = '" & MySqlHelper.EscapeString(cuenta_filtro) & "' and cod_grupo = '" & MySqlHelper.EscapeString(grupo_filtro) & "' order by cod_service desc LIMIT 500 "
+                ' A retailer sees only its own group's orders, as in the listing of every account.
+                strsql = "select cod_grupo, cod_cuenta,  DATE_FORMAT(fechapedido, '%Y%m%d%H%i%s') as fechapedido, cod_instalador, cod_tecnico, comentarios, motivo_alta, motivo_baja, cod_estado, cod_service   from services  where " & filtro & " cod_cuenta = '" & MySqlHelper.EscapeString(cuenta_filtro) & "' and cod_grupo = '" & MySqlHelper.EscapeString(grupo_filtro) & "' and cod_grupo = '" & MySqlHelper.EscapeString(Codigo_grupo) & "' order by cod_service desc LIMIT 500 "
             End If
         End If
 

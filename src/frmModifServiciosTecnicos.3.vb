@@ -339,7 +339,8 @@ Partial Public Class frmModifServiciosTecnicos
             Input(1, ruta)
             FileClose(1)
         Catch
-
+            ' An empty or unreadable file is closed too, so number 1 is free for the report.
+            FileClose(1)
         End Try
 
         archivo = ruta & Linea & punto
@@ -469,7 +470,7 @@ Partial Public Class frmModifServiciosTecnicos
                 reporte_servicio = reporte_servicio & AuxiElse & vbNewLine
                 reporte_servicio = reporte_servicio & material & vbNewLine
                 reporte_servicio = reporte_servicio & mano_de_obra & vbNewLine
-                reporte_servicio = reporte_servicio & mano_de_obra & vbNewLine + vbNewLine
+                reporte_servicio = reporte_servicio & vbNewLine
 
                 ' Every service block is appended to estado while the report runs; the query no
                 ' longer depends on it.

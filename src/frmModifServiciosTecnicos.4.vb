@@ -92,8 +92,9 @@ Partial Public Class frmModifServiciosTecnicos
         cuenta_buscar.Enabled = True
         If filaactual < 1 Then filaactual = 1
 
-        ' Requires a current cell. Column 0 must hold the account string and column 8 the service
-        ' code.
+        ' Column 0 must hold the account string and column 8 the service code. Without a current
+        ' cell, or on the blank row of an empty list, there is nothing to load.
+        If tabla_service.CurrentCell Is Nothing OrElse Convert.ToString(tabla_service.Item(0, tabla_service.CurrentCell.RowIndex).Value) = "" Then Exit Sub
         filaselec = tabla_service.CurrentCell.RowIndex
         filaactual = tabla_service.CurrentCell.RowIndex
         cuenta_buscar.Text = tabla_service.Item(0, filaselec).Value.ToString

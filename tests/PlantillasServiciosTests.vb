@@ -67,6 +67,7 @@ Public Class PlantillasServiciosTests
                                       Senales.Evento.Text = "e130"
                                       Senales.Parametro.Text = "009"
                                       Senales.CodAccion.Text = "1"
+                                      Senales.Grilla.Item(3, 0).Value = "E100"
                                       Senales.btnAgregar.PerformClick()
                                       Senales.btnGrabar.PerformClick()
                                   End Sub)
@@ -75,6 +76,8 @@ Public Class PlantillasServiciosTests
         Assert.Equal("ROBO GARAGE|ZONA 9|1", Valor("select concat_ws('|', desc_codigo, desc_parametro, cod_accion) from msg_alarmas where protocolo = 'PRUEBA NUEVA' and codigo = 'E130' and parametro = '009'"))
         ' The rows from the base signal list carry the signal in the first columns and no action.
         Assert.Equal("E602|000|0", Valor("select concat_ws('|', desc_codigo, desc_parametro, cod_accion) from msg_alarmas where protocolo = 'PRUEBA NUEVA' and desc_codigo = 'E602'"))
+        ' A code typed in the first row stays in that row; the rows left empty save no code.
+        Assert.Equal("1", Valor("select count(*) from msg_alarmas where protocolo = 'PRUEBA NUEVA' and codigo = 'E100'"))
     End Sub
 
     <Fact>
@@ -151,6 +154,14 @@ Public Class PlantillasServiciosTests
     Public Sub UnServicioSeBuscaYSeLeeEnLasCajas()
         AbrirServicios()
         Dim codigo = Valor("select min(cod_service) from services where cod_grupo = '001' and cod_cuenta = '0001'")
+        ' A click on the list before any search, or on the blank row of an account without orders, loads nothing.
+        Assert.Equal("", En(Function()
+                                Disparar(Servicios.tabla_service, "OnClick")
+                                Servicios.cuenta_buscar.Text = "002-0002"
+                                Servicios.CmdBuscaServicio.PerformClick()
+                                ClicFila(Servicios.tabla_service, 0)
+                                Return Servicios.Txtcod_service.Text
+                            End Function))
         Dim leido = En(Function()
                            Servicios.cuenta_buscar.Text = "001-0001"
                            Servicios.CmdBuscaServicio.PerformClick()
@@ -159,6 +170,19 @@ Public Class PlantillasServiciosTests
                                               Servicios.Txtcod_tipo_service.Text, Servicios.Txtcod_Tecnico.Text, Servicios.cmbEstado.Text)
                        End Function)
         Assert.Equal(codigo & "|Juan|Bateria baja|REVISION|TEC1|P", leido)
+
+        ' A retailer's search of another group's account lists none of its orders.
+        Ejecuta("insert into services (cod_grupo, cod_cuenta, fechapedido, cod_instalador, cod_estado, motivo_alta) values ('002', '0002', now(), 'MIN1', 'P', 'PRUEBA GRUPO')")
+        Try
+            Abrir("mino", "frmModifServiciosTecnicos", Function() ZalteTix.My.MyProject.Forms.frmMain.ServicesToolStripMenuItem)
+            Assert.DoesNotContain("002-0002", En(Function()
+                                                      Servicios.cuenta_buscar.Text = "002-0002"
+                                                      Servicios.CmdBuscaServicio.PerformClick()
+                                                      Return Columna(Servicios.tabla_service, 0)
+                                                  End Function))
+        Finally
+            Ejecuta("delete from services where motivo_alta = 'PRUEBA GRUPO'")
+        End Try
     End Sub
 
     <Fact>
