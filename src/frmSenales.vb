@@ -31,11 +31,12 @@ Public Class frmSenales
     End Function
 
     Private Sub btnGrabar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnGrabar.Click
-        Me.Cursor = Cursors.Default
+        Me.Cursor = Cursors.WaitCursor
 
         Dim x As Integer
         Dim p0, p1, p2, p3, p4, prot As String
         Dim p5 As Object
+        Dim fallidas As Integer
         ' Every row is saved under the template name in the first cell, so the grid needs at least
         ' one row with a value there.
         prot = Grilla.Item(0, 0).Value.ToString
@@ -46,11 +47,11 @@ Public Class frmSenales
         With Grilla
             For x = 0 To Grilla.Rows.Count - 1
 
-                p0 = .Item(1, x).Value.ToString.Trim
-                p1 = .Item(2, x).Value.ToString.Trim
-                p2 = .Item(3, x).Value.ToString.Trim
-                p3 = .Item(4, x).Value.ToString.Trim
-                p4 = .Item(5, x).Value.ToString.Trim
+                p0 = Convert.ToString(.Item(1, x).Value).Trim
+                p1 = Convert.ToString(.Item(2, x).Value).Trim
+                p2 = Convert.ToString(.Item(3, x).Value).Trim
+                p3 = Convert.ToString(.Item(4, x).Value).Trim
+                p4 = Convert.ToString(.Item(5, x).Value).Trim
                 ' Action cells from load_nueva_plantilla read "code:name", so the first part is
                 ' the code. For example, "7:ANY NAME" saves "7".
                 p5 = Split(p4, ":")
@@ -61,15 +62,16 @@ Public Class frmSenales
                 If .ColumnCount = 9 Then
                     strsql = "update n_m_grupal set descripcion='" & SqlText(p1) & "',UZ='" & SqlText(p2) & _
                              "',cod_accion='" & SqlText(Mid(p3, InStrRev(p3, ":") + 1)) & "',r_codigo='" & SqlText(p4) & _
-                             "',r_parametro='" & SqlText(.Item(6, x).Value.ToString.Trim) & "',trestaura='" & SqlText(.Item(7, x).Value.ToString.Trim) & _
-                             "',r_cod_accion='" & SqlText(Mid(.Item(8, x).Value.ToString, InStrRev(.Item(8, x).Value.ToString, ":") + 1)) & _
-                             "' where cod_grupal='" & SqlText(Mid(cmbPlantillas.Text, 2, 3)) & "' and codigo='" & SqlText(.Item(0, x).Value.ToString.Trim) & "' and parametro='" & SqlText(p0) & "'"
+                             "',r_parametro='" & SqlText(Convert.ToString(.Item(6, x).Value).Trim) & "',trestaura='" & SqlText(Convert.ToString(.Item(7, x).Value).Trim) & _
+                             "',r_cod_accion='" & SqlText(Mid(Convert.ToString(.Item(8, x).Value), InStrRev(Convert.ToString(.Item(8, x).Value), ":") + 1)) & _
+                             "' where cod_grupal='" & SqlText(Mid(cmbPlantillas.Text, 2, 3)) & "' and codigo='" & SqlText(Convert.ToString(.Item(0, x).Value).Trim) & "' and parametro='" & SqlText(p0) & "'"
                 End If
 
                 ' From here on, a runtime error moves on to the next statement. A failed insert
-                ' does not stop the loop or the audit insert, and the final message still appears.
+                ' does not stop the loop or the audit insert; it is counted (an error in the call
+                ' runs the Then part too) and reported in place of the final message.
                 On Error Resume Next
-                mysql_execute(strsql)
+                If mysql_execute(strsql) = -1 Then fallidas += 1
                 ProgressBar.Value = x
 
                 audit.Text = strsql
@@ -95,7 +97,11 @@ Public Class frmSenales
             Next
         End With
         Me.Cursor = Cursors.Default
-        MsgBox("Operación realizada", MsgBoxStyle.Information, "Informe")
+        If fallidas > 0 Then
+            MsgBox("Error al grabar " & fallidas & " filas de la plantilla", MsgBoxStyle.Critical, "Informe")
+        Else
+            MsgBox("Operación realizada", MsgBoxStyle.Information, "Informe")
+        End If
         ' Reloads the combos so a newly saved template can be chosen.
         inisenales()
 
