@@ -8,9 +8,8 @@ Public Class frmAltaMinoristas
     End Function
 
     Private Sub Command2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles command1.Click
-        ' This check runs before the cleanup, so a mail made only of spaces passes it and is saved
-        ' empty.
-        If txtMail.Text = "" Then
+        ' A mail made only of spaces or semicolons is empty once cleaned up below.
+        If txtMail.Text.Replace(" ", "").Replace(";", "").Trim() = "" Then
             MsgBox("Atención!!! ." & vbCrLf & " El mail está vacio - NO GRABADO")
             Exit Sub
         End If
@@ -62,9 +61,9 @@ Public Class frmAltaMinoristas
         Catch
             MsgBox(Err.Description)
         End Try
-        ' This raises SelectedIndexChanged, which loads the first reseller. It throws if the combo
-        ' is empty.
-        cmbMinorista.SelectedIndex = 0
+        ' This raises SelectedIndexChanged, which loads the first reseller. An empty combo (no
+        ' retailer yet, or a single one, which LlenaCombo_obj does not list) is left as it is.
+        If cmbMinorista.Items.Count > 0 Then cmbMinorista.SelectedIndex = 0
     End Sub
     Sub TraeDatos(ByVal NomGrupo As String)
         Dim rstemp1 As New DataTable

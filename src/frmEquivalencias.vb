@@ -122,17 +122,19 @@ Public Class frmEquivalencias
             Else
                 strsql = "update equivalencias set in_drv = '" & SqlTexto(txtDriver.Text) & "', in_cuenta = '" & SqlTexto(txtCI.Text.Trim) & "', out_grupo = '" & SqlTexto(cmbGS.Text.Trim) & "', out_cuenta = '" & SqlTexto(txtCS.Text.Trim) & "' where id = '" & SqlTexto(txtID.Text) & "'"
                 newid = mysql_execute(strsql)
-                ' The update changes the matching grid row in place instead of reloading. The row
-                ' keeps its position even if in_cuenta changed, until the next reload.
-                For i = 0 To DatosEquivalencias.RowCount - 1
-                    If Val(txtID.Text) = Val(DatosEquivalencias.Item(0, i).Value.ToString) Then
-                        .Item(1, i).Value = txtDriver.Text.Trim
-                        .Item(2, i).Value = txtCI.Text.Trim
-                        .Item(3, i).Value = cmbGS.Text.Trim
-                        .Item(4, i).Value = txtCS.Text.Trim
-                        Exit For
-                    End If
-                Next
+                ' A saved update changes the matching grid row in place instead of reloading. The
+                ' row keeps its position even if in_cuenta changed, until the next reload.
+                If newid >= 0 Then
+                    For i = 0 To DatosEquivalencias.RowCount - 1
+                        If Val(txtID.Text) = Val(DatosEquivalencias.Item(0, i).Value.ToString) Then
+                            .Item(1, i).Value = txtDriver.Text.Trim
+                            .Item(2, i).Value = txtCI.Text.Trim
+                            .Item(3, i).Value = cmbGS.Text.Trim
+                            .Item(4, i).Value = txtCS.Text.Trim
+                            Exit For
+                        End If
+                    Next
+                End If
                 If newid >= 0 Then
                     MsgBox("Actualizada con exito")
                 Else
