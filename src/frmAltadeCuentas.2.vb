@@ -242,7 +242,7 @@ Partial Public Class frmAltadeCuentas
             For l As Integer = 0 To Me.Grilla_senales.RowCount - 1
                 Try
                     If Me.Grilla_senales.Item(0, l).Style.BackColor = Color.Red Or Me.Grilla_senales.Item(0, l).Value.ToString = "0" Then
-                        strsql = "delete from n_m_personalizada where codigo = '" & Me.Grilla_senales.Item(4, l).Value.ToString & "' and parametro = '" & Me.Grilla_senales.Item(5, l).Value.ToString & "' and cod_grupo = '" & grupo_anterior & "' and cod_cuenta= '" & sqlTexto(Me.txtCodCuentaAnterior.Text.Trim) & "'"
+                        strsql = "delete from n_m_personalizada where codigo = '" & sqlTexto(Me.Grilla_senales.Item(4, l).Value.ToString) & "' and parametro = '" & sqlTexto(Me.Grilla_senales.Item(5, l).Value.ToString) & "' and cod_grupo = '" & grupo_anterior & "' and cod_cuenta= '" & sqlTexto(Me.txtCodCuentaAnterior.Text.Trim) & "'"
                         mysql_execute(strsql)
                     End If
                 Catch
@@ -312,10 +312,10 @@ Partial Public Class frmAltadeCuentas
                             Next
 
                             strsql = "REPLACE INTO n_m_personalizada (UZ,accionar, email, sms, codigo, parametro, cod_accion, r_cod_accion, descripcion, R_codigo, R_parametro, TRestaura, cod_grupo, cod_cuenta) values ('" & _
-                                    .Item(12, i).Value.ToString.Trim & "'," & test_ & "," & llamadas_ & "," & mail_ & ",'" & _
-                                    .Item(4, i).Value.ToString.Trim & "','" & .Item(5, i).Value.ToString.Trim & "'," & _
-                                    cod_accion & "," & r_cod_accion & ",'" & .Item(9, i).Value.ToString.Trim & "','" & _
-                                    .Item(6, i).Value.ToString.Trim & "','" & .Item(7, i).Value.ToString.Trim & "'," & _
+                                    sqlTexto(.Item(12, i).Value.ToString.Trim) & "'," & test_ & "," & llamadas_ & "," & mail_ & ",'" & _
+                                    sqlTexto(.Item(4, i).Value.ToString.Trim) & "','" & sqlTexto(.Item(5, i).Value.ToString.Trim) & "'," & _
+                                    cod_accion & "," & r_cod_accion & ",'" & sqlTexto(.Item(9, i).Value.ToString.Trim) & "','" & _
+                                    sqlTexto(.Item(6, i).Value.ToString.Trim) & "','" & sqlTexto(.Item(7, i).Value.ToString.Trim) & "'," & _
                                     .Item(8, i).Value.ToString.Trim & ",'" & grupo_anterior & "','" & _
                                     sqlTexto(Me.txtCodCuentaAnterior.Text.Trim) & "')"
                             Audit.Text = Audit.Text & vbNewLine & strsql & ";"
