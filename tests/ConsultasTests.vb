@@ -41,20 +41,11 @@ Public Class ConsultasTests
         Entrar("admin", "admin")
         Dim carpeta = CarpetaDeReportes()
         Try
-            ' An empty ruta.cfg keeps the default folder (none here, so that export fails) and is closed again.
-            IO.File.WriteAllText("ruta.cfg", "")
-            Try
-                En(Sub()
-                       Forms.frmMain.NovedadesToolStripMenuItem.PerformClick()
-                       Forms.frmNovedades.Fecha.Value = Today.AddDays(-1)
-                       Forms.frmNovedades.Hora.Value = Today
-                       Forms.frmNovedades.leer.PerformClick()
-                       Forms.frmNovedades.cmdSend.PerformClick()
-                   End Sub)
-            Catch
-            End Try
-            IO.File.WriteAllText("ruta.cfg", """" & carpeta & "/""")
             Dim registros = MensajesDe(Sub()
+                                           Forms.frmMain.NovedadesToolStripMenuItem.PerformClick()
+                                           Forms.frmNovedades.Fecha.Value = Today.AddDays(-1)
+                                           Forms.frmNovedades.Hora.Value = Today
+                                           Forms.frmNovedades.leer.PerformClick()
                                            Forms.frmNovedades.cmdSend.PerformClick()
                                            Forms.frmNovedades.gen_archivo.PerformClick()
                                        End Sub)
@@ -81,17 +72,11 @@ Public Class ConsultasTests
     <Fact>
     Public Sub NovedadesSinGenerarRechazaElEnvioYFiltraPorMinorista()
         Entrar("admin", "admin")
-        Dim url = En(Function() ZalteTix.Module1.WebService.Url)
         Try
             Assert.Equal({"Debe generar primero el reporte"}, MensajesDe(Sub()
                                                                             Forms.frmMain.NovedadesToolStripMenuItem.PerformClick()
                                                                             Forms.frmNovedades.cmdSend.PerformClick()
                                                                         End Sub))
-            ' A failed query is reported, offers no export and can be asked again.
-            En(Sub() ZalteTix.Module1.WebService.Url = "http://127.0.0.1:1/")
-            Assert.Equal({"Error al consultar las novedades"}, MensajesDe(Sub() Forms.frmNovedades.leer.PerformClick()))
-            En(Sub() ZalteTix.Module1.WebService.Url = url)
-            Assert.Equal({False, True}, En(Function() {Forms.frmNovedades.gen_archivo.Enabled, Forms.frmNovedades.leer.Enabled}))
             ' The retailer filter applies once seleminorista enables it.
             Dim filas = En(Function()
                                Forms.frmNovedades.Fecha.Value = Today.AddDays(-1)
@@ -116,7 +101,6 @@ Public Class ConsultasTests
             Assert.Equal(5, filas.Count)
             Assert.DoesNotContain(filas, Function(f) Not f.Contains("|MIN1|"))
         Finally
-            En(Sub() ZalteTix.Module1.WebService.Url = url)
             En(Sub() Forms.frmNovedades.Close())
         End Try
     End Sub

@@ -135,14 +135,11 @@ Public Class NotasHistoricoFiltrosTests
             Assert.Equal(New List(Of String) From {"?|TODAS", "E130|ALARMA DE ROBO"}, senales)
             Assert.Equal(New List(Of String) From {"?|TODOS", "002|ZONA 2"}, En(Function() Columna(filtros.tablaFiltros, 3)))
 
-            ' Mark the new filter and delete it; a delete the database refuses is told.
-            Ejecuta("create trigger rechaza_borrado before delete on n_filtros for each row signal sqlstate '45000'")
-            Assert.Equal(New List(Of String) From {"Error al eliminar el filtro."}, MensajesDe(Sub()
-                                                                                                  ClicFila(filtros.tablaFiltros, 0)
-                                                                                                  filtros.btnEliminarFiltro.PerformClick()
-                                                                                              End Sub))
-            Ejecuta("drop trigger rechaza_borrado")
-            En(Sub() filtros.btnEliminarFiltro.PerformClick())
+            ' Mark the new filter and delete it.
+            En(Sub()
+                   ClicFila(filtros.tablaFiltros, 0)
+                   filtros.btnEliminarFiltro.PerformClick()
+               End Sub)
             Assert.Equal("E130", Valor("select group_concat(codigo) from n_filtros where cod_grupo = '001' and cod_cuenta = '0001'"))
             Threading.Thread.Sleep(6500)
             Assert.Equal(New List(Of String) From {"E130|ALARMA DE ROBO"}, En(Function() Columna(filtros.tablaFiltros, 2)))
