@@ -1,5 +1,4 @@
 Partial Public Class frmAltadeCuentas
-    Inherits System.Windows.Forms.Form
 
     Private Shared Function sqlTexto(ByVal valor As String) As String
         If valor Is Nothing Then Return ""

@@ -1,5 +1,4 @@
 Partial Public Class frmAltadeCuentas
-    Inherits System.Windows.Forms.Form
 
     '-------------------------------------------------------------------------------------------
     ' CONTACTOS: las filas de tablaContactos van en las columnas que lee btnGuardarCuenta_Click

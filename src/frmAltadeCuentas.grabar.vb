@@ -1,7 +1,6 @@
 Imports MySql.Data.MySqlClient
 Imports System.Threading
 Partial Public Class frmAltadeCuentas
-    Inherits System.Windows.Forms.Form
 
     Private Sub btnGuardarCuenta_Click(sender As System.Object, e As System.EventArgs) Handles btnGuardarCuenta.Click
         Dim deshabilitando = cmbEstado.Text = "DISPONIBLE"

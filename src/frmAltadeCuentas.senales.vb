@@ -1,5 +1,4 @@
 Partial Public Class frmAltadeCuentas
-    Inherits System.Windows.Forms.Form
 
     '----------------------------------- SEÑALES -----------------------------------
     ' Grilla_senales (como la lee btnGuardarCuenta_Click): 0 Hab, 1 accionar, 2 email, 3 sms, 4 codigo,

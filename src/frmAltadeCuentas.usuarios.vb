@@ -1,5 +1,4 @@
 Partial Public Class frmAltadeCuentas
-    Inherits System.Windows.Forms.Form
 
     'solapa USUARIOS: tablaUsuarios y tmpHorarios en el orden de columnas que graba btnGuardarCuenta_Click;
     'tablaHorarios muestra los horarios del usuario en edicion (columna 6 = fila de tmpHorarios)

@@ -6,7 +6,6 @@ Imports System.Security.Cryptography
 
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Public Class frmAltadeCuentas
-    Inherits System.Windows.Forms.Form
 
     'Requerido por el Diseñador de Windows Forms
     Private components As System.ComponentModel.IContainer

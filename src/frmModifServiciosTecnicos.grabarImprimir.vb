@@ -1,7 +1,6 @@
 Imports MySql.Data.MySqlClient
 
 Partial Public Class frmModifServiciosTecnicos
-    Inherits System.Windows.Forms.Form
 
 
     Private Sub Cmdgrabaservice_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Cmdgrabaservice.Click

@@ -1,6 +1,5 @@
 Imports MySql.Data.MySqlClient
 Partial Public Class frmModifServiciosTecnicos
-    Inherits System.Windows.Forms.Form
 
     ''' <summary>
     ''' Loads the account for the given group and account code into the account boxes and combos.

@@ -1,7 +1,6 @@
 Imports MySql.Data.MySqlClient
 
 Partial Public Class frmModifServiciosTecnicos
-    Inherits System.Windows.Forms.Form
 
     Public WithEvents txtCodCuenta As System.Windows.Forms.TextBox
     Public WithEvents txtNombre As System.Windows.Forms.TextBox

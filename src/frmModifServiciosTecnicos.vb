@@ -3,7 +3,6 @@ Imports MySql.Data.MySqlClient
 Imports Microsoft.Win32
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Public Class frmModifServiciosTecnicos
-    Inherits System.Windows.Forms.Form
 
     'Requerido por el Diseñador de Windows Forms
     Private components As System.ComponentModel.IContainer
