@@ -912,13 +912,13 @@ Module Module1
     End Sub
 
     Public Function readTimestamp(ByRef timestamp As String) As String
-        Dim day As String = Mid(timestamp, 1, 4)
+        Dim anio As String = Mid(timestamp, 1, 4)
         Dim mes As String = Mid(timestamp, 5, 2)
         Dim dia As String = Mid(timestamp, 7, 2)
         Dim hora As String = Mid(timestamp, 9, 2)
         Dim minutos As String = Mid(timestamp, 11, 2)
         Dim segundos As String = Mid(timestamp, 13, 2)
-        readTimestamp = dia & "/" & mes & "/" & day & " " & hora & ":" & minutos & ":" & segundos
+        readTimestamp = dia & "/" & mes & "/" & anio & " " & hora & ":" & minutos & ":" & segundos
     End Function
 
     Public Function ReadConfig(ByVal filename As String)
@@ -973,14 +973,14 @@ Module Module1
 
         Dim nombre_dia As String
 
-        Dim day As String = Mid(timestamp, 1, 4)
+        Dim anio As String = Mid(timestamp, 1, 4)
         Dim mes As String = Mid(timestamp, 5, 2)
         Dim dia As String = Mid(timestamp, 7, 2)
         Dim hora_ As String = Mid(timestamp, 9, 2)
         Dim minutos As String = Mid(timestamp, 11, 2)
         Dim segundos As String = Mid(timestamp, 13, 2)
-        nombre_dia = New Date(Val(day), Val(mes), Val(dia)).ToString("ddd")
-        readTimestampDAY = nombre_dia & Chr(9) & dia & "/" & mes & "/" & day & " " & hora_ & ":" & minutos & ":" & segundos & Chr(9)
+        nombre_dia = New Date(Val(anio), Val(mes), Val(dia)).ToString("ddd")
+        readTimestampDAY = nombre_dia & Chr(9) & dia & "/" & mes & "/" & anio & " " & hora_ & ":" & minutos & ":" & segundos & Chr(9)
     End Function
 
     Public Function ExisteCodigo(ByVal tabla As String, ByVal campo As String, ByVal valor As String) As Boolean
