@@ -567,10 +567,8 @@ Module Module1
 
         Dim pathdestino As String
 
-        Dim nombremostrar As String
         pathdestino = ".\" & NombreArchivo & "_"
         Dim pathOrigenftp As String
-        nombremostrar = NombreArchivo
         If MYSQL_HOST.StartsWith("192.168.0.2") Then
 
             pathOrigenftp = My.MySettings.Default.Ftp_Actualizacion_Local
@@ -581,7 +579,7 @@ Module Module1
 
         End If
         Dim uri As String
-        uri = pathOrigenftp & nombremostrar
+        uri = pathOrigenftp & NombreArchivo
         conexionFTP = CType(WebRequest.Create(uri), System.Net.FtpWebRequest)
         conexionFTP.Timeout = 30000
         conexionFTP.Credentials = New System.Net.NetworkCredential("<FTP_USER>", "<FTP_PASSWORD>")
