@@ -983,9 +983,9 @@ Module Module1
 
     Public Function ExisteCodigo(ByVal tabla As String, ByVal campo As String, ByVal valor As String) As Boolean
         Dim tab As New DataTable
-        Dim l As String
-        l = "select " & campo & " from " & tabla & " where " & campo & "='" & Replace(Replace(valor, "\", "\\"), "'", "''") & "'"
-        OpenRS(tab, l)
+        Dim strsql As String
+        strsql = "select " & campo & " from " & tabla & " where " & campo & "='" & Replace(Replace(valor, "\", "\\"), "'", "''") & "'"
+        OpenRS(tab, strsql)
         If tab.Rows.Count > 0 Then
             ExisteCodigo = True
         Else
