@@ -268,23 +268,23 @@ Partial Public Class frmAltadeCuentas
                     Try
                         If Grilla_senales.Item(0, i).Style.BackColor = Color.Yellow Or Grilla_senales.Item(0, i).Style.BackColor = Color.Green Then
 
-                            Dim test_ As String
+                            Dim accionar_ As String
                             If .Item(1, i).Value.ToString.Trim = "SI" Or .Item(1, i).Value.ToString.Trim = "1" Then
-                                test_ = "1"
+                                accionar_ = "1"
                             Else
-                                test_ = "0"
+                                accionar_ = "0"
                             End If
-                            Dim llamadas_ As String
+                            Dim email_ As String
                             If .Item(2, i).Value.ToString.Trim = "SI" Or .Item(2, i).Value.ToString.Trim = "1" Then
-                                llamadas_ = "1"
+                                email_ = "1"
                             Else
-                                llamadas_ = "0"
+                                email_ = "0"
                             End If
-                            Dim mail_ As String
+                            Dim sms_ As String
                             If .Item(3, i).Value.ToString.Trim = "SI" Or .Item(3, i).Value.ToString.Trim = "1" Then
-                                mail_ = "1"
+                                sms_ = "1"
                             Else
-                                mail_ = "0"
+                                sms_ = "0"
                             End If
                             Dim texto As String = .Item(10, i).Value.ToString.Trim
                             Dim cod_accion = "0"
@@ -311,7 +311,7 @@ Partial Public Class frmAltadeCuentas
                             Next
 
                             strsql = "REPLACE INTO n_m_personalizada (UZ,accionar, email, sms, codigo, parametro, cod_accion, r_cod_accion, descripcion, R_codigo, R_parametro, TRestaura, cod_grupo, cod_cuenta) values ('" & _
-                                    sqlTexto(.Item(12, i).Value.ToString.Trim) & "'," & test_ & "," & llamadas_ & "," & mail_ & ",'" & _
+                                    sqlTexto(.Item(12, i).Value.ToString.Trim) & "'," & accionar_ & "," & email_ & "," & sms_ & ",'" & _
                                     sqlTexto(.Item(4, i).Value.ToString.Trim) & "','" & sqlTexto(.Item(5, i).Value.ToString.Trim) & "'," & _
                                     cod_accion & "," & r_cod_accion & ",'" & sqlTexto(.Item(9, i).Value.ToString.Trim) & "','" & _
                                     sqlTexto(.Item(6, i).Value.ToString.Trim) & "','" & sqlTexto(.Item(7, i).Value.ToString.Trim) & "'," & _
