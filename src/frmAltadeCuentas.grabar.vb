@@ -58,8 +58,8 @@ Partial Public Class frmAltadeCuentas
             Dim email As String
             Dim sms As String
             Dim llamadas As String
-            Dim emer As String
-            Dim tecnico As String
+            Dim general As String
+            Dim emergencia As String
             Dim sms_tecnico As String
             Dim chk_mail As String
             Dim chk_sms As String
@@ -78,7 +78,7 @@ Partial Public Class frmAltadeCuentas
             Dim tabla_zonas As DataTable
             Dim cuenta As String
             Dim pant As String
-            Dim fecha_baja As String
+            Dim ultima_modificacion As String
             Dim fecha_dma As String
             Dim tipo_cuenta As String
             Dim estado_cuenta As String
@@ -481,7 +481,7 @@ Partial Public Class frmAltadeCuentas
                                 telefonos = tablaContactos.Item(4, i).Value.ToString
                                 contrasena = tablaContactos.Item(12, i).Value.ToString
                                 direccion = tablaContactos.Item(5, i).Value.ToString
-                                fecha_baja = tablaContactos.Item(22, i).Value.ToString
+                                ultima_modificacion = tablaContactos.Item(22, i).Value.ToString
                                 If Not numero_DDN(telefonos) Then
                                     MsgBox("El formato de teléfono debe ser:" & vbNewLine & "Código de Area + Telefono (sin el 15 para celulares)", 64, "Telefono de " & nombre & " " & apellido & " mal cargado")
                                 End If
@@ -489,27 +489,27 @@ Partial Public Class frmAltadeCuentas
 
                                     fecha_dma = tablaContactos.Item(22, i).Value.ToString
                                     '18/09/1983
-                                    fecha_baja = Mid(fecha_dma, 7, 4) & "/" & Mid(fecha_dma, 4, 2) & "/" & Mid(fecha_dma, 1, 2)
+                                    ultima_modificacion = Mid(fecha_dma, 7, 4) & "/" & Mid(fecha_dma, 4, 2) & "/" & Mid(fecha_dma, 1, 2)
 
                                 Else
-                                    fecha_baja = ""
+                                    ultima_modificacion = ""
                                 End If
                                 email = "0"
                                 sms = "0"
                                 llamadas = "0"
                                 habilitado = "1"
-                                emer = "0"
-                                tecnico = "0"
+                                general = "0"
+                                emergencia = "0"
                                 sms_tecnico = "0"
 
                                 If tablaContactos.Item(14, i).Value.ToString = "SI" Or tablaContactos.Item(14, i).Value.ToString = "1" Then email = "1"
                                 If tablaContactos.Item(15, i).Value.ToString = "SI" Or tablaContactos.Item(15, i).Value.ToString = "1" Then sms = "1"
                                 If tablaContactos.Item(16, i).Value.ToString = "SI" Or tablaContactos.Item(16, i).Value.ToString = "1" Then llamadas = "1"
-                                If tablaContactos.Item(19, i).Value.ToString = "SI" Or tablaContactos.Item(19, i).Value.ToString = "1" Then emer = "1"
+                                If tablaContactos.Item(19, i).Value.ToString = "SI" Or tablaContactos.Item(19, i).Value.ToString = "1" Then general = "1"
 
 
                                 '----------------
-                                If tablaContactos.Item(20, i).Value.ToString = "SI" Or tablaContactos.Item(20, i).Value.ToString = "1" Then tecnico = "1"
+                                If tablaContactos.Item(20, i).Value.ToString = "SI" Or tablaContactos.Item(20, i).Value.ToString = "1" Then emergencia = "1"
                                 If tablaContactos.Item(21, i).Value.ToString = "SI" Or tablaContactos.Item(21, i).Value.ToString = "1" Then sms_tecnico = "1"
                                 If tablaContactos.Item(0, i).Style.BackColor = Color.Red Or tablaContactos.Item(0, i).Value.ToString = "0" Then habilitado = "0"
                                 Dim cod_contacto = "0"
@@ -525,13 +525,13 @@ Partial Public Class frmAltadeCuentas
                                 If Val(cod_contacto) = 0 Then
                                     strsql = "insert into contactos(orden,nombre,apellido,telefonos,contrasena,cod_cuenta,cod_grupo,chk_email,chk_sms,chk_llamar, chk_hab, chk_general, chk_emergencia, chk_tecnico, ultima_modificacion,direccion)values ('" & codigo_contacto & "','" & nombre & "','" &
                                         apellido & "','" & telefonos & "','" & contrasena & "','" & sqlTexto(txtCodCuentaAnterior.Text) & "','" & grupo_anterior & "'," & _
-                                        email & "," & sms & ", " & llamadas & "," & habilitado & ", " & emer & ", " & tecnico & ", " & sms_tecnico & ",'" & fecha_baja _
+                                        email & "," & sms & ", " & llamadas & "," & habilitado & ", " & general & ", " & emergencia & ", " & sms_tecnico & ",'" & ultima_modificacion _
                                         & "','" & direccion & "')"
                                 Else
                                     id_contacto = tablaContactos.Item(17, i).Value.ToString.Trim
                                     strsql = "replace into contactos(cod_contacto,orden,nombre,apellido,telefonos,contrasena,cod_cuenta,cod_grupo,chk_email,chk_sms,chk_llamar, chk_hab, chk_general, chk_emergencia, chk_tecnico, ultima_modificacion,direccion)values (" & id_contacto & ",'" & codigo_contacto & "','" & nombre & "','" &
                                     apellido & "','" & telefonos & "','" & contrasena & "','" & sqlTexto(txtCodCuentaAnterior.Text) & "','" & grupo_anterior & "'," & _
-                                    email & "," & sms & ", " & llamadas & "," & habilitado & ", " & emer & ", " & tecnico & ", " & sms_tecnico & ",'" & fecha_baja _
+                                    email & "," & sms & ", " & llamadas & "," & habilitado & ", " & general & ", " & emergencia & ", " & sms_tecnico & ",'" & ultima_modificacion _
                                     & "','" & direccion & "')"
                                 End If
                                 Audit.Text = Audit.Text & vbNewLine & strsql & ";"
