@@ -563,8 +563,8 @@ Partial Public Class frmAltadeCuentas
 
 
             tabla_zonas = New DataTable 'data2
-            Dim pertenece_a As String
-            Dim camara, interna, externa As String
+            Dim camara As String
+            Dim interna, externa, procede As String
             If tablaZonas.Rows.Count > 0 Then
                 For i = 0 To tablaZonas.Rows.Count - 1
                     Try
@@ -572,15 +572,15 @@ Partial Public Class frmAltadeCuentas
                             Lazona = tablaZonas.Item(1, i).Value.ToString
                             nombre = tablaZonas.Item(2, i).Value.ToString
                             descripcion = tablaZonas.Item(3, i).Value.ToString
-                            pertenece_a = tablaZonas.Item(4, i).Value.ToString
-                            externa = tablaZonas.Item(5, i).Value.ToString
+                            camara = tablaZonas.Item(4, i).Value.ToString
+                            procede = tablaZonas.Item(5, i).Value.ToString
                             habilitado = "1"
                             '----
 
                             nombre = sqlTexto(Mid(nombre, 1, 30))
                             descripcion = sqlTexto(Mid(descripcion, 1, 100))
-                            externa = Mid(externa, 1, 1)
-                            pertenece_a = sqlTexto(Mid(pertenece_a, 1, 30))
+                            procede = Mid(procede, 1, 1)
+                            camara = sqlTexto(Mid(camara, 1, 30))
 
 
 
@@ -589,18 +589,18 @@ Partial Public Class frmAltadeCuentas
                                 habilitado = "0"
                             End If
                             If tablaZonas.Item(7, i).Value.ToString.Trim = "1" Then
-                                camara = "1"
-                            Else
-                                camara = "0"
-                            End If
-                            If tablaZonas.Item(8, i).Value.ToString.Trim = "1" Then
                                 interna = "1"
                             Else
                                 interna = "0"
                             End If
+                            If tablaZonas.Item(8, i).Value.ToString.Trim = "1" Then
+                                externa = "1"
+                            Else
+                                externa = "0"
+                            End If
 
                             strsql = "replace into zonas(chk_hab,nro_zona,nombre,descripcion,cod_cuenta,cod_grupo,procede,camara,interna, externa) values (" & habilitado & ",'" &
-                                Lazona & "','" & nombre & "','" & descripcion & "','" & sqlTexto(txtCodCuentaAnterior.Text) & "','" & grupo_anterior & "','" & externa & "','" & pertenece_a & "','" & camara & "','" & interna & "')"
+                                Lazona & "','" & nombre & "','" & descripcion & "','" & sqlTexto(txtCodCuentaAnterior.Text) & "','" & grupo_anterior & "','" & procede & "','" & camara & "','" & interna & "','" & externa & "')"
                             Audit.Text = Audit.Text & vbNewLine & strsql & ";"
 
                             resp_respuesta = mysql_execute(strsql)
