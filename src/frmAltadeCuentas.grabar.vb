@@ -53,7 +53,7 @@ Partial Public Class frmAltadeCuentas
             Dim direccion As String
             Dim descripcion As String
             Dim telefonos As String
-            Dim notas_ As String
+            Dim vigente As String
             Dim nota As String
             Dim email As String
             Dim sms As String
@@ -66,7 +66,7 @@ Partial Public Class frmAltadeCuentas
             Dim chk_llamadas As String
             Dim contrasena As String
             Dim area As String
-            Dim siempre_habilitado As String
+            Dim control_horario As String
             Dim at As String
             Dim nuevo As String
             Dim Laenlace As String
@@ -646,7 +646,7 @@ Partial Public Class frmAltadeCuentas
                             codigo_usuario = tablaUsuarios.Item(1, i).Value.ToString
                             nombre = tablaUsuarios.Item(2, i).Value.ToString
                             apellido = tablaUsuarios.Item(3, i).Value.ToString
-                            notas_ = tablaUsuarios.Item(4, i).Value.ToString
+                            vigente = tablaUsuarios.Item(4, i).Value.ToString
                             contrasena = tablaUsuarios.Item(6, i).Value.ToString
 
 
@@ -654,14 +654,14 @@ Partial Public Class frmAltadeCuentas
                             '----
                             nombre = sqlTexto(Mid(nombre, 1, 50))
                             apellido = sqlTexto(Mid(apellido, 1, 50))
-                            notas_ = Mid(notas_, 1, 2)
+                            vigente = Mid(vigente, 1, 2)
                             contrasena = sqlTexto(Mid(contrasena, 1, 30))
 
 
                             If habilitado = "1" Then
-                                siempre_habilitado = tablaUsuarios.Item(5, i).Value.ToString
+                                control_horario = tablaUsuarios.Item(5, i).Value.ToString
                             Else
-                                siempre_habilitado = "NO"
+                                control_horario = "NO"
                             End If
                             Dim indice = "0"
                             Try
@@ -675,11 +675,11 @@ Partial Public Class frmAltadeCuentas
                             End Try
                             If Val(indice) = 0 Then
                                 strsql = "insert into usuarios_permitidos(usuario_numero,nombre,apellido,vigente,control_horario,palabra_secreta,cod_cuenta,cod_grupo,chk_hab,tipo_usuario) values (" & _
-                                    codigo_usuario & ",'" & nombre & "','" & apellido & "','" & notas_ & "','" & siempre_habilitado & "','" & contrasena & "','" & sqlTexto(txtCodCuentaAnterior.Text) & "','" & grupo_anterior _
+                                    codigo_usuario & ",'" & nombre & "','" & apellido & "','" & vigente & "','" & control_horario & "','" & contrasena & "','" & sqlTexto(txtCodCuentaAnterior.Text) & "','" & grupo_anterior _
                                     & "'," & habilitado & ",'" & tipo_usuario & "')"
                             Else
                                 strsql = "replace into usuarios_permitidos(cod_usuario_permitido,usuario_numero,nombre,apellido,vigente,control_horario,palabra_secreta,cod_cuenta,cod_grupo,chk_hab,tipo_usuario) values ( " & _
-                                    indice & "," & codigo_usuario & ",'" & nombre & "','" & apellido & "','" & notas_ & "','" & siempre_habilitado & "','" & contrasena & "','" & sqlTexto(txtCodCuentaAnterior.Text) & "','" & grupo_anterior _
+                                    indice & "," & codigo_usuario & ",'" & nombre & "','" & apellido & "','" & vigente & "','" & control_horario & "','" & contrasena & "','" & sqlTexto(txtCodCuentaAnterior.Text) & "','" & grupo_anterior _
                                     & "'," & habilitado & ",'" & tipo_usuario & "')"
                             End If
 
