@@ -694,38 +694,38 @@ Partial Public Class frmAltadeCuentas
                                 End Select
                             End While
 
-                            Dim num_tel, clave_dtmf, ext_x As String
+                            Dim num_tel, clave_dtmf, periodo As String
                             Dim oid As String
                             Dim lid, mi_bpm_user As String
-                            Dim erconum, demodo, texis As String
-                            texis = ""
+                            Dim texto, imei, caller_id As String
+                            caller_id = ""
                             oid = "0"
-                            ext_x = "60"
+                            periodo = "60"
                             clave_dtmf = "0000"
-                            erconum = "No informado"
-                            demodo = "ZZZZZZZZZZZZZZZ"
+                            texto = "No informado"
+                            imei = "ZZZZZZZZZZZZZZZ"
                             mi_bpm_user = "PIRRW"
 
                             Try
-                                texis = Mid(tablaUsuarios.Item(8, i).Value.ToString.Trim, 1, 25)
+                                caller_id = Mid(tablaUsuarios.Item(8, i).Value.ToString.Trim, 1, 25)
                                 clave_dtmf = Mid(tablaUsuarios.Item(9, i).Value.ToString, 1, 4)
-                                ext_x = Mid(tablaUsuarios.Item(10, i).Value.ToString, 1, 4)
-                                erconum = Mid(tablaUsuarios.Item(11, i).Value.ToString, 1, 100)
+                                periodo = Mid(tablaUsuarios.Item(10, i).Value.ToString, 1, 4)
+                                texto = Mid(tablaUsuarios.Item(11, i).Value.ToString, 1, 100)
                                 oid = Val(tablaUsuarios.Item(13, i).Value.ToString).ToString.Trim
-                                demodo = Mid(tablaUsuarios.Item(17, i).Value.ToString, 1, 15)
+                                imei = Mid(tablaUsuarios.Item(17, i).Value.ToString, 1, 15)
                                 mi_bpm_user = Mid(tablaUsuarios.Item(18, i).Value.ToString, 1, 10)
                             Catch
                             End Try
                             lid = "0"         'por ahora no grabo el lid
-                            If texis <> "" And (tablaUsuarios.Item(7, i).Value.ToString.Trim = "SI" Or tablaUsuarios.Item(7, i).Value.ToString.Trim = "1") Then
+                            If caller_id <> "" And (tablaUsuarios.Item(7, i).Value.ToString.Trim = "SI" Or tablaUsuarios.Item(7, i).Value.ToString.Trim = "1") Then
                                 If oid = "0" Then
                                     strsql = "insert into n_isis (usuario_permitido,nombre,apellido,periodo,claveDTMF,Caller_Id,texto,linea_entrada,cod_cuenta,cod_grupo,imei, bpm_usuario) values (" & codigo_usuario & ",'" & nombre & " ','" &
-                                        apellido & " ','" & ext_x & "','" & clave_dtmf & "','" & texis & "','" & erconum & "','" & lid & "','" & _
-                                        sqlTexto(txtCodCuentaAnterior.Text) & "','" & grupo_anterior & "','" & demodo & "','" & mi_bpm_user & "')"
+                                        apellido & " ','" & periodo & "','" & clave_dtmf & "','" & caller_id & "','" & texto & "','" & lid & "','" & _
+                                        sqlTexto(txtCodCuentaAnterior.Text) & "','" & grupo_anterior & "','" & imei & "','" & mi_bpm_user & "')"
                                 Else
                                     strsql = "update n_isis set usuario_permitido = " & codigo_usuario & ", nombre = '" & nombre & "', apellido = '" & _
-                                        apellido & "', periodo = '" & ext_x & "', claveDTMF = '" & clave_dtmf & "', Caller_Id = '" & texis & "', texto = '" & _
-                                        erconum & "', bpm_usuario = '" & mi_bpm_user & "' where id = " & oid
+                                        apellido & "', periodo = '" & periodo & "', claveDTMF = '" & clave_dtmf & "', Caller_Id = '" & caller_id & "', texto = '" & _
+                                        texto & "', bpm_usuario = '" & mi_bpm_user & "' where id = " & oid
                                 End If
 
                                 Audit.Text = Audit.Text & vbNewLine & strsql & ";"
