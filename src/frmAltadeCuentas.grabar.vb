@@ -54,7 +54,7 @@ Partial Public Class frmAltadeCuentas
             Dim descripcion As String
             Dim telefonos As String
             Dim vigente As String
-            Dim nota As String
+            Dim horas As String
             Dim email As String
             Dim sms As String
             Dim llamadas As String
@@ -84,9 +84,9 @@ Partial Public Class frmAltadeCuentas
             Dim estado_cuenta As String
             Dim grupo_senal As String
             Dim nro_dia As String
-            Dim if_cu As String
-            Dim fds_x As Integer
-            Dim lun_x As Integer
+            Dim tolerancia As String
+            Dim desde_av As Integer
+            Dim hasta_av As Integer
             Dim grupo_anterior As String
             Dim cod_cuen As String
             cod_cuen = sqlTexto(Me.txtCodGrupoAnterior.Text)
@@ -798,15 +798,15 @@ Partial Public Class frmAltadeCuentas
 
 
                             apellido = Mid(tmpHorarios.Item(2, i).Value.ToString, 1, 5)   'hora desde
-                            nota = tmpHorarios.Item(3, i).Value.ToString    'horas
-                            nota = nota.Replace(",", ".")
+                            horas = tmpHorarios.Item(3, i).Value.ToString    'horas
+                            horas = horas.Replace(",", ".")
                             email = Mid(tmpHorarios.Item(4, i).Value.ToString, 1, 5)       'hora hasta
-                            if_cu = tmpHorarios.Item(5, i).Value.ToString   'tolerancia
+                            tolerancia = tmpHorarios.Item(5, i).Value.ToString   'tolerancia
 
 
-                            strsql = "insert into horarios_usuarios_permitidos(horas, usuario_numero,dia,entrada,salida,tolerancia,cod_cuenta,cod_grupo,nro_dia) values (" & nota & "," & codigo_usuario & ",'" & nombre & "','" & _
+                            strsql = "insert into horarios_usuarios_permitidos(horas, usuario_numero,dia,entrada,salida,tolerancia,cod_cuenta,cod_grupo,nro_dia) values (" & horas & "," & codigo_usuario & ",'" & nombre & "','" & _
                                 apellido & "','" & email & "','" & _
-                                if_cu & "','" & sqlTexto(txtCodCuentaAnterior.Text) & "','" & grupo_anterior & "'," & nro_dia & ")"
+                                tolerancia & "','" & sqlTexto(txtCodCuentaAnterior.Text) & "','" & grupo_anterior & "'," & nro_dia & ")"
                             If nombre <> "*" Then
                                 Audit.Text = Audit.Text & vbNewLine & strsql & ";"
                                 resp_respuesta = mysql_execute(strsql)
@@ -872,15 +872,15 @@ Partial Public Class frmAltadeCuentas
                         End Select
 
                         apellido = tablaHP.Item(2, i).Value.ToString  'hora desde
-                        nota = tablaHP.Item(3, i).Value.ToString      'horas
+                        horas = tablaHP.Item(3, i).Value.ToString      'horas
                         email = tablaHP.Item(4, i).Value.ToString     'hora hasta
                         email = Mid(email, 1, 5)
 
-                        if_cu = tablaHP.Item(5, i).Value.ToString   'tolerancia
+                        tolerancia = tablaHP.Item(5, i).Value.ToString   'tolerancia
 
 
-                        fds_x = 0
-                        lun_x = 0
+                        desde_av = 0
+                        hasta_av = 0
                         habilitado = "1"
                         Try
                             If tablaHP.Item(0, i).Style.BackColor = Color.Red Or tablaHP.Item(0, i).Value.ToString = "0" Then
@@ -889,16 +889,16 @@ Partial Public Class frmAltadeCuentas
                         Catch
                         End Try
                         If nombre = Mid(Format(Now, "ddd"), 1, 2) And apellido < Format(Now, "HH:mm") Then
-                            fds_x = DatePart("d", Now)    'fin de semana del día
+                            desde_av = DatePart("d", Now)    'día del mes
                         End If
                         If nombre = Mid(Format(Now, "ddd"), 1, 2) And email < Format(Now, "HH:mm") Then
-                            lun_x = DatePart("d", Now)
+                            hasta_av = DatePart("d", Now)
                         End If
 
                         strsql = "replace into horarios_estado(dia,nro_dia,horas, desde,hasta,tolerancia,cod_cuenta,cod_grupo,desdeAV,hastaAV,chk_hab) values ('" & nombre & "','" & _
-                            nro_dia & "'," & nota.Replace(",", ".") & ",'" & apellido & "','" & email & "','" & _
-                            if_cu & "','" & sqlTexto(txtCodCuentaAnterior.Text) & "','" & grupo_anterior & "'," & _
-                            fds_x & "," & lun_x & "," & habilitado & ")"
+                            nro_dia & "'," & horas.Replace(",", ".") & ",'" & apellido & "','" & email & "','" & _
+                            tolerancia & "','" & sqlTexto(txtCodCuentaAnterior.Text) & "','" & grupo_anterior & "'," & _
+                            desde_av & "," & hasta_av & "," & habilitado & ")"
                         Audit.Text = Audit.Text & vbNewLine & strsql & ";"
 
                         resp_respuesta = mysql_execute(strsql)
