@@ -88,8 +88,8 @@ Partial Public Class frmAltadeCuentas
             Dim desde_av As Integer
             Dim hasta_av As Integer
             Dim grupo_anterior As String
-            Dim cod_cuen As String
-            cod_cuen = sqlTexto(Me.txtCodGrupoAnterior.Text)
+            Dim grupo_cuenta As String
+            grupo_cuenta = sqlTexto(Me.txtCodGrupoAnterior.Text)
             'verifico que el estado sea valido, de lo contrario me hago el gil ;)
             If Me.cmbEstado.SelectedIndex < 1 Then
                 MsgBox("Estado no válido", MsgBoxStyle.Critical, "Error...")
@@ -99,23 +99,23 @@ Partial Public Class frmAltadeCuentas
                 If cmbEstado.Text = "BORRADO" Then
                     If Clave_Baja.Text = clave_borrado Then
                         MsgBox("BORRANDO... Pres Enter", MsgBoxStyle.OkOnly)
-                        strsql = "delete from cuentas where cod_grupo='" & cod_cuen & "' and cod_cuenta ='" & sqlTexto(txtCodCuentaAnterior.Text) & "'"
+                        strsql = "delete from cuentas where cod_grupo='" & grupo_cuenta & "' and cod_cuenta ='" & sqlTexto(txtCodCuentaAnterior.Text) & "'"
                         mysql_execute(strsql)
-                        strsql = "delete from testeos where cod_grupo='" & cod_cuen & "' and cod_cuenta ='" & sqlTexto(txtCodCuentaAnterior.Text) & "'"
+                        strsql = "delete from testeos where cod_grupo='" & grupo_cuenta & "' and cod_cuenta ='" & sqlTexto(txtCodCuentaAnterior.Text) & "'"
                         mysql_execute(strsql)
-                        strsql = "delete from contactos where cod_grupo='" & cod_cuen & "' and cod_cuenta ='" & sqlTexto(txtCodCuentaAnterior.Text) & "'"
+                        strsql = "delete from contactos where cod_grupo='" & grupo_cuenta & "' and cod_cuenta ='" & sqlTexto(txtCodCuentaAnterior.Text) & "'"
                         mysql_execute(strsql)
-                        strsql = "delete from usuarios_permitidos where cod_grupo='" & cod_cuen & "' and cod_cuenta ='" & sqlTexto(txtCodCuentaAnterior.Text) & "'"
+                        strsql = "delete from usuarios_permitidos where cod_grupo='" & grupo_cuenta & "' and cod_cuenta ='" & sqlTexto(txtCodCuentaAnterior.Text) & "'"
                         mysql_execute(strsql)
-                        strsql = "delete from zonas where cod_grupo='" & cod_cuen & "' and cod_cuenta ='" & sqlTexto(txtCodCuentaAnterior.Text) & "'"
+                        strsql = "delete from zonas where cod_grupo='" & grupo_cuenta & "' and cod_cuenta ='" & sqlTexto(txtCodCuentaAnterior.Text) & "'"
                         mysql_execute(strsql)
-                        strsql = "delete from horarios_estado where cod_grupo='" & cod_cuen & "' and cod_cuenta ='" & sqlTexto(txtCodCuentaAnterior.Text) & "'"
+                        strsql = "delete from horarios_estado where cod_grupo='" & grupo_cuenta & "' and cod_cuenta ='" & sqlTexto(txtCodCuentaAnterior.Text) & "'"
                         mysql_execute(strsql)
-                        strsql = "delete from horarios_usuarios_permitidos where cod_grupo='" & cod_cuen & "' and cod_cuenta ='" & sqlTexto(txtCodCuentaAnterior.Text) & "'"
+                        strsql = "delete from horarios_usuarios_permitidos where cod_grupo='" & grupo_cuenta & "' and cod_cuenta ='" & sqlTexto(txtCodCuentaAnterior.Text) & "'"
                         mysql_execute(strsql)
-                        strsql = "delete from horarios_usuarios_permitidos where cod_grupo='" & cod_cuen & "' and cod_cuenta ='" & sqlTexto(txtCodCuentaAnterior.Text) & "'"
+                        strsql = "delete from horarios_usuarios_permitidos where cod_grupo='" & grupo_cuenta & "' and cod_cuenta ='" & sqlTexto(txtCodCuentaAnterior.Text) & "'"
                         mysql_execute(strsql)
-                        strsql = "insert into auditoria(cod_grupo,cod_cuenta,operador,fecha,dato) values ('" & cod_cuen & "','" & sqlTexto(txtCodCuentaAnterior.Text) & "','" & OPname & "','" & Format(Now, "yyyy-MM-dd HH:mm:ss") & "','BORRADO DE CUENTA')"
+                        strsql = "insert into auditoria(cod_grupo,cod_cuenta,operador,fecha,dato) values ('" & grupo_cuenta & "','" & sqlTexto(txtCodCuentaAnterior.Text) & "','" & OPname & "','" & Format(Now, "yyyy-MM-dd HH:mm:ss") & "','BORRADO DE CUENTA')"
                         mysql_execute(strsql)
                         MsgBox("BORRADO...Pres Enter", MsgBoxStyle.OkOnly)
                         btnCancelar_Click(sender, e)
@@ -130,17 +130,17 @@ Partial Public Class frmAltadeCuentas
                         Exit Sub
                     End If
                 ElseIf cmbEstado.Text = "HABILITADO" Then
-                    strsql = "insert into auditoria(cod_grupo,cod_cuenta,operador,fecha,dato) values ('" & cod_cuen & "','" & sqlTexto(txtCodCuentaAnterior.Text) & "','" & OPname & "','" & Format(Now, "yyyy-MM-dd HH:mm:ss") & "','HABILITACION DE CUENTA')"
+                    strsql = "insert into auditoria(cod_grupo,cod_cuenta,operador,fecha,dato) values ('" & grupo_cuenta & "','" & sqlTexto(txtCodCuentaAnterior.Text) & "','" & OPname & "','" & Format(Now, "yyyy-MM-dd HH:mm:ss") & "','HABILITACION DE CUENTA')"
                     mysql_execute(strsql)
                 ElseIf cmbEstado.Text <> "HABILITADO" Then
                     If Clave_Baja.Text <> clave_habilitado Then
                         MsgBox("Clave incorrecta, o estado incorrecto", MsgBoxStyle.OkOnly)
                         Exit Sub
                     End If
-                    strsql = "insert into auditoria(cod_grupo,cod_cuenta,operador,fecha,dato) values ('" & cod_cuen & "','" & sqlTexto(txtCodCuentaAnterior.Text) & "','" & OPname & "','" & Format(Now, "yyyy-MM-dd HH:mm:ss") & "','CAMBIO ESTADO DE CUENTA " & cmbEstado.Text & "')"
+                    strsql = "insert into auditoria(cod_grupo,cod_cuenta,operador,fecha,dato) values ('" & grupo_cuenta & "','" & sqlTexto(txtCodCuentaAnterior.Text) & "','" & OPname & "','" & Format(Now, "yyyy-MM-dd HH:mm:ss") & "','CAMBIO ESTADO DE CUENTA " & cmbEstado.Text & "')"
                     mysql_execute(strsql)
                     If cmbEstado.Text = "NO HABILITADO" Or cmbEstado.Text = "SUSPENDIDO" Then
-                        strsql = "update cuentas set fecha_baja = now() where cod_grupo='" & cod_cuen & "' and cod_cuenta ='" & sqlTexto(txtCodCuentaAnterior.Text) & "'"
+                        strsql = "update cuentas set fecha_baja = now() where cod_grupo='" & grupo_cuenta & "' and cod_cuenta ='" & sqlTexto(txtCodCuentaAnterior.Text) & "'"
                         mysql_execute(strsql)
                     End If
                 End If
