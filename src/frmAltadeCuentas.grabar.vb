@@ -69,7 +69,7 @@ Partial Public Class frmAltadeCuentas
             Dim control_horario As String
             Dim at As String
             Dim nuevo As String
-            Dim Laenlace As String
+            Dim tipo_alarma As String
             Dim telefono1 As String
             Dim telefono2 As String
             Dim nombresin As String
@@ -233,7 +233,7 @@ Partial Public Class frmAltadeCuentas
             Me.Cursor = Cursors.WaitCursor
 
             tipo_cuenta = ConsultarTipoCuenta()
-            Laenlace = ConsultarTipoAlarma()
+            tipo_alarma = ConsultarTipoAlarma()
 
             estado_cuenta = CStr(Me.cmbEstado.SelectedIndex - 1)
 
@@ -353,16 +353,16 @@ Partial Public Class frmAltadeCuentas
             Else
                 intellitest = "0"
             End If
-            Dim t_r, t_rd As String
+            Dim cambio_driver, cambio_telefono As String
             If Me.chkDriverCambiado.Checked Then
-                t_r = "1"
+                cambio_driver = "1"
             Else
-                t_r = "0"
+                cambio_driver = "0"
             End If
             If Me.chkNroTelCambiado.Checked Then
-                t_rd = "1"
+                cambio_telefono = "1"
             Else
-                t_rd = "0"
+                cambio_telefono = "0"
             End If
 
             Dim verifica_policia = "0"
@@ -412,15 +412,15 @@ Partial Public Class frmAltadeCuentas
             If o.resultado <> 0 Then      'se entra por aca cuando es una cuenta nueva
                 strsql = "replace into cuentas(chk_cambio_driver, chk_horario,cod_cuenta,cod_grupo,tipo_alarma,nombre,apellido,tipo_doc,nro_doc,direccion,localidad,barrio,cod_postal," & _
                 "provincia,pais,telefonos,email,area,clave,claveop,fecha_alta,tipo_cuenta,cod_estado,notas,protocolo,test,test2,minorista,grupo_senales,intellitest,chk_cambio_telefono,verificar, contactar, camaraWeb, camaraUser, camaraPass" & campos_GPS & ")" & _
-                "values (" & t_r & "," & chk_hor & ",'" & sqlTexto(txtCodCuentaAnterior.Text) & "','" & grupo_anterior & "'," & _
-                    Laenlace & ",'" & sqlTexto(txtNombre.Text) & "','" & sqlTexto(txtApellido.Text) & "','" & "D.N.I.'" & ",'" & "0" & "','" & sqlTexto(txtDireccion.Text) & "','" & _
+                "values (" & cambio_driver & "," & chk_hor & ",'" & sqlTexto(txtCodCuentaAnterior.Text) & "','" & grupo_anterior & "'," & _
+                    tipo_alarma & ",'" & sqlTexto(txtNombre.Text) & "','" & sqlTexto(txtApellido.Text) & "','" & "D.N.I.'" & ",'" & "0" & "','" & sqlTexto(txtDireccion.Text) & "','" & _
                     sqlTexto(txtLocalidad.Text) & "','" & sqlTexto(txtBarrio.Text) & "','" & sqlTexto(txtCodPostal.Text) & "','" & sqlTexto(txtProvincia.Text) & "','" & "Argentina" & "','" & _
                     sqlTexto(_NroTexto) & "','" & sqlTexto(txtMail.Text.Replace(";", "|")) & "','" & sqlTexto(txtArea.Text) & "','" & sqlTexto(txtClave.Text) & "','" & sqlTexto(txtclaveOP.Text) & "','" & _
                     Format(Now(), "yyyy-MM-dd") & "'," & tipo_cuenta & "," & _
                     estado_cuenta & ",'" & sqlTexto(txtNotas.Text) & "',' ',"
                 strsql = strsql & txtTest1.Text & "," & txtTest2.Text & _
                     ",'" & sqlTexto(cmbMinorista.Text) & "','" & grupo_senal & "','" & _
-                    intellitest & "','" & t_rd & "'," & verificar & "," & contactar & ",'" & sqlTexto(txtWebCamarasZonas.Text.Trim) & "','" & sqlTexto(txtUsuarioCamarasZonas.Text.Trim) _
+                    intellitest & "','" & cambio_telefono & "'," & verificar & "," & contactar & ",'" & sqlTexto(txtWebCamarasZonas.Text.Trim) & "','" & sqlTexto(txtUsuarioCamarasZonas.Text.Trim) _
                     & "','" & sqlTexto(txtContrasenaCamarasZonas.Text.Trim) & "'" & valores_GPS & ")"
                 Audit.Text = Audit.Text & vbNewLine & strsql & ";"
 
@@ -440,12 +440,12 @@ Partial Public Class frmAltadeCuentas
                 'modificar:
                 Dim act As String
 
-                act = "chk_horario=" & chk_hor & ",chk_cambio_driver=" & t_r & ",tipo_alarma=" & Laenlace & ",nombre='" & sqlTexto(txtNombre.Text) & "',apellido='" & sqlTexto(txtApellido.Text) & "',tipo_doc='D.N.I.',nro_doc=0 ,direccion='" _
+                act = "chk_horario=" & chk_hor & ",chk_cambio_driver=" & cambio_driver & ",tipo_alarma=" & tipo_alarma & ",nombre='" & sqlTexto(txtNombre.Text) & "',apellido='" & sqlTexto(txtApellido.Text) & "',tipo_doc='D.N.I.',nro_doc=0 ,direccion='" _
                   & sqlTexto(txtDireccion.Text) & "',localidad='" & sqlTexto(txtLocalidad.Text) & "',provincia='" & sqlTexto(txtProvincia.Text) & "', pais='Argentina', telefonos='" _
                   & sqlTexto(_NroTexto) & "', email='" & sqlTexto(txtMail.Text.Replace(";", "|")) & "', barrio='" & sqlTexto(txtBarrio.Text) & "', area='" & sqlTexto(txtArea.Text) & "', cod_postal='" _
                       & sqlTexto(txtCodPostal.Text) & "', clave='" & sqlTexto(txtClave.Text) & "', claveop='" & sqlTexto(txtclaveOP.Text) & "', fecha_baja='" & sqlTexto(Me.FechaBaja.Text) & "', cod_estado=" & estado_cuenta & ", tipo_cuenta=" & tipo_cuenta _
                       & ", notas='" & sqlTexto(txtNotas.Text) & "', test=" & txtTest1.Text & " , test2=" & txtTest2.Text & " , protocolo=' ', minorista='" & sqlTexto(cmbMinorista.Text) & "', grupo_senales = '" & grupo_senal _
-                      & "', intellitest = '" & intellitest & "', chk_cambio_telefono = " & t_rd & ", verificar = " & verificar & ", contactar = " & contactar & ",camaraWeb = '" & sqlTexto(txtWebCamarasZonas.Text.Trim) _
+                      & "', intellitest = '" & intellitest & "', chk_cambio_telefono = " & cambio_telefono & ", verificar = " & verificar & ", contactar = " & contactar & ",camaraWeb = '" & sqlTexto(txtWebCamarasZonas.Text.Trim) _
                       & "', camaraUser = '" & sqlTexto(txtUsuarioCamarasZonas.Text.Trim) & "', camaraPass = '" & sqlTexto(txtContrasenaCamarasZonas.Text.Trim) & "'" & actualizado_GPS
 
                 Modificar("cuentas", act, "cod_grupo='" & grupo_anterior & "' and cod_cuenta='" & sqlTexto(txtCodCuentaAnterior.Text) & "' ")
