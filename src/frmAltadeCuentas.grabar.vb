@@ -376,8 +376,7 @@ Partial Public Class frmAltadeCuentas
                     contactar = "1"
             End Select
 
-            Dim _NroTexto = Me.txtTelefono.Text
-            If Not numero_DDN(_NroTexto) Then MsgBox("El formato de teléfono debe ser:" _
+            If Not numero_DDN(txtTelefono.Text) Then MsgBox("El formato de teléfono debe ser:" _
                            & vbNewLine & "Código de Area + Telefono (sin el 15 para celulares)", MsgBoxStyle.Information, "Telefono de cuenta mal cargado")
 
             Try
@@ -415,7 +414,7 @@ Partial Public Class frmAltadeCuentas
                 "values (" & cambio_driver & "," & chk_hor & ",'" & sqlTexto(txtCodCuentaAnterior.Text) & "','" & grupo_anterior & "'," & _
                     tipo_alarma & ",'" & sqlTexto(txtNombre.Text) & "','" & sqlTexto(txtApellido.Text) & "','" & "D.N.I.'" & ",'" & "0" & "','" & sqlTexto(txtDireccion.Text) & "','" & _
                     sqlTexto(txtLocalidad.Text) & "','" & sqlTexto(txtBarrio.Text) & "','" & sqlTexto(txtCodPostal.Text) & "','" & sqlTexto(txtProvincia.Text) & "','" & "Argentina" & "','" & _
-                    sqlTexto(_NroTexto) & "','" & sqlTexto(txtMail.Text.Replace(";", "|")) & "','" & sqlTexto(txtArea.Text) & "','" & sqlTexto(txtClave.Text) & "','" & sqlTexto(txtclaveOP.Text) & "','" & _
+                    sqlTexto(txtTelefono.Text) & "','" & sqlTexto(txtMail.Text.Replace(";", "|")) & "','" & sqlTexto(txtArea.Text) & "','" & sqlTexto(txtClave.Text) & "','" & sqlTexto(txtclaveOP.Text) & "','" & _
                     Format(Now(), "yyyy-MM-dd") & "'," & tipo_cuenta & "," & _
                     estado_cuenta & ",'" & sqlTexto(txtNotas.Text) & "',' ',"
                 strsql = strsql & txtTest1.Text & "," & txtTest2.Text & _
@@ -442,7 +441,7 @@ Partial Public Class frmAltadeCuentas
 
                 act = "chk_horario=" & chk_hor & ",chk_cambio_driver=" & cambio_driver & ",tipo_alarma=" & tipo_alarma & ",nombre='" & sqlTexto(txtNombre.Text) & "',apellido='" & sqlTexto(txtApellido.Text) & "',tipo_doc='D.N.I.',nro_doc=0 ,direccion='" _
                   & sqlTexto(txtDireccion.Text) & "',localidad='" & sqlTexto(txtLocalidad.Text) & "',provincia='" & sqlTexto(txtProvincia.Text) & "', pais='Argentina', telefonos='" _
-                  & sqlTexto(_NroTexto) & "', email='" & sqlTexto(txtMail.Text.Replace(";", "|")) & "', barrio='" & sqlTexto(txtBarrio.Text) & "', area='" & sqlTexto(txtArea.Text) & "', cod_postal='" _
+                  & sqlTexto(txtTelefono.Text) & "', email='" & sqlTexto(txtMail.Text.Replace(";", "|")) & "', barrio='" & sqlTexto(txtBarrio.Text) & "', area='" & sqlTexto(txtArea.Text) & "', cod_postal='" _
                       & sqlTexto(txtCodPostal.Text) & "', clave='" & sqlTexto(txtClave.Text) & "', claveop='" & sqlTexto(txtclaveOP.Text) & "', fecha_baja='" & sqlTexto(Me.FechaBaja.Text) & "', cod_estado=" & estado_cuenta & ", tipo_cuenta=" & tipo_cuenta _
                       & ", notas='" & sqlTexto(txtNotas.Text) & "', test=" & txtTest1.Text & " , test2=" & txtTest2.Text & " , protocolo=' ', minorista='" & sqlTexto(cmbMinorista.Text) & "', grupo_senales = '" & grupo_senal _
                       & "', intellitest = '" & intellitest & "', chk_cambio_telefono = " & cambio_telefono & ", verificar = " & verificar & ", contactar = " & contactar & ",camaraWeb = '" & sqlTexto(txtWebCamarasZonas.Text.Trim) _
