@@ -376,8 +376,7 @@ Partial Public Class frmAltadeCuentas
                     contactar = "1"
             End Select
 
-            If Not numero_DDN(txtTelefono.Text) Then MsgBox("El formato de teléfono debe ser:" _
-                           & vbNewLine & "Código de Area + Telefono (sin el 15 para celulares)", MsgBoxStyle.Information, "Telefono de cuenta mal cargado")
+            If Not numero_DDN(txtTelefono.Text) Then MsgBox(formatoTelefono, MsgBoxStyle.Information, "Telefono de cuenta mal cargado")
 
             Try
                 txtTest1.Text = Val(txtTest1.Text).ToString
@@ -482,7 +481,7 @@ Partial Public Class frmAltadeCuentas
                                 direccion = tablaContactos.Item(5, i).Value.ToString
                                 ultima_modificacion = tablaContactos.Item(22, i).Value.ToString
                                 If Not numero_DDN(telefonos) Then
-                                    MsgBox("El formato de teléfono debe ser:" & vbNewLine & "Código de Area + Telefono (sin el 15 para celulares)", 64, "Telefono de " & nombre & " " & apellido & " mal cargado")
+                                    MsgBox(formatoTelefono, MsgBoxStyle.Information, "Telefono de " & nombre & " " & apellido & " mal cargado")
                                 End If
                                 If tablaContactos.Item(22, i).Value.ToString.Trim.Length > 8 Then
 
