@@ -53,23 +53,23 @@ Partial Public Class frmAltadeCuentas
             Dim direccion As String
             Dim descripcion As String
             Dim telefonos As String
-            Dim notas_ As String
-            Dim nota As String
+            Dim vigente As String
+            Dim horas As String
             Dim email As String
             Dim sms As String
             Dim llamadas As String
-            Dim emer As String
-            Dim tecnico As String
+            Dim general As String
+            Dim emergencia As String
             Dim sms_tecnico As String
             Dim chk_mail As String
             Dim chk_sms As String
             Dim chk_llamadas As String
             Dim contrasena As String
             Dim area As String
-            Dim siempre_habilitado As String
+            Dim control_horario As String
             Dim at As String
             Dim nuevo As String
-            Dim Laenlace As String
+            Dim tipo_alarma As String
             Dim telefono1 As String
             Dim telefono2 As String
             Dim nombresin As String
@@ -78,18 +78,18 @@ Partial Public Class frmAltadeCuentas
             Dim tabla_zonas As DataTable
             Dim cuenta As String
             Dim pant As String
-            Dim fecha_baja As String
+            Dim ultima_modificacion As String
             Dim fecha_dma As String
             Dim tipo_cuenta As String
             Dim estado_cuenta As String
             Dim grupo_senal As String
             Dim nro_dia As String
-            Dim if_cu As String
-            Dim fds_x As Integer
-            Dim lun_x As Integer
+            Dim tolerancia As String
+            Dim desde_av As Integer
+            Dim hasta_av As Integer
             Dim grupo_anterior As String
-            Dim cod_cuen As String
-            cod_cuen = sqlTexto(Me.txtCodGrupoAnterior.Text)
+            Dim grupo_cuenta As String
+            grupo_cuenta = sqlTexto(Me.txtCodGrupoAnterior.Text)
             'verifico que el estado sea valido, de lo contrario me hago el gil ;)
             If Me.cmbEstado.SelectedIndex < 1 Then
                 MsgBox("Estado no válido", MsgBoxStyle.Critical, "Error...")
@@ -99,23 +99,23 @@ Partial Public Class frmAltadeCuentas
                 If cmbEstado.Text = "BORRADO" Then
                     If Clave_Baja.Text = clave_borrado Then
                         MsgBox("BORRANDO... Pres Enter", MsgBoxStyle.OkOnly)
-                        strsql = "delete from cuentas where cod_grupo='" & cod_cuen & "' and cod_cuenta ='" & sqlTexto(txtCodCuentaAnterior.Text) & "'"
+                        strsql = "delete from cuentas where cod_grupo='" & grupo_cuenta & "' and cod_cuenta ='" & sqlTexto(txtCodCuentaAnterior.Text) & "'"
                         mysql_execute(strsql)
-                        strsql = "delete from testeos where cod_grupo='" & cod_cuen & "' and cod_cuenta ='" & sqlTexto(txtCodCuentaAnterior.Text) & "'"
+                        strsql = "delete from testeos where cod_grupo='" & grupo_cuenta & "' and cod_cuenta ='" & sqlTexto(txtCodCuentaAnterior.Text) & "'"
                         mysql_execute(strsql)
-                        strsql = "delete from contactos where cod_grupo='" & cod_cuen & "' and cod_cuenta ='" & sqlTexto(txtCodCuentaAnterior.Text) & "'"
+                        strsql = "delete from contactos where cod_grupo='" & grupo_cuenta & "' and cod_cuenta ='" & sqlTexto(txtCodCuentaAnterior.Text) & "'"
                         mysql_execute(strsql)
-                        strsql = "delete from usuarios_permitidos where cod_grupo='" & cod_cuen & "' and cod_cuenta ='" & sqlTexto(txtCodCuentaAnterior.Text) & "'"
+                        strsql = "delete from usuarios_permitidos where cod_grupo='" & grupo_cuenta & "' and cod_cuenta ='" & sqlTexto(txtCodCuentaAnterior.Text) & "'"
                         mysql_execute(strsql)
-                        strsql = "delete from zonas where cod_grupo='" & cod_cuen & "' and cod_cuenta ='" & sqlTexto(txtCodCuentaAnterior.Text) & "'"
+                        strsql = "delete from zonas where cod_grupo='" & grupo_cuenta & "' and cod_cuenta ='" & sqlTexto(txtCodCuentaAnterior.Text) & "'"
                         mysql_execute(strsql)
-                        strsql = "delete from horarios_estado where cod_grupo='" & cod_cuen & "' and cod_cuenta ='" & sqlTexto(txtCodCuentaAnterior.Text) & "'"
+                        strsql = "delete from horarios_estado where cod_grupo='" & grupo_cuenta & "' and cod_cuenta ='" & sqlTexto(txtCodCuentaAnterior.Text) & "'"
                         mysql_execute(strsql)
-                        strsql = "delete from horarios_usuarios_permitidos where cod_grupo='" & cod_cuen & "' and cod_cuenta ='" & sqlTexto(txtCodCuentaAnterior.Text) & "'"
+                        strsql = "delete from horarios_usuarios_permitidos where cod_grupo='" & grupo_cuenta & "' and cod_cuenta ='" & sqlTexto(txtCodCuentaAnterior.Text) & "'"
                         mysql_execute(strsql)
-                        strsql = "delete from horarios_usuarios_permitidos where cod_grupo='" & cod_cuen & "' and cod_cuenta ='" & sqlTexto(txtCodCuentaAnterior.Text) & "'"
+                        strsql = "delete from horarios_usuarios_permitidos where cod_grupo='" & grupo_cuenta & "' and cod_cuenta ='" & sqlTexto(txtCodCuentaAnterior.Text) & "'"
                         mysql_execute(strsql)
-                        strsql = "insert into auditoria(cod_grupo,cod_cuenta,operador,fecha,dato) values ('" & cod_cuen & "','" & sqlTexto(txtCodCuentaAnterior.Text) & "','" & OPname & "','" & Format(Now, "yyyy-MM-dd HH:mm:ss") & "','BORRADO DE CUENTA')"
+                        strsql = "insert into auditoria(cod_grupo,cod_cuenta,operador,fecha,dato) values ('" & grupo_cuenta & "','" & sqlTexto(txtCodCuentaAnterior.Text) & "','" & OPname & "','" & Format(Now, "yyyy-MM-dd HH:mm:ss") & "','BORRADO DE CUENTA')"
                         mysql_execute(strsql)
                         MsgBox("BORRADO...Pres Enter", MsgBoxStyle.OkOnly)
                         btnCancelar_Click(sender, e)
@@ -130,17 +130,17 @@ Partial Public Class frmAltadeCuentas
                         Exit Sub
                     End If
                 ElseIf cmbEstado.Text = "HABILITADO" Then
-                    strsql = "insert into auditoria(cod_grupo,cod_cuenta,operador,fecha,dato) values ('" & cod_cuen & "','" & sqlTexto(txtCodCuentaAnterior.Text) & "','" & OPname & "','" & Format(Now, "yyyy-MM-dd HH:mm:ss") & "','HABILITACION DE CUENTA')"
+                    strsql = "insert into auditoria(cod_grupo,cod_cuenta,operador,fecha,dato) values ('" & grupo_cuenta & "','" & sqlTexto(txtCodCuentaAnterior.Text) & "','" & OPname & "','" & Format(Now, "yyyy-MM-dd HH:mm:ss") & "','HABILITACION DE CUENTA')"
                     mysql_execute(strsql)
                 ElseIf cmbEstado.Text <> "HABILITADO" Then
                     If Clave_Baja.Text <> clave_habilitado Then
                         MsgBox("Clave incorrecta, o estado incorrecto", MsgBoxStyle.OkOnly)
                         Exit Sub
                     End If
-                    strsql = "insert into auditoria(cod_grupo,cod_cuenta,operador,fecha,dato) values ('" & cod_cuen & "','" & sqlTexto(txtCodCuentaAnterior.Text) & "','" & OPname & "','" & Format(Now, "yyyy-MM-dd HH:mm:ss") & "','CAMBIO ESTADO DE CUENTA " & cmbEstado.Text & "')"
+                    strsql = "insert into auditoria(cod_grupo,cod_cuenta,operador,fecha,dato) values ('" & grupo_cuenta & "','" & sqlTexto(txtCodCuentaAnterior.Text) & "','" & OPname & "','" & Format(Now, "yyyy-MM-dd HH:mm:ss") & "','CAMBIO ESTADO DE CUENTA " & cmbEstado.Text & "')"
                     mysql_execute(strsql)
                     If cmbEstado.Text = "NO HABILITADO" Or cmbEstado.Text = "SUSPENDIDO" Then
-                        strsql = "update cuentas set fecha_baja = now() where cod_grupo='" & cod_cuen & "' and cod_cuenta ='" & sqlTexto(txtCodCuentaAnterior.Text) & "'"
+                        strsql = "update cuentas set fecha_baja = now() where cod_grupo='" & grupo_cuenta & "' and cod_cuenta ='" & sqlTexto(txtCodCuentaAnterior.Text) & "'"
                         mysql_execute(strsql)
                     End If
                 End If
@@ -233,7 +233,7 @@ Partial Public Class frmAltadeCuentas
             Me.Cursor = Cursors.WaitCursor
 
             tipo_cuenta = ConsultarTipoCuenta()
-            Laenlace = ConsultarTipoAlarma()
+            tipo_alarma = ConsultarTipoAlarma()
 
             estado_cuenta = CStr(Me.cmbEstado.SelectedIndex - 1)
 
@@ -268,23 +268,23 @@ Partial Public Class frmAltadeCuentas
                     Try
                         If Grilla_senales.Item(0, i).Style.BackColor = Color.Yellow Or Grilla_senales.Item(0, i).Style.BackColor = Color.Green Then
 
-                            Dim test_ As String
+                            Dim accionar_ As String
                             If .Item(1, i).Value.ToString.Trim = "SI" Or .Item(1, i).Value.ToString.Trim = "1" Then
-                                test_ = "1"
+                                accionar_ = "1"
                             Else
-                                test_ = "0"
+                                accionar_ = "0"
                             End If
-                            Dim llamadas_ As String
+                            Dim email_ As String
                             If .Item(2, i).Value.ToString.Trim = "SI" Or .Item(2, i).Value.ToString.Trim = "1" Then
-                                llamadas_ = "1"
+                                email_ = "1"
                             Else
-                                llamadas_ = "0"
+                                email_ = "0"
                             End If
-                            Dim mail_ As String
+                            Dim sms_ As String
                             If .Item(3, i).Value.ToString.Trim = "SI" Or .Item(3, i).Value.ToString.Trim = "1" Then
-                                mail_ = "1"
+                                sms_ = "1"
                             Else
-                                mail_ = "0"
+                                sms_ = "0"
                             End If
                             Dim texto As String = .Item(10, i).Value.ToString.Trim
                             Dim cod_accion = "0"
@@ -311,7 +311,7 @@ Partial Public Class frmAltadeCuentas
                             Next
 
                             strsql = "REPLACE INTO n_m_personalizada (UZ,accionar, email, sms, codigo, parametro, cod_accion, r_cod_accion, descripcion, R_codigo, R_parametro, TRestaura, cod_grupo, cod_cuenta) values ('" & _
-                                    sqlTexto(.Item(12, i).Value.ToString.Trim) & "'," & test_ & "," & llamadas_ & "," & mail_ & ",'" & _
+                                    sqlTexto(.Item(12, i).Value.ToString.Trim) & "'," & accionar_ & "," & email_ & "," & sms_ & ",'" & _
                                     sqlTexto(.Item(4, i).Value.ToString.Trim) & "','" & sqlTexto(.Item(5, i).Value.ToString.Trim) & "'," & _
                                     cod_accion & "," & r_cod_accion & ",'" & sqlTexto(.Item(9, i).Value.ToString.Trim) & "','" & _
                                     sqlTexto(.Item(6, i).Value.ToString.Trim) & "','" & sqlTexto(.Item(7, i).Value.ToString.Trim) & "'," & _
@@ -353,16 +353,16 @@ Partial Public Class frmAltadeCuentas
             Else
                 intellitest = "0"
             End If
-            Dim t_r, t_rd As String
+            Dim cambio_driver, cambio_telefono As String
             If Me.chkDriverCambiado.Checked Then
-                t_r = "1"
+                cambio_driver = "1"
             Else
-                t_r = "0"
+                cambio_driver = "0"
             End If
             If Me.chkNroTelCambiado.Checked Then
-                t_rd = "1"
+                cambio_telefono = "1"
             Else
-                t_rd = "0"
+                cambio_telefono = "0"
             End If
 
             Dim verifica_policia = "0"
@@ -376,9 +376,7 @@ Partial Public Class frmAltadeCuentas
                     contactar = "1"
             End Select
 
-            Dim _NroTexto = Me.txtTelefono.Text
-            If Not numero_DDN(_NroTexto) Then MsgBox("El formato de teléfono debe ser:" _
-                           & vbNewLine & "Código de Area + Telefono (sin el 15 para celulares)", MsgBoxStyle.Information, "Telefono de cuenta mal cargado")
+            If Not numero_DDN(txtTelefono.Text) Then MsgBox(formatoTelefono, MsgBoxStyle.Information, "Telefono de cuenta mal cargado")
 
             Try
                 txtTest1.Text = Val(txtTest1.Text).ToString
@@ -412,15 +410,15 @@ Partial Public Class frmAltadeCuentas
             If o.resultado <> 0 Then      'se entra por aca cuando es una cuenta nueva
                 strsql = "replace into cuentas(chk_cambio_driver, chk_horario,cod_cuenta,cod_grupo,tipo_alarma,nombre,apellido,tipo_doc,nro_doc,direccion,localidad,barrio,cod_postal," & _
                 "provincia,pais,telefonos,email,area,clave,claveop,fecha_alta,tipo_cuenta,cod_estado,notas,protocolo,test,test2,minorista,grupo_senales,intellitest,chk_cambio_telefono,verificar, contactar, camaraWeb, camaraUser, camaraPass" & campos_GPS & ")" & _
-                "values (" & t_r & "," & chk_hor & ",'" & sqlTexto(txtCodCuentaAnterior.Text) & "','" & grupo_anterior & "'," & _
-                    Laenlace & ",'" & sqlTexto(txtNombre.Text) & "','" & sqlTexto(txtApellido.Text) & "','" & "D.N.I.'" & ",'" & "0" & "','" & sqlTexto(txtDireccion.Text) & "','" & _
+                "values (" & cambio_driver & "," & chk_hor & ",'" & sqlTexto(txtCodCuentaAnterior.Text) & "','" & grupo_anterior & "'," & _
+                    tipo_alarma & ",'" & sqlTexto(txtNombre.Text) & "','" & sqlTexto(txtApellido.Text) & "','" & "D.N.I.'" & ",'" & "0" & "','" & sqlTexto(txtDireccion.Text) & "','" & _
                     sqlTexto(txtLocalidad.Text) & "','" & sqlTexto(txtBarrio.Text) & "','" & sqlTexto(txtCodPostal.Text) & "','" & sqlTexto(txtProvincia.Text) & "','" & "Argentina" & "','" & _
-                    sqlTexto(_NroTexto) & "','" & sqlTexto(txtMail.Text.Replace(";", "|")) & "','" & sqlTexto(txtArea.Text) & "','" & sqlTexto(txtClave.Text) & "','" & sqlTexto(txtclaveOP.Text) & "','" & _
+                    sqlTexto(txtTelefono.Text) & "','" & sqlTexto(txtMail.Text.Replace(";", "|")) & "','" & sqlTexto(txtArea.Text) & "','" & sqlTexto(txtClave.Text) & "','" & sqlTexto(txtclaveOP.Text) & "','" & _
                     Format(Now(), "yyyy-MM-dd") & "'," & tipo_cuenta & "," & _
                     estado_cuenta & ",'" & sqlTexto(txtNotas.Text) & "',' ',"
                 strsql = strsql & txtTest1.Text & "," & txtTest2.Text & _
                     ",'" & sqlTexto(cmbMinorista.Text) & "','" & grupo_senal & "','" & _
-                    intellitest & "','" & t_rd & "'," & verificar & "," & contactar & ",'" & sqlTexto(txtWebCamarasZonas.Text.Trim) & "','" & sqlTexto(txtUsuarioCamarasZonas.Text.Trim) _
+                    intellitest & "','" & cambio_telefono & "'," & verificar & "," & contactar & ",'" & sqlTexto(txtWebCamarasZonas.Text.Trim) & "','" & sqlTexto(txtUsuarioCamarasZonas.Text.Trim) _
                     & "','" & sqlTexto(txtContrasenaCamarasZonas.Text.Trim) & "'" & valores_GPS & ")"
                 Audit.Text = Audit.Text & vbNewLine & strsql & ";"
 
@@ -440,12 +438,12 @@ Partial Public Class frmAltadeCuentas
                 'modificar:
                 Dim act As String
 
-                act = "chk_horario=" & chk_hor & ",chk_cambio_driver=" & t_r & ",tipo_alarma=" & Laenlace & ",nombre='" & sqlTexto(txtNombre.Text) & "',apellido='" & sqlTexto(txtApellido.Text) & "',tipo_doc='D.N.I.',nro_doc=0 ,direccion='" _
+                act = "chk_horario=" & chk_hor & ",chk_cambio_driver=" & cambio_driver & ",tipo_alarma=" & tipo_alarma & ",nombre='" & sqlTexto(txtNombre.Text) & "',apellido='" & sqlTexto(txtApellido.Text) & "',tipo_doc='D.N.I.',nro_doc=0 ,direccion='" _
                   & sqlTexto(txtDireccion.Text) & "',localidad='" & sqlTexto(txtLocalidad.Text) & "',provincia='" & sqlTexto(txtProvincia.Text) & "', pais='Argentina', telefonos='" _
-                  & sqlTexto(_NroTexto) & "', email='" & sqlTexto(txtMail.Text.Replace(";", "|")) & "', barrio='" & sqlTexto(txtBarrio.Text) & "', area='" & sqlTexto(txtArea.Text) & "', cod_postal='" _
+                  & sqlTexto(txtTelefono.Text) & "', email='" & sqlTexto(txtMail.Text.Replace(";", "|")) & "', barrio='" & sqlTexto(txtBarrio.Text) & "', area='" & sqlTexto(txtArea.Text) & "', cod_postal='" _
                       & sqlTexto(txtCodPostal.Text) & "', clave='" & sqlTexto(txtClave.Text) & "', claveop='" & sqlTexto(txtclaveOP.Text) & "', fecha_baja='" & sqlTexto(Me.FechaBaja.Text) & "', cod_estado=" & estado_cuenta & ", tipo_cuenta=" & tipo_cuenta _
                       & ", notas='" & sqlTexto(txtNotas.Text) & "', test=" & txtTest1.Text & " , test2=" & txtTest2.Text & " , protocolo=' ', minorista='" & sqlTexto(cmbMinorista.Text) & "', grupo_senales = '" & grupo_senal _
-                      & "', intellitest = '" & intellitest & "', chk_cambio_telefono = " & t_rd & ", verificar = " & verificar & ", contactar = " & contactar & ",camaraWeb = '" & sqlTexto(txtWebCamarasZonas.Text.Trim) _
+                      & "', intellitest = '" & intellitest & "', chk_cambio_telefono = " & cambio_telefono & ", verificar = " & verificar & ", contactar = " & contactar & ",camaraWeb = '" & sqlTexto(txtWebCamarasZonas.Text.Trim) _
                       & "', camaraUser = '" & sqlTexto(txtUsuarioCamarasZonas.Text.Trim) & "', camaraPass = '" & sqlTexto(txtContrasenaCamarasZonas.Text.Trim) & "'" & actualizado_GPS
 
                 Modificar("cuentas", act, "cod_grupo='" & grupo_anterior & "' and cod_cuenta='" & sqlTexto(txtCodCuentaAnterior.Text) & "' ")
@@ -481,35 +479,35 @@ Partial Public Class frmAltadeCuentas
                                 telefonos = tablaContactos.Item(4, i).Value.ToString
                                 contrasena = tablaContactos.Item(12, i).Value.ToString
                                 direccion = tablaContactos.Item(5, i).Value.ToString
-                                fecha_baja = tablaContactos.Item(22, i).Value.ToString
+                                ultima_modificacion = tablaContactos.Item(22, i).Value.ToString
                                 If Not numero_DDN(telefonos) Then
-                                    MsgBox("El formato de teléfono debe ser:" & vbNewLine & "Código de Area + Telefono (sin el 15 para celulares)", 64, "Telefono de " & nombre & " " & apellido & " mal cargado")
+                                    MsgBox(formatoTelefono, MsgBoxStyle.Information, "Telefono de " & nombre & " " & apellido & " mal cargado")
                                 End If
                                 If tablaContactos.Item(22, i).Value.ToString.Trim.Length > 8 Then
 
                                     fecha_dma = tablaContactos.Item(22, i).Value.ToString
                                     '18/09/1983
-                                    fecha_baja = Mid(fecha_dma, 7, 4) & "/" & Mid(fecha_dma, 4, 2) & "/" & Mid(fecha_dma, 1, 2)
+                                    ultima_modificacion = Mid(fecha_dma, 7, 4) & "/" & Mid(fecha_dma, 4, 2) & "/" & Mid(fecha_dma, 1, 2)
 
                                 Else
-                                    fecha_baja = ""
+                                    ultima_modificacion = ""
                                 End If
                                 email = "0"
                                 sms = "0"
                                 llamadas = "0"
                                 habilitado = "1"
-                                emer = "0"
-                                tecnico = "0"
+                                general = "0"
+                                emergencia = "0"
                                 sms_tecnico = "0"
 
                                 If tablaContactos.Item(14, i).Value.ToString = "SI" Or tablaContactos.Item(14, i).Value.ToString = "1" Then email = "1"
                                 If tablaContactos.Item(15, i).Value.ToString = "SI" Or tablaContactos.Item(15, i).Value.ToString = "1" Then sms = "1"
                                 If tablaContactos.Item(16, i).Value.ToString = "SI" Or tablaContactos.Item(16, i).Value.ToString = "1" Then llamadas = "1"
-                                If tablaContactos.Item(19, i).Value.ToString = "SI" Or tablaContactos.Item(19, i).Value.ToString = "1" Then emer = "1"
+                                If tablaContactos.Item(19, i).Value.ToString = "SI" Or tablaContactos.Item(19, i).Value.ToString = "1" Then general = "1"
 
 
                                 '----------------
-                                If tablaContactos.Item(20, i).Value.ToString = "SI" Or tablaContactos.Item(20, i).Value.ToString = "1" Then tecnico = "1"
+                                If tablaContactos.Item(20, i).Value.ToString = "SI" Or tablaContactos.Item(20, i).Value.ToString = "1" Then emergencia = "1"
                                 If tablaContactos.Item(21, i).Value.ToString = "SI" Or tablaContactos.Item(21, i).Value.ToString = "1" Then sms_tecnico = "1"
                                 If tablaContactos.Item(0, i).Style.BackColor = Color.Red Or tablaContactos.Item(0, i).Value.ToString = "0" Then habilitado = "0"
                                 Dim cod_contacto = "0"
@@ -525,13 +523,13 @@ Partial Public Class frmAltadeCuentas
                                 If Val(cod_contacto) = 0 Then
                                     strsql = "insert into contactos(orden,nombre,apellido,telefonos,contrasena,cod_cuenta,cod_grupo,chk_email,chk_sms,chk_llamar, chk_hab, chk_general, chk_emergencia, chk_tecnico, ultima_modificacion,direccion)values ('" & codigo_contacto & "','" & nombre & "','" &
                                         apellido & "','" & telefonos & "','" & contrasena & "','" & sqlTexto(txtCodCuentaAnterior.Text) & "','" & grupo_anterior & "'," & _
-                                        email & "," & sms & ", " & llamadas & "," & habilitado & ", " & emer & ", " & tecnico & ", " & sms_tecnico & ",'" & fecha_baja _
+                                        email & "," & sms & ", " & llamadas & "," & habilitado & ", " & general & ", " & emergencia & ", " & sms_tecnico & ",'" & ultima_modificacion _
                                         & "','" & direccion & "')"
                                 Else
                                     id_contacto = tablaContactos.Item(17, i).Value.ToString.Trim
                                     strsql = "replace into contactos(cod_contacto,orden,nombre,apellido,telefonos,contrasena,cod_cuenta,cod_grupo,chk_email,chk_sms,chk_llamar, chk_hab, chk_general, chk_emergencia, chk_tecnico, ultima_modificacion,direccion)values (" & id_contacto & ",'" & codigo_contacto & "','" & nombre & "','" &
                                     apellido & "','" & telefonos & "','" & contrasena & "','" & sqlTexto(txtCodCuentaAnterior.Text) & "','" & grupo_anterior & "'," & _
-                                    email & "," & sms & ", " & llamadas & "," & habilitado & ", " & emer & ", " & tecnico & ", " & sms_tecnico & ",'" & fecha_baja _
+                                    email & "," & sms & ", " & llamadas & "," & habilitado & ", " & general & ", " & emergencia & ", " & sms_tecnico & ",'" & ultima_modificacion _
                                     & "','" & direccion & "')"
                                 End If
                                 Audit.Text = Audit.Text & vbNewLine & strsql & ";"
@@ -563,8 +561,8 @@ Partial Public Class frmAltadeCuentas
 
 
             tabla_zonas = New DataTable 'data2
-            Dim pertenece_a As String
-            Dim camara, interna, externa As String
+            Dim camara As String
+            Dim interna, externa, procede As String
             If tablaZonas.Rows.Count > 0 Then
                 For i = 0 To tablaZonas.Rows.Count - 1
                     Try
@@ -572,15 +570,15 @@ Partial Public Class frmAltadeCuentas
                             Lazona = tablaZonas.Item(1, i).Value.ToString
                             nombre = tablaZonas.Item(2, i).Value.ToString
                             descripcion = tablaZonas.Item(3, i).Value.ToString
-                            pertenece_a = tablaZonas.Item(4, i).Value.ToString
-                            externa = tablaZonas.Item(5, i).Value.ToString
+                            camara = tablaZonas.Item(4, i).Value.ToString
+                            procede = tablaZonas.Item(5, i).Value.ToString
                             habilitado = "1"
                             '----
 
                             nombre = sqlTexto(Mid(nombre, 1, 30))
                             descripcion = sqlTexto(Mid(descripcion, 1, 100))
-                            externa = Mid(externa, 1, 1)
-                            pertenece_a = sqlTexto(Mid(pertenece_a, 1, 30))
+                            procede = Mid(procede, 1, 1)
+                            camara = sqlTexto(Mid(camara, 1, 30))
 
 
 
@@ -589,18 +587,18 @@ Partial Public Class frmAltadeCuentas
                                 habilitado = "0"
                             End If
                             If tablaZonas.Item(7, i).Value.ToString.Trim = "1" Then
-                                camara = "1"
-                            Else
-                                camara = "0"
-                            End If
-                            If tablaZonas.Item(8, i).Value.ToString.Trim = "1" Then
                                 interna = "1"
                             Else
                                 interna = "0"
                             End If
+                            If tablaZonas.Item(8, i).Value.ToString.Trim = "1" Then
+                                externa = "1"
+                            Else
+                                externa = "0"
+                            End If
 
                             strsql = "replace into zonas(chk_hab,nro_zona,nombre,descripcion,cod_cuenta,cod_grupo,procede,camara,interna, externa) values (" & habilitado & ",'" &
-                                Lazona & "','" & nombre & "','" & descripcion & "','" & sqlTexto(txtCodCuentaAnterior.Text) & "','" & grupo_anterior & "','" & externa & "','" & pertenece_a & "','" & camara & "','" & interna & "')"
+                                Lazona & "','" & nombre & "','" & descripcion & "','" & sqlTexto(txtCodCuentaAnterior.Text) & "','" & grupo_anterior & "','" & procede & "','" & camara & "','" & interna & "','" & externa & "')"
                             Audit.Text = Audit.Text & vbNewLine & strsql & ";"
 
                             resp_respuesta = mysql_execute(strsql)
@@ -646,7 +644,7 @@ Partial Public Class frmAltadeCuentas
                             codigo_usuario = tablaUsuarios.Item(1, i).Value.ToString
                             nombre = tablaUsuarios.Item(2, i).Value.ToString
                             apellido = tablaUsuarios.Item(3, i).Value.ToString
-                            notas_ = tablaUsuarios.Item(4, i).Value.ToString
+                            vigente = tablaUsuarios.Item(4, i).Value.ToString
                             contrasena = tablaUsuarios.Item(6, i).Value.ToString
 
 
@@ -654,14 +652,14 @@ Partial Public Class frmAltadeCuentas
                             '----
                             nombre = sqlTexto(Mid(nombre, 1, 50))
                             apellido = sqlTexto(Mid(apellido, 1, 50))
-                            notas_ = Mid(notas_, 1, 2)
+                            vigente = Mid(vigente, 1, 2)
                             contrasena = sqlTexto(Mid(contrasena, 1, 30))
 
 
                             If habilitado = "1" Then
-                                siempre_habilitado = tablaUsuarios.Item(5, i).Value.ToString
+                                control_horario = tablaUsuarios.Item(5, i).Value.ToString
                             Else
-                                siempre_habilitado = "NO"
+                                control_horario = "NO"
                             End If
                             Dim indice = "0"
                             Try
@@ -675,11 +673,11 @@ Partial Public Class frmAltadeCuentas
                             End Try
                             If Val(indice) = 0 Then
                                 strsql = "insert into usuarios_permitidos(usuario_numero,nombre,apellido,vigente,control_horario,palabra_secreta,cod_cuenta,cod_grupo,chk_hab,tipo_usuario) values (" & _
-                                    codigo_usuario & ",'" & nombre & "','" & apellido & "','" & notas_ & "','" & siempre_habilitado & "','" & contrasena & "','" & sqlTexto(txtCodCuentaAnterior.Text) & "','" & grupo_anterior _
+                                    codigo_usuario & ",'" & nombre & "','" & apellido & "','" & vigente & "','" & control_horario & "','" & contrasena & "','" & sqlTexto(txtCodCuentaAnterior.Text) & "','" & grupo_anterior _
                                     & "'," & habilitado & ",'" & tipo_usuario & "')"
                             Else
                                 strsql = "replace into usuarios_permitidos(cod_usuario_permitido,usuario_numero,nombre,apellido,vigente,control_horario,palabra_secreta,cod_cuenta,cod_grupo,chk_hab,tipo_usuario) values ( " & _
-                                    indice & "," & codigo_usuario & ",'" & nombre & "','" & apellido & "','" & notas_ & "','" & siempre_habilitado & "','" & contrasena & "','" & sqlTexto(txtCodCuentaAnterior.Text) & "','" & grupo_anterior _
+                                    indice & "," & codigo_usuario & ",'" & nombre & "','" & apellido & "','" & vigente & "','" & control_horario & "','" & contrasena & "','" & sqlTexto(txtCodCuentaAnterior.Text) & "','" & grupo_anterior _
                                     & "'," & habilitado & ",'" & tipo_usuario & "')"
                             End If
 
@@ -694,38 +692,38 @@ Partial Public Class frmAltadeCuentas
                                 End Select
                             End While
 
-                            Dim num_tel, clave_dtmf, ext_x As String
+                            Dim num_tel, clave_dtmf, periodo As String
                             Dim oid As String
                             Dim lid, mi_bpm_user As String
-                            Dim erconum, demodo, texis As String
-                            texis = ""
+                            Dim texto, imei, caller_id As String
+                            caller_id = ""
                             oid = "0"
-                            ext_x = "60"
+                            periodo = "60"
                             clave_dtmf = "0000"
-                            erconum = "No informado"
-                            demodo = "ZZZZZZZZZZZZZZZ"
+                            texto = "No informado"
+                            imei = "ZZZZZZZZZZZZZZZ"
                             mi_bpm_user = "PIRRW"
 
                             Try
-                                texis = Mid(tablaUsuarios.Item(8, i).Value.ToString.Trim, 1, 25)
+                                caller_id = Mid(tablaUsuarios.Item(8, i).Value.ToString.Trim, 1, 25)
                                 clave_dtmf = Mid(tablaUsuarios.Item(9, i).Value.ToString, 1, 4)
-                                ext_x = Mid(tablaUsuarios.Item(10, i).Value.ToString, 1, 4)
-                                erconum = Mid(tablaUsuarios.Item(11, i).Value.ToString, 1, 100)
+                                periodo = Mid(tablaUsuarios.Item(10, i).Value.ToString, 1, 4)
+                                texto = Mid(tablaUsuarios.Item(11, i).Value.ToString, 1, 100)
                                 oid = Val(tablaUsuarios.Item(13, i).Value.ToString).ToString.Trim
-                                demodo = Mid(tablaUsuarios.Item(17, i).Value.ToString, 1, 15)
+                                imei = Mid(tablaUsuarios.Item(17, i).Value.ToString, 1, 15)
                                 mi_bpm_user = Mid(tablaUsuarios.Item(18, i).Value.ToString, 1, 10)
                             Catch
                             End Try
                             lid = "0"         'por ahora no grabo el lid
-                            If texis <> "" And (tablaUsuarios.Item(7, i).Value.ToString.Trim = "SI" Or tablaUsuarios.Item(7, i).Value.ToString.Trim = "1") Then
+                            If caller_id <> "" And (tablaUsuarios.Item(7, i).Value.ToString.Trim = "SI" Or tablaUsuarios.Item(7, i).Value.ToString.Trim = "1") Then
                                 If oid = "0" Then
                                     strsql = "insert into n_isis (usuario_permitido,nombre,apellido,periodo,claveDTMF,Caller_Id,texto,linea_entrada,cod_cuenta,cod_grupo,imei, bpm_usuario) values (" & codigo_usuario & ",'" & nombre & " ','" &
-                                        apellido & " ','" & ext_x & "','" & clave_dtmf & "','" & texis & "','" & erconum & "','" & lid & "','" & _
-                                        sqlTexto(txtCodCuentaAnterior.Text) & "','" & grupo_anterior & "','" & demodo & "','" & mi_bpm_user & "')"
+                                        apellido & " ','" & periodo & "','" & clave_dtmf & "','" & caller_id & "','" & texto & "','" & lid & "','" & _
+                                        sqlTexto(txtCodCuentaAnterior.Text) & "','" & grupo_anterior & "','" & imei & "','" & mi_bpm_user & "')"
                                 Else
                                     strsql = "update n_isis set usuario_permitido = " & codigo_usuario & ", nombre = '" & nombre & "', apellido = '" & _
-                                        apellido & "', periodo = '" & ext_x & "', claveDTMF = '" & clave_dtmf & "', Caller_Id = '" & texis & "', texto = '" & _
-                                        erconum & "', bpm_usuario = '" & mi_bpm_user & "' where id = " & oid
+                                        apellido & "', periodo = '" & periodo & "', claveDTMF = '" & clave_dtmf & "', Caller_Id = '" & caller_id & "', texto = '" & _
+                                        texto & "', bpm_usuario = '" & mi_bpm_user & "' where id = " & oid
                                 End If
 
                                 Audit.Text = Audit.Text & vbNewLine & strsql & ";"
@@ -798,15 +796,15 @@ Partial Public Class frmAltadeCuentas
 
 
                             apellido = Mid(tmpHorarios.Item(2, i).Value.ToString, 1, 5)   'hora desde
-                            nota = tmpHorarios.Item(3, i).Value.ToString    'horas
-                            nota = nota.Replace(",", ".")
+                            horas = tmpHorarios.Item(3, i).Value.ToString    'horas
+                            horas = horas.Replace(",", ".")
                             email = Mid(tmpHorarios.Item(4, i).Value.ToString, 1, 5)       'hora hasta
-                            if_cu = tmpHorarios.Item(5, i).Value.ToString   'tolerancia
+                            tolerancia = tmpHorarios.Item(5, i).Value.ToString   'tolerancia
 
 
-                            strsql = "insert into horarios_usuarios_permitidos(horas, usuario_numero,dia,entrada,salida,tolerancia,cod_cuenta,cod_grupo,nro_dia) values (" & nota & "," & codigo_usuario & ",'" & nombre & "','" & _
+                            strsql = "insert into horarios_usuarios_permitidos(horas, usuario_numero,dia,entrada,salida,tolerancia,cod_cuenta,cod_grupo,nro_dia) values (" & horas & "," & codigo_usuario & ",'" & nombre & "','" & _
                                 apellido & "','" & email & "','" & _
-                                if_cu & "','" & sqlTexto(txtCodCuentaAnterior.Text) & "','" & grupo_anterior & "'," & nro_dia & ")"
+                                tolerancia & "','" & sqlTexto(txtCodCuentaAnterior.Text) & "','" & grupo_anterior & "'," & nro_dia & ")"
                             If nombre <> "*" Then
                                 Audit.Text = Audit.Text & vbNewLine & strsql & ";"
                                 resp_respuesta = mysql_execute(strsql)
@@ -872,15 +870,15 @@ Partial Public Class frmAltadeCuentas
                         End Select
 
                         apellido = tablaHP.Item(2, i).Value.ToString  'hora desde
-                        nota = tablaHP.Item(3, i).Value.ToString      'horas
+                        horas = tablaHP.Item(3, i).Value.ToString      'horas
                         email = tablaHP.Item(4, i).Value.ToString     'hora hasta
                         email = Mid(email, 1, 5)
 
-                        if_cu = tablaHP.Item(5, i).Value.ToString   'tolerancia
+                        tolerancia = tablaHP.Item(5, i).Value.ToString   'tolerancia
 
 
-                        fds_x = 0
-                        lun_x = 0
+                        desde_av = 0
+                        hasta_av = 0
                         habilitado = "1"
                         Try
                             If tablaHP.Item(0, i).Style.BackColor = Color.Red Or tablaHP.Item(0, i).Value.ToString = "0" Then
@@ -889,16 +887,16 @@ Partial Public Class frmAltadeCuentas
                         Catch
                         End Try
                         If nombre = Mid(Format(Now, "ddd"), 1, 2) And apellido < Format(Now, "HH:mm") Then
-                            fds_x = DatePart("d", Now)    'fin de semana del día
+                            desde_av = DatePart("d", Now)    'día del mes
                         End If
                         If nombre = Mid(Format(Now, "ddd"), 1, 2) And email < Format(Now, "HH:mm") Then
-                            lun_x = DatePart("d", Now)
+                            hasta_av = DatePart("d", Now)
                         End If
 
                         strsql = "replace into horarios_estado(dia,nro_dia,horas, desde,hasta,tolerancia,cod_cuenta,cod_grupo,desdeAV,hastaAV,chk_hab) values ('" & nombre & "','" & _
-                            nro_dia & "'," & nota.Replace(",", ".") & ",'" & apellido & "','" & email & "','" & _
-                            if_cu & "','" & sqlTexto(txtCodCuentaAnterior.Text) & "','" & grupo_anterior & "'," & _
-                            fds_x & "," & lun_x & "," & habilitado & ")"
+                            nro_dia & "'," & horas.Replace(",", ".") & ",'" & apellido & "','" & email & "','" & _
+                            tolerancia & "','" & sqlTexto(txtCodCuentaAnterior.Text) & "','" & grupo_anterior & "'," & _
+                            desde_av & "," & hasta_av & "," & habilitado & ")"
                         Audit.Text = Audit.Text & vbNewLine & strsql & ";"
 
                         resp_respuesta = mysql_execute(strsql)
