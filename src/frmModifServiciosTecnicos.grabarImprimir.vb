@@ -8,8 +8,6 @@ Partial Public Class frmModifServiciosTecnicos
         Dim strsql_instert As String
         Dim resp As Integer
 
-        Dim LeeRs9 As New DataTable
-
         MENSAJES.ForeColor = Color.Black
 
         ' Account text is expected as "GGG-CCCC", where characters 1-3 are the group and 5-8 the
@@ -251,7 +249,7 @@ Partial Public Class frmModifServiciosTecnicos
         Dim Auxi2 As String
 
         Dim LeeRs As New DataTable
-        Dim LeeRs9 As New DataTable
+        Dim LeeRsZonas As New DataTable
 
         strsql = ""
 
@@ -355,9 +353,9 @@ Partial Public Class frmModifServiciosTecnicos
         ' contain that word exactly once and in lower case. Replace is case-sensitive by default,
         ' and any other "where" in the text would also receive the installer clause.
         If Minorista_loged <> "" Then
-            Dim wherehaceine As String
-            wherehaceine = " where cod_instalador = '" & MySqlHelper.EscapeString(Minorista_loged) & "' and "
-            strsql = Replace(strsql, "where", wherehaceine)
+            Dim where_instalador As String
+            where_instalador = " where cod_instalador = '" & MySqlHelper.EscapeString(Minorista_loged) & "' and "
+            strsql = Replace(strsql, "where", where_instalador)
         End If
 
         Debug.Print("STRSQL" & strsql)
@@ -451,8 +449,8 @@ Partial Public Class frmModifServiciosTecnicos
                 motivobaja = "motivo baja: " & motivo_baja
                 Dim observaciones As String
                 observaciones = "observaciones: " & comentarios
-                Dim AuxiElse As String
-                AuxiElse = "cod falla: " & falla & " --- dispositivo : " & dispositivo & " --- zona/modo: " & zona_modo & " --- factura: " & nro_factura & "  --- importe: " & importe_total
+                Dim falla_factura As String
+                falla_factura = "cod falla: " & falla & " --- dispositivo : " & dispositivo & " --- zona/modo: " & zona_modo & " --- factura: " & nro_factura & "  --- importe: " & importe_total
                 Dim material As String
                 material = "materiales: " & materiales_usados
                 Dim mano_de_obra As String
@@ -466,7 +464,7 @@ Partial Public Class frmModifServiciosTecnicos
                 reporte_servicio = reporte_servicio & motivoalta & vbNewLine
                 reporte_servicio = reporte_servicio & motivobaja & vbNewLine
                 reporte_servicio = reporte_servicio & observaciones & vbNewLine
-                reporte_servicio = reporte_servicio & AuxiElse & vbNewLine
+                reporte_servicio = reporte_servicio & falla_factura & vbNewLine
                 reporte_servicio = reporte_servicio & material & vbNewLine
                 reporte_servicio = reporte_servicio & mano_de_obra & vbNewLine
                 reporte_servicio = reporte_servicio & vbNewLine
@@ -480,17 +478,17 @@ Partial Public Class frmModifServiciosTecnicos
                                 "' order by nro_zona"
                 ' There is one zone query per service, ordered by zone number, so an account with
                 ' several services has its zones listed once per service.
-                OpenRS(LeeRs9, strsql_zona)
+                OpenRS(LeeRsZonas, strsql_zona)
 
                 Dim linea_zonas As String = ""
-                If LeeRs9.Rows.Count > 0 Then
-                    For ind = 0 To LeeRs9.Rows.Count - 1
+                If LeeRsZonas.Rows.Count > 0 Then
+                    For ind = 0 To LeeRsZonas.Rows.Count - 1
                         Dim Auxinro_zona As String
                         Dim Auxinombre As String
                         Dim Auxidesc As String
-                        Auxinro_zona = LeeRs9.Rows(ind)("nro_zona").ToString
-                        Auxinombre = LeeRs9.Rows(ind)("nombre").ToString
-                        Auxidesc = LeeRs9.Rows(ind)("descripcion").ToString
+                        Auxinro_zona = LeeRsZonas.Rows(ind)("nro_zona").ToString
+                        Auxinombre = LeeRsZonas.Rows(ind)("nombre").ToString
+                        Auxidesc = LeeRsZonas.Rows(ind)("descripcion").ToString
                         linea_zonas = linea_zonas & "Zona Numero: " & Auxinro_zona & "  --- Zona Nombre: " & Auxinombre
                         If Auxidesc <> "" Then
                             linea_zonas = linea_zonas & "  ---- Zona descripcion: " & Auxidesc
@@ -505,7 +503,7 @@ Partial Public Class frmModifServiciosTecnicos
                 Write(1, reporte_servicio)
 
                 ' Emptied so that no rows from this account remain before the next zone query.
-                LeeRs9.Clear()
+                LeeRsZonas.Clear()
 
             Next
         Else
