@@ -5,7 +5,6 @@ Partial Public Class frmModifServiciosTecnicos
 
     Private Sub Cmdgrabaservice_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Cmdgrabaservice.Click
         Dim strsql As String
-        Dim strsql_instert As String
         Dim resp As Integer
 
         MENSAJES.ForeColor = Color.Black
@@ -81,7 +80,7 @@ Partial Public Class frmModifServiciosTecnicos
             ' 12. Under a comma-decimal culture ToString prints 12.5 as "12,5", and the Replace
             ' turns it back into "12.5" for SQL. manual_auto keeps one character: "Manual" gives
             ' "M", and a blank gives a single space.
-            strsql_instert = "insert into services (fechapedido, " & _
+            strsql = "insert into services (fechapedido, " & _
                              "cod_grupo, cod_cuenta,cod_operador," & _
                              "cod_instalador, cod_tecnico, cod_tipo_service, cod_estado, fechaatendido, fechaterminado, " & _
                              "fechavencegarantia, fecha_alarma, motivo_alta,motivo_baja, " & _
@@ -107,7 +106,6 @@ Partial Public Class frmModifServiciosTecnicos
                              Val(Txtimporte.Text).ToString.Replace(",", ".") & ",'" & _
                              MySqlHelper.EscapeString(Mid(Txtauto_solicitado.Text.Trim & " ", 1, 1)) & "','" & _
                              MySqlHelper.EscapeString(txtcod_comercial.Text) & "')"
-            strsql = strsql_instert
             Debug.Print(strsql)
             mysql_execute(strsql)
 
@@ -242,7 +240,6 @@ Partial Public Class frmModifServiciosTecnicos
         Dim strsql As String
         Dim strsql_zona As String
         Dim Linea As Integer
-        Dim reporte As String
         Dim archivo As String
         Dim mensaje As String
         Dim Auxi1 As String
@@ -272,9 +269,7 @@ Partial Public Class frmModifServiciosTecnicos
         End If
 
 
-        Dim estadox As String
-        estadox = estado.Text
-        Select Case estadox
+        Select Case estado.Text
             Case "P"
             Case "T"
             Case "C"
@@ -342,11 +337,9 @@ Partial Public Class frmModifServiciosTecnicos
 
         archivo = ruta & Linea & punto
 
-        reporte = ruta
-
         ' The name is the folder, then the account text (or "_todos_"), then " - ", the timestamp
         ' and ".txt".
-        archivo = reporte & cuenta_buscar.Text & " - " & fechax & ".txt"
+        archivo = ruta & cuenta_buscar.Text & " - " & fechax & ".txt"
         FileOpen(1, archivo, OpenMode.Output)
 
         ' The installer filter is added by replacing the text "where", so each query above must

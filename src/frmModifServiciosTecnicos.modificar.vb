@@ -12,13 +12,11 @@ Partial Public Class frmModifServiciosTecnicos
         Dim rsNomTipoAlarma As New DataTable
         Dim rsEstadoCuenta As New DataTable
         Dim dsAuxGeneric As New DataTable
-        Dim strSQl, vGrupo, vCuenta As String
+        Dim strSQl As String
 
-        vGrupo = NomGrupo
-        vCuenta = cuenta
         'buscar registro por : cod cuenta y cod grupo
         strSQl = "select intellitest, telefonos, email, minorista, direccion, barrio, localidad, cod_postal," _
-                    & "provincia, pais, nombre, apellido, tipo_cuenta, tipo_alarma, cod_estado from cuentas where cod_cuenta='" & MySqlHelper.EscapeString(If(vCuenta, "")) & "' and cod_grupo='" & MySqlHelper.EscapeString(If(vGrupo, "")) & "'"
+                    & "provincia, pais, nombre, apellido, tipo_cuenta, tipo_alarma, cod_estado from cuentas where cod_cuenta='" & MySqlHelper.EscapeString(If(cuenta, "")) & "' and cod_grupo='" & MySqlHelper.EscapeString(If(NomGrupo, "")) & "'"
 
         Call OpenRS(rsGeneric, strSQl)
 
@@ -34,8 +32,8 @@ Partial Public Class frmModifServiciosTecnicos
                     .cmbTipoCuenta.Text = rsTipoCuenta.Rows.Item(0).Item("nom_tipo_cuenta").ToString
                 End If
 
-                ' cmbGrupo shows C_minorista in place of the group passed in. vGrupo was copied
-                ' before this, so the query above used the value that was passed.
+                ' cmbGrupo shows C_minorista in place of the group passed in. The query above
+                ' used the value that was passed.
                 .cmbGrupo.Text = C_minorista
 
                 ' A non-empty C_minorista also locks the group combo.
