@@ -60,7 +60,7 @@ Partial Public Class frmModifServiciosTecnicos
 
         ' MsgBox returns 1 for OK and 2 for Cancel.
         resp = MsgBox("Seguro quiere grabar este servicio  " & Txtcod_service.Text & " ? ", MsgBoxStyle.OkCancel)
-        If resp = 2 Then
+        If resp = vbCancel Then
             Exit Sub
         End If
         'FECHAS VACIAS
@@ -140,7 +140,7 @@ Partial Public Class frmModifServiciosTecnicos
             ' (1) abandons the save, while Cancel (2) goes on with the update.
             If Val(Txtcod_service.Text) <> Val(Txtultimoleido.Text) Then
                 resp = MsgBox(" Está tratando de grabar un registro no leido anterirmente ", MsgBoxStyle.OkCancel)
-                If resp = 1 Then
+                If resp = vbOK Then
                     Exit Sub
                 End If
             End If

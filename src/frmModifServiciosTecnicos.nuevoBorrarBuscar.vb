@@ -103,7 +103,6 @@ Partial Public Class frmModifServiciosTecnicos
         Dim resp As Integer
         Dim rs As New DataTable
         Dim existe As Object
-        Dim x As MsgBoxStyle
         Dim i As Integer
         Dim strsql As String
 
@@ -115,7 +114,7 @@ Partial Public Class frmModifServiciosTecnicos
             Exit Sub
         End If
 
-        resp = MsgBox("Seguro quiere borrar el servicio tecnico " & Txtcod_service.Text & " ?", x.OkCancel, i)
+        resp = MsgBox("Seguro quiere borrar el servicio tecnico " & Txtcod_service.Text & " ?", MsgBoxStyle.OkCancel, i)
         ' Only Cancel aborts. Closing an OkCancel box also returns Cancel.
         If resp = vbCancel Then Exit Sub
 
