@@ -142,14 +142,14 @@ Public Class frmNovedades
 
     Private Sub cmdSend_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdSend.Click
         Dim fila As Integer
-        Dim comput, direc, espacio_escuela As String
+        Dim comput, direc, email As String
 
         ' si la tabla esta vacia no hace nada 
 
         Try
             ' Reading row 0 doubles as the empty-grid check: with no rows or a null cell this
             ' throws, and the handler stops before Excel is started.
-            espacio_escuela = faltadetest.Item(8, 0).Value.ToString
+            email = faltadetest.Item(8, 0).Value.ToString
         Catch
             MsgBox("Debe generar primero el reporte")
             Exit Sub
@@ -170,7 +170,6 @@ Public Class frmNovedades
         Dim Fechar As String
         Dim Hrr As String
         Dim Cuenta, Descripcion, Fechah, Min, estado, razon, minor, NombreCli, correo, Señal As String
-        Dim pusodirec As String
         Dim objxl As Microsoft.Office.Interop.Excel.Application
 
 
@@ -186,9 +185,9 @@ Public Class frmNovedades
         fila = 1
 
         Cta_recset = 1
-        espacio_escuela = ""
-        espacio_escuela = faltadetest.Item(8, 0).Value.ToString.Trim
-        Cta_actual_comp = espacio_escuela
+        email = ""
+        email = faltadetest.Item(8, 0).Value.ToString.Trim
+        Cta_actual_comp = email
         comput = Cta_actual_comp
 
         ' File names look like "<e-mail> -  dd_MM_yy HH_mm.xlsx"; the e-mail goes into the name
@@ -207,9 +206,6 @@ Public Class frmNovedades
         Catch
             FileClose(1)
         End Try
-
-        pusodirec = direc
-
 
         ext = ".xlsx"
 
@@ -243,7 +239,7 @@ Public Class frmNovedades
             Status = faltadetest.Item(5, Cta_recset).Value.ToString
             minor = faltadetest.Item(6, Cta_recset).Value.ToString
             NombreCli = faltadetest.Item(7, Cta_recset).Value.ToString
-            espacio_escuela = faltadetest.Item(8, Cta_recset).Value.ToString.Trim
+            email = faltadetest.Item(8, Cta_recset).Value.ToString.Trim
 
             correo = faltadetest.Item(9, Cta_recset).Value.ToString.Trim
             Señal = faltadetest.Item(10, Cta_recset).Value.ToString.Trim
@@ -253,7 +249,7 @@ Public Class frmNovedades
             fila = fila + 1
 
 
-            If Trim(Cta_actual_comp) = Trim(espacio_escuela) And Cta_recset <= faltadetest.Rows.Count - 1 Then
+            If Trim(Cta_actual_comp) = Trim(email) And Cta_recset <= faltadetest.Rows.Count - 1 Then
 
                 objxl.Cells(fila, 1).Value = Cuenta
                 objxl.Cells(fila, 2).Value = Descripcion
@@ -263,11 +259,11 @@ Public Class frmNovedades
                 objxl.Cells(fila, 6).Value = Status
                 objxl.Cells(fila, 7).Value = minor
                 objxl.Cells(fila, 8).Value = NombreCli
-                objxl.Cells(fila, 9).Value = espacio_escuela
+                objxl.Cells(fila, 9).Value = email
                 objxl.Cells(fila, 10).Value = correo
                 objxl.Cells(fila, 11).Value = Señal
 
-                Cta_actual_comp = espacio_escuela
+                Cta_actual_comp = email
 
             Else
 
@@ -275,11 +271,11 @@ Public Class frmNovedades
 
                 ' A row with an empty e-mail closes out the current recipient's workbook instead
                 ' of starting a new one.
-                If espacio_escuela = "" Then
+                If email = "" Then
 
                     comput = Cta_actual_comp
 
-                    Cta_actual_comp = espacio_escuela
+                    Cta_actual_comp = email
                     nom_arch = comput & " - " & Hoy_arh
                     archivo = direc & nom_arch & ext
 
@@ -312,7 +308,7 @@ Public Class frmNovedades
 
                     comput = Cta_actual_comp
 
-                    Cta_actual_comp = espacio_escuela
+                    Cta_actual_comp = email
                     nom_arch = comput & " - " & Hoy_arh
                     archivo = direc & nom_arch & ext
 
@@ -366,7 +362,7 @@ Public Class frmNovedades
                     objxl.Cells(fila, 6).Value = Status
                     objxl.Cells(fila, 7).Value = minor
                     objxl.Cells(fila, 8).Value = NombreCli
-                    objxl.Cells(fila, 9).Value = espacio_escuela
+                    objxl.Cells(fila, 9).Value = email
                     objxl.Cells(fila, 10).Value = correo
                     objxl.Cells(fila, 11).Value = Señal
 
@@ -495,7 +491,7 @@ Public Class frmNovedades
 
         gen_archivo.Enabled = False
 
-        Dim Cta, Estado, Fecha, Descr, Minoc, Nombre, cta_last As String
+        Dim Cta, Estado, Fecha, Descr, Minoc, Nombre As String
         Dim i As Integer
 
         Dim datos As String
@@ -530,7 +526,6 @@ Public Class frmNovedades
         Cta = faltadetest.Item(0, i).Value.ToString
         Estado = faltadetest.Item(1, i).Value.ToString
         Fecha = faltadetest.Item(2, i).Value.ToString
-        cta_last = Fecha
 
         Try
             Restablece = faltadetest.Item(3, i).Value.ToString
@@ -554,7 +549,7 @@ Public Class frmNovedades
         Nombre = faltadetest.Item(7, i).Value.ToString
         Senial = faltadetest.Item(8, i).Value.ToString
 
-        datos = Cta & "," & Estado & "," & cta_last & "," & Detall_last & "," & Descr & "," & Status & "," & Minoc & "," & Nombre & "," & Senial
+        datos = Cta & "," & Estado & "," & Fecha & "," & Detall_last & "," & Descr & "," & Status & "," & Minoc & "," & Nombre & "," & Senial
 
         PrintLine(1, datos)
 
