@@ -236,7 +236,6 @@ Public Class frmAbonadosEntorno
         Dim ruta As String
         Dim ruta_completa As String
         Dim ruta_reportes As String
-        Dim carpeta As String
         Dim fila As Integer
         Dim codigo As String
         Dim estado As String
@@ -246,7 +245,7 @@ Public Class frmAbonadosEntorno
         Dim Direccion As String
         Dim barrio As String
         Dim minorista As String
-        Dim Columna As Integer
+        Dim fila_excel As Integer
         Dim fila_texto As String
         Dim l_cuenta As String
         Dim l_estado As String
@@ -291,9 +290,9 @@ Public Class frmAbonadosEntorno
             objxl.Cells(1, 7).Value = "Barrio"
             objxl.Cells(1, 8).Value = "Minorista"
 
-            ' Columna is the worksheet row. It starts at 1 so the first account lands on row 2,
+            ' fila_excel is the worksheet row. It starts at 1 so the first account lands on row 2,
             ' under the headings.
-            Columna = 1
+            fila_excel = 1
             fila = 0
             fila_texto = ""
             While fila < Cuentas.Rows.Count
@@ -312,17 +311,17 @@ Public Class frmAbonadosEntorno
                 l_barrio = "      Barrio: " + barrio + vbNewLine
                 l_minorista = "         min: " + minorista + vbNewLine
                 fila = fila + 1
-                Columna = Columna + 1
+                fila_excel = fila_excel + 1
                 ' Counts down one per exported row.
                 Me.fila.Text = Val(Me.fila.Text) - 1
-                objxl.Cells(Columna, 1).Value = codigo
-                objxl.Cells(Columna, 2).Value = estado
-                objxl.Cells(Columna, 3).Value = fecha_alta
-                objxl.Cells(Columna, 4).Value = apellido
-                objxl.Cells(Columna, 5).Value = nombre
-                objxl.Cells(Columna, 6).Value = Direccion
-                objxl.Cells(Columna, 7).Value = barrio
-                objxl.Cells(Columna, 8).Value = minorista
+                objxl.Cells(fila_excel, 1).Value = codigo
+                objxl.Cells(fila_excel, 2).Value = estado
+                objxl.Cells(fila_excel, 3).Value = fecha_alta
+                objxl.Cells(fila_excel, 4).Value = apellido
+                objxl.Cells(fila_excel, 5).Value = nombre
+                objxl.Cells(fila_excel, 6).Value = Direccion
+                objxl.Cells(fila_excel, 7).Value = barrio
+                objxl.Cells(fila_excel, 8).Value = minorista
                 ' The text report puts two line breaks before each account block.
                 fila_texto = fila_texto + vbNewLine + vbNewLine + l_cuenta + l_Apellido_Nombre + l_Direccion + l_barrio + l_minorista
 
@@ -349,11 +348,10 @@ Public Class frmAbonadosEntorno
                 FileClose(1)
             End Try
 
-            carpeta = ruta_reportes
             Try
                 ' MkDir fails when the folder already exists, and that error is ignored. Only the
                 ' last level of the path is created.
-                MkDir(carpeta) ' Crea el directorio
+                MkDir(ruta_reportes) ' Crea el directorio
             Catch
             End Try
             extencion = ".xlsx"
