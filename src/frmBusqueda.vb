@@ -36,7 +36,7 @@ Friend Class frmBusqueda
         End Try
 
         ' The contact criterion is shown only when the logged retailer is blank, "RON" or "CMC".
-        If CStr(Minorista_loged.Trim) = "" Or CStr(Minorista_loged) = "RON" Or CStr(Minorista_loged) = "CMC" Then
+        If Minorista_loged.Trim = "" Or Minorista_loged = "RON" Or Minorista_loged = "CMC" Then
             Criterio7.Visible = True
         Else
             Criterio7.Visible = False
@@ -183,28 +183,28 @@ Friend Class frmBusqueda
 
         If Criterio0.Checked = True Then
 
-            Dim bb As Boolean = False
+            Dim busca As Boolean = False
 
-            Dim nn As Boolean = False
+            Dim valido As Boolean = False
             ' Account-code rule. With a dash, the search runs only when at least two characters
             ' follow the first dash. Without a dash, it needs three or more characters. For
             ' example, "12-3" does not search, while "12-34" and "123" do.
-            nn = InStr(txtBuscar.Text, "-") > 0
+            valido = InStr(txtBuscar.Text, "-") > 0
 
-            Dim nnn As Boolean = nn
-            If nn = False Then
+            Dim tiene_guion As Boolean = valido
+            If valido = False Then
                 If txtBuscar.Text.Length > 2 Then
-                    nn = True
+                    valido = True
                 End If
             End If
 
 
-            If nn = True Then
-                bb = True
-                If nnn Then
-                    bb = (Len(Microsoft.VisualBasic.Right(txtBuscar.Text, Len(txtBuscar.Text) - InStr(txtBuscar.Text, "-"))) >= 2)
+            If valido = True Then
+                busca = True
+                If tiene_guion Then
+                    busca = (Len(Microsoft.VisualBasic.Right(txtBuscar.Text, Len(txtBuscar.Text) - InStr(txtBuscar.Text, "-"))) >= 2)
                 End If
-                If bb Then
+                If busca Then
                     criterio = 0
                 End If
             End If
