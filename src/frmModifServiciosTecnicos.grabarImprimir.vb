@@ -5,10 +5,7 @@ Partial Public Class frmModifServiciosTecnicos
 
     Private Sub Cmdgrabaservice_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Cmdgrabaservice.Click
         Dim strsql As String
-        Dim strsql_instert As String
         Dim resp As Integer
-
-        Dim LeeRs9 As New DataTable
 
         MENSAJES.ForeColor = Color.Black
 
@@ -63,7 +60,7 @@ Partial Public Class frmModifServiciosTecnicos
 
         ' MsgBox returns 1 for OK and 2 for Cancel.
         resp = MsgBox("Seguro quiere grabar este servicio  " & Txtcod_service.Text & " ? ", MsgBoxStyle.OkCancel)
-        If resp = 2 Then
+        If resp = vbCancel Then
             Exit Sub
         End If
         'FECHAS VACIAS
@@ -83,7 +80,7 @@ Partial Public Class frmModifServiciosTecnicos
             ' 12. Under a comma-decimal culture ToString prints 12.5 as "12,5", and the Replace
             ' turns it back into "12.5" for SQL. manual_auto keeps one character: "Manual" gives
             ' "M", and a blank gives a single space.
-            strsql_instert = "insert into services (fechapedido, " & _
+            strsql = "insert into services (fechapedido, " & _
                              "cod_grupo, cod_cuenta,cod_operador," & _
                              "cod_instalador, cod_tecnico, cod_tipo_service, cod_estado, fechaatendido, fechaterminado, " & _
                              "fechavencegarantia, fecha_alarma, motivo_alta,motivo_baja, " & _
@@ -109,7 +106,6 @@ Partial Public Class frmModifServiciosTecnicos
                              Val(Txtimporte.Text).ToString.Replace(",", ".") & ",'" & _
                              MySqlHelper.EscapeString(Mid(Txtauto_solicitado.Text.Trim & " ", 1, 1)) & "','" & _
                              MySqlHelper.EscapeString(txtcod_comercial.Text) & "')"
-            strsql = strsql_instert
             Debug.Print(strsql)
             mysql_execute(strsql)
 
@@ -144,7 +140,7 @@ Partial Public Class frmModifServiciosTecnicos
             ' (1) abandons the save, while Cancel (2) goes on with the update.
             If Val(Txtcod_service.Text) <> Val(Txtultimoleido.Text) Then
                 resp = MsgBox(" Está tratando de grabar un registro no leido anterirmente ", MsgBoxStyle.OkCancel)
-                If resp = 1 Then
+                If resp = vbOK Then
                     Exit Sub
                 End If
             End If
@@ -244,14 +240,13 @@ Partial Public Class frmModifServiciosTecnicos
         Dim strsql As String
         Dim strsql_zona As String
         Dim Linea As Integer
-        Dim reporte As String
         Dim archivo As String
         Dim mensaje As String
         Dim Auxi1 As String
         Dim Auxi2 As String
 
         Dim LeeRs As New DataTable
-        Dim LeeRs9 As New DataTable
+        Dim LeeRsZonas As New DataTable
 
         strsql = ""
 
@@ -274,9 +269,7 @@ Partial Public Class frmModifServiciosTecnicos
         End If
 
 
-        Dim estadox As String
-        estadox = estado.Text
-        Select Case estadox
+        Select Case estado.Text
             Case "P"
             Case "T"
             Case "C"
@@ -344,20 +337,18 @@ Partial Public Class frmModifServiciosTecnicos
 
         archivo = ruta & Linea & punto
 
-        reporte = ruta
-
         ' The name is the folder, then the account text (or "_todos_"), then " - ", the timestamp
         ' and ".txt".
-        archivo = reporte & cuenta_buscar.Text & " - " & fechax & ".txt"
+        archivo = ruta & cuenta_buscar.Text & " - " & fechax & ".txt"
         FileOpen(1, archivo, OpenMode.Output)
 
         ' The installer filter is added by replacing the text "where", so each query above must
         ' contain that word exactly once and in lower case. Replace is case-sensitive by default,
         ' and any other "where" in the text would also receive the installer clause.
         If Minorista_loged <> "" Then
-            Dim wherehaceine As String
-            wherehaceine = " where cod_instalador = '" & MySqlHelper.EscapeString(Minorista_loged) & "' and "
-            strsql = Replace(strsql, "where", wherehaceine)
+            Dim where_instalador As String
+            where_instalador = " where cod_instalador = '" & MySqlHelper.EscapeString(Minorista_loged) & "' and "
+            strsql = Replace(strsql, "where", where_instalador)
         End If
 
         Debug.Print("STRSQL" & strsql)
@@ -451,8 +442,8 @@ Partial Public Class frmModifServiciosTecnicos
                 motivobaja = "motivo baja: " & motivo_baja
                 Dim observaciones As String
                 observaciones = "observaciones: " & comentarios
-                Dim AuxiElse As String
-                AuxiElse = "cod falla: " & falla & " --- dispositivo : " & dispositivo & " --- zona/modo: " & zona_modo & " --- factura: " & nro_factura & "  --- importe: " & importe_total
+                Dim falla_factura As String
+                falla_factura = "cod falla: " & falla & " --- dispositivo : " & dispositivo & " --- zona/modo: " & zona_modo & " --- factura: " & nro_factura & "  --- importe: " & importe_total
                 Dim material As String
                 material = "materiales: " & materiales_usados
                 Dim mano_de_obra As String
@@ -466,7 +457,7 @@ Partial Public Class frmModifServiciosTecnicos
                 reporte_servicio = reporte_servicio & motivoalta & vbNewLine
                 reporte_servicio = reporte_servicio & motivobaja & vbNewLine
                 reporte_servicio = reporte_servicio & observaciones & vbNewLine
-                reporte_servicio = reporte_servicio & AuxiElse & vbNewLine
+                reporte_servicio = reporte_servicio & falla_factura & vbNewLine
                 reporte_servicio = reporte_servicio & material & vbNewLine
                 reporte_servicio = reporte_servicio & mano_de_obra & vbNewLine
                 reporte_servicio = reporte_servicio & vbNewLine
@@ -480,17 +471,17 @@ Partial Public Class frmModifServiciosTecnicos
                                 "' order by nro_zona"
                 ' There is one zone query per service, ordered by zone number, so an account with
                 ' several services has its zones listed once per service.
-                OpenRS(LeeRs9, strsql_zona)
+                OpenRS(LeeRsZonas, strsql_zona)
 
                 Dim linea_zonas As String = ""
-                If LeeRs9.Rows.Count > 0 Then
-                    For ind = 0 To LeeRs9.Rows.Count - 1
+                If LeeRsZonas.Rows.Count > 0 Then
+                    For ind = 0 To LeeRsZonas.Rows.Count - 1
                         Dim Auxinro_zona As String
                         Dim Auxinombre As String
                         Dim Auxidesc As String
-                        Auxinro_zona = LeeRs9.Rows(ind)("nro_zona").ToString
-                        Auxinombre = LeeRs9.Rows(ind)("nombre").ToString
-                        Auxidesc = LeeRs9.Rows(ind)("descripcion").ToString
+                        Auxinro_zona = LeeRsZonas.Rows(ind)("nro_zona").ToString
+                        Auxinombre = LeeRsZonas.Rows(ind)("nombre").ToString
+                        Auxidesc = LeeRsZonas.Rows(ind)("descripcion").ToString
                         linea_zonas = linea_zonas & "Zona Numero: " & Auxinro_zona & "  --- Zona Nombre: " & Auxinombre
                         If Auxidesc <> "" Then
                             linea_zonas = linea_zonas & "  ---- Zona descripcion: " & Auxidesc
@@ -505,7 +496,7 @@ Partial Public Class frmModifServiciosTecnicos
                 Write(1, reporte_servicio)
 
                 ' Emptied so that no rows from this account remain before the next zone query.
-                LeeRs9.Clear()
+                LeeRsZonas.Clear()
 
             Next
         Else
