@@ -119,16 +119,16 @@ Public Class frmSenales
 
     Public Sub inisenales()
         'Llenamos los combos que contienen las plantillas disponibles
-        Dim tablambo As New DataTable
+        Dim tabla_plantillas As New DataTable
         strsql = "select cod_grupal, descripcion from n_m_grupos order by descripcion "
-        OpenRS(tablambo, strsql)
-        If tablambo.Rows.Count > 0 Then
+        OpenRS(tabla_plantillas, strsql)
+        If tabla_plantillas.Rows.Count > 0 Then
             cmbPlantillas.Items.Clear()
             cmbBasado.Items.Clear()
             Dim x As Integer
-            For x = 0 To tablambo.Rows.Count - 1
-                cmbPlantillas.Items.Add("[" & tablambo.Rows(x).Item("cod_grupal").ToString & "] " & tablambo.Rows(x).Item("descripcion").ToString)
-                cmbBasado.Items.Add("[" & tablambo.Rows(x).Item("cod_grupal").ToString & "] " & tablambo.Rows(x).Item("descripcion").ToString)
+            For x = 0 To tabla_plantillas.Rows.Count - 1
+                cmbPlantillas.Items.Add("[" & tabla_plantillas.Rows(x).Item("cod_grupal").ToString & "] " & tabla_plantillas.Rows(x).Item("descripcion").ToString)
+                cmbBasado.Items.Add("[" & tabla_plantillas.Rows(x).Item("cod_grupal").ToString & "] " & tabla_plantillas.Rows(x).Item("descripcion").ToString)
             Next
             ' Placeholders are added last. If the query returns no rows, the old items are not
             ' cleared and stay in the combos.
