@@ -243,15 +243,15 @@ Public Class frmSenales
         plantilla = Mid(plantilla, 2, 3)
         Dim tablero As New DataTable
         Dim accionable As New DataTable
-        Dim tabla As String
+        Dim sql As String
         Dim acciones1, acciones2 As DataGridViewComboBoxColumn
         Dim y As Integer
 
         With Grilla
             iniTabla(Grilla, "CODIGO, PARAM, Descripción, TIPO, COD_Acción, COD_R, PARAM_R, Min., R_COD_Acción", "60,60,160,40,70,50,70,35,70", "")
 
-            tabla = "select nom_accion,cod_accion from acciones"
-            OpenRS(accionable, tabla)
+            sql = "select nom_accion,cod_accion from acciones"
+            OpenRS(accionable, sql)
             If accionable.Rows.Count > 0 Then
                 acciones1 = New DataGridViewComboBoxColumn
                 acciones2 = New DataGridViewComboBoxColumn
@@ -279,9 +279,9 @@ Public Class frmSenales
 
             ' The join on r_cod_accion is an inner join, so rows whose restore action is not in
             ' acciones are left out. A missing cod_accion is still kept by the left join.
-            tabla = "select mg.*, acc.nom_accion, ac1.nom_Accion as nom_Accion1 from n_m_grupal mg left join acciones acc on mg.cod_accion=acc.cod_accion join acciones ac1 on mg.r_cod_accion=ac1.cod_accion where mg.cod_grupal='" & SqlText(plantilla) & "'"
+            sql = "select mg.*, acc.nom_accion, ac1.nom_Accion as nom_Accion1 from n_m_grupal mg left join acciones acc on mg.cod_accion=acc.cod_accion join acciones ac1 on mg.r_cod_accion=ac1.cod_accion where mg.cod_grupal='" & SqlText(plantilla) & "'"
 
-            OpenRS(tablero, tabla)
+            OpenRS(tablero, sql)
             If tablero.Rows.Count > 0 Then
                 ProgressBar.Maximum = tablero.Rows.Count
                 .RowCount = tablero.Rows.Count
