@@ -9,7 +9,7 @@ Public Class frmVerifica_senales_exceso
         Dim dt As New DataTable
         Dim dt2 As New DataTable
         Dim fecha_ini, mes, dia, sql, cod_grupo, cod_cuenta As String
-        Dim sub_mes, py_anio As Integer
+        Dim nro_dia, nro_mes As Integer
         ' Fixed-width yyyyMMddHHmmss text sorts in time order, as the string comparison below
         ' needs.
         fecha_ini = Format(DateAdd("d", -1, Now), "yyyyMMddHHmmss")
@@ -31,12 +31,12 @@ Public Class frmVerifica_senales_exceso
         ' dot decimal separator.
         sql &= " group by cod_grupo, cod_cuenta having count(*) > " & Val(cantidad_x_dia.Text).ToString(System.Globalization.CultureInfo.InvariantCulture)
         OpenRS(dt, sql)
-        py_anio = Now.Month
-        sub_mes = Now.Day
-        If sub_mes > 1 Then
-            sub_mes = sub_mes - 1
-        ElseIf py_anio > 1 Then
-            py_anio = py_anio - 1
+        nro_mes = Now.Month
+        nro_dia = Now.Day
+        If nro_dia > 1 Then
+            nro_dia = nro_dia - 1
+        ElseIf nro_mes > 1 Then
+            nro_mes = nro_mes - 1
         End If
         ' Clears old results; each match fills the blank last row, then adds another.
         tabla.RowCount = 1
