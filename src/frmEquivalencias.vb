@@ -96,14 +96,14 @@ Public Class frmEquivalencias
     End Sub
 
     Private Sub btnAgregaGraba_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAgregaGraba.Click
-        Dim newid As Int32
+        Dim resultado As Int32
         With DatosEquivalencias
-            newid = -1
+            resultado = -1
             ' Only an ID of exactly -1, set by Nuevo and after each save or delete, inserts a new
             ' row. Any other value updates the row with that ID.
             If Val(txtID.Text) = -1 Then
                 strsql = "insert into equivalencias(in_drv,in_cuenta, out_grupo,out_cuenta) values('" & SqlTexto(txtDriver.Text) & "','" & SqlTexto(txtCI.Text.Trim) & "','" & SqlTexto(cmbGS.Text.Trim) & "','" & SqlTexto(txtCS.Text.Trim) & "')"
-                newid = mysql_execute(strsql)
+                resultado = mysql_execute(strsql)
                 ' The grid is reloaded after an insert so that the new row shows the ID the
                 ' database assigned.
                 traegrilla()
@@ -114,17 +114,17 @@ Public Class frmEquivalencias
                 txtCS.Text = ""
                 ' mysql_execute gives the rows written, -1 on error: that is shown in the error
                 ' message.
-                If newid >= 0 Then
+                If resultado >= 0 Then
                     MsgBox("Creada con exito")
                 Else
-                    MsgBox("Error al grabar " & newid.ToString)
+                    MsgBox("Error al grabar " & resultado.ToString)
                 End If
             Else
                 strsql = "update equivalencias set in_drv = '" & SqlTexto(txtDriver.Text) & "', in_cuenta = '" & SqlTexto(txtCI.Text.Trim) & "', out_grupo = '" & SqlTexto(cmbGS.Text.Trim) & "', out_cuenta = '" & SqlTexto(txtCS.Text.Trim) & "' where id = '" & SqlTexto(txtID.Text) & "'"
-                newid = mysql_execute(strsql)
+                resultado = mysql_execute(strsql)
                 ' A saved update changes the matching grid row in place instead of reloading. The
                 ' row keeps its position even if in_cuenta changed, until the next reload.
-                If newid >= 0 Then
+                If resultado >= 0 Then
                     For i = 0 To DatosEquivalencias.RowCount - 1
                         If Val(txtID.Text) = Val(DatosEquivalencias.Item(0, i).Value.ToString) Then
                             .Item(1, i).Value = txtDriver.Text.Trim
@@ -135,10 +135,10 @@ Public Class frmEquivalencias
                         End If
                     Next
                 End If
-                If newid >= 0 Then
+                If resultado >= 0 Then
                     MsgBox("Actualizada con exito")
                 Else
-                    MsgBox("Error al grabar " & newid.ToString)
+                    MsgBox("Error al grabar " & resultado.ToString)
                 End If
             End If
         End With
