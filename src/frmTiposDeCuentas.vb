@@ -103,18 +103,18 @@ L0:
     End Sub
 
     Private Sub cmbTiposdeCuentas_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmbTiposdeCuentas.Click
-        Dim Qdoc As New DataTable
+        Dim tabla As New DataTable
         Dim sql As String
         sql = "select * from tipo_cuenta where nom_tipo_cuenta =" & Chr(34) & MySqlHelper.EscapeString(cmbTiposdeCuentas.Text) & Chr(34)
-        OpenRS(Qdoc, sql)
+        OpenRS(tabla, sql)
         ' With no match, the edit fields keep their earlier contents.
-        If Qdoc.Rows.Count > 0 Then
+        If tabla.Rows.Count > 0 Then
             lblnombre.Enabled = True
             lbldescripcion.Enabled = True
             txtNombre.Enabled = True
             txtDescripcion.Enabled = True
-            txtNombre.Text = Qdoc.Rows(0).Item("nom_tipo_cuenta").ToString
-            txtDescripcion.Text = Qdoc.Rows(0).Item("descripcion").ToString
+            txtNombre.Text = tabla.Rows(0).Item("nom_tipo_cuenta").ToString
+            txtDescripcion.Text = tabla.Rows(0).Item("descripcion").ToString
 
         End If
         txtNombre.Focus()
