@@ -43,9 +43,9 @@ Public Class frmTipoAlarma
     End Sub
 
     Private Sub btnEliminar_Click(sender As System.Object, e As System.EventArgs) Handles btnEliminar.Click
-        ' Any error jumps to L0 and shows its message, so the audit row and the list refresh are
-        ' skipped.
-        On Error GoTo L0
+        ' Any error jumps to errores and shows its message, so the audit row and the list refresh
+        ' are skipped.
+        On Error GoTo errores
         strsql = "delete from alarmas where nom_alarma =" & Chr(39) & MySqlHelper.EscapeString(cmbTiposDeAlarmas.Text) & Chr(39)
         mysql_execute(strsql)
         audit.Text = strsql
@@ -63,12 +63,12 @@ Public Class frmTipoAlarma
         txtNombre.Text = ""
         txtDescripcion.Text = ""
         Exit Sub
-L0:
+errores:
         MsgBox(Err.Description, MsgBoxStyle.Critical)
     End Sub
 
     Private Sub btnActualizar_Click(sender As System.Object, e As System.EventArgs) Handles btnActualizar.Click
-        On Error GoTo L0
+        On Error GoTo errores
         ' The row is found by the combo's text (the old name), while txtNombre supplies the new
         ' one.
         strsql = "update alarmas set nom_alarma='" & MySqlHelper.EscapeString(UCase(txtNombre.Text)) & "', Descripcion='" & MySqlHelper.EscapeString(txtDescripcion.Text) & "' where nom_alarma =" & Chr(39) & MySqlHelper.EscapeString(cmbTiposDeAlarmas.Text) & Chr(39)
@@ -88,7 +88,7 @@ L0:
         txtNombre.Text = ""
         txtDescripcion.Text = ""
         Exit Sub
-L0:
+errores:
         MsgBox(Err.Description, MsgBoxStyle.Critical)
     End Sub
 

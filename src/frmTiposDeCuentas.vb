@@ -48,7 +48,7 @@ Public Class frmTiposDeCuentas
     Private Sub btnEliminar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnEliminar.Click
         ' Any failure jumps to the message box. If the delete succeeds but the audit insert fails,
         ' the row stays deleted with no audit entry and the list is not refreshed.
-        On Error GoTo L0
+        On Error GoTo errores
         Dim sql As String
         ' Matches on the combo's text, which may be typed rather than picked from the list.
         sql = "delete from tipo_cuenta where nom_tipo_cuenta ='" & MySqlHelper.EscapeString(cmbTiposdeCuentas.Text) & "'"
@@ -69,13 +69,13 @@ Public Class frmTiposDeCuentas
         txtNombre.Text = ""
         txtDescripcion.Text = ""
         Exit Sub
-L0:
+errores:
         MsgBox(Err.Description, MsgBoxStyle.Critical)
 
     End Sub
 
     Private Sub btnActualizar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnActualizar.Click
-        On Error GoTo L0
+        On Error GoTo errores
         Dim sql As String
         ' The WHERE clause uses the combo text as the old name, so a rename still finds the row.
         sql = "update tipo_cuenta set nom_tipo_cuenta='" & MySqlHelper.EscapeString(UCase(txtNombre.Text)) & "', Descripcion='" & MySqlHelper.EscapeString(txtDescripcion.Text) & "' where nom_tipo_cuenta ='" & MySqlHelper.EscapeString(cmbTiposdeCuentas.Text) & "'"
@@ -97,7 +97,7 @@ L0:
         txtNombre.Text = ""
         txtDescripcion.Text = ""
         Exit Sub
-L0:
+errores:
         MsgBox(Err.Description, MsgBoxStyle.Critical)
 
     End Sub
