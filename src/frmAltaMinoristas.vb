@@ -65,10 +65,10 @@ Public Class frmAltaMinoristas
         ' retailer yet, or a single one, which LlenaCombo_obj does not list) is left as it is.
         If cmbMinorista.Items.Count > 0 Then cmbMinorista.SelectedIndex = 0
     End Sub
-    Sub TraeDatos(ByVal NomGrupo As String)
+    Sub TraeDatos(ByVal CodMinorista As String)
         Dim rstemp1 As New DataTable
         rstemp1.Clear()
-        strsql = "select * from minoristas where cod_minorista='" & SqlSeguro(NomGrupo) & "' limit 1"
+        strsql = "select * from minoristas where cod_minorista='" & SqlSeguro(CodMinorista) & "' limit 1"
         OpenRS(rstemp1, strsql)
         If rstemp1.Rows.Count > 0 Then
             txtNombre.Text = rstemp1.Rows(0)("nom_minorista").ToString
