@@ -12,11 +12,11 @@ Friend Class frmNota
         Else
             ' txtCuenta holds "group-account" as set on load; cuenta(0) is the group and cuenta(1)
             ' the account code, so text without a dash makes cuenta(1) throw.
-            Dim cuenta() As String = Split(txtCuenta.Text.ToString, "-")
+            Dim cuenta() As String = Split(txtCuenta.Text, "-")
 
             ' txtCodNota starts at "0" and is hidden; zero means a new note is inserted, any other
             ' value replaces the row with that cod_nota.
-            If Val(txtCodNota.Text.ToString) = 0 Then
+            If Val(txtCodNota.Text) = 0 Then
 
                 If dtpDesde.Value.ToString <> "" And dtpHasta.Value.ToString <> "" Then
                     ' Date parts are joined without zero padding, so month 3, day 5 at 9:07:00
