@@ -119,16 +119,16 @@ Public Class frmSenales
 
     Public Sub inisenales()
         'Llenamos los combos que contienen las plantillas disponibles
-        Dim tablambo As New DataTable
+        Dim tabla_plantillas As New DataTable
         strsql = "select cod_grupal, descripcion from n_m_grupos order by descripcion "
-        OpenRS(tablambo, strsql)
-        If tablambo.Rows.Count > 0 Then
+        OpenRS(tabla_plantillas, strsql)
+        If tabla_plantillas.Rows.Count > 0 Then
             cmbPlantillas.Items.Clear()
             cmbBasado.Items.Clear()
             Dim x As Integer
-            For x = 0 To tablambo.Rows.Count - 1
-                cmbPlantillas.Items.Add("[" & tablambo.Rows(x).Item("cod_grupal").ToString & "] " & tablambo.Rows(x).Item("descripcion").ToString)
-                cmbBasado.Items.Add("[" & tablambo.Rows(x).Item("cod_grupal").ToString & "] " & tablambo.Rows(x).Item("descripcion").ToString)
+            For x = 0 To tabla_plantillas.Rows.Count - 1
+                cmbPlantillas.Items.Add("[" & tabla_plantillas.Rows(x).Item("cod_grupal").ToString & "] " & tabla_plantillas.Rows(x).Item("descripcion").ToString)
+                cmbBasado.Items.Add("[" & tabla_plantillas.Rows(x).Item("cod_grupal").ToString & "] " & tabla_plantillas.Rows(x).Item("descripcion").ToString)
             Next
             ' Placeholders are added last. If the query returns no rows, the old items are not
             ' cleared and stay in the combos.
@@ -243,15 +243,15 @@ Public Class frmSenales
         plantilla = Mid(plantilla, 2, 3)
         Dim tablero As New DataTable
         Dim accionable As New DataTable
-        Dim tabla As String
+        Dim sql As String
         Dim acciones1, acciones2 As DataGridViewComboBoxColumn
         Dim y As Integer
 
         With Grilla
             iniTabla(Grilla, "CODIGO, PARAM, Descripción, TIPO, COD_Acción, COD_R, PARAM_R, Min., R_COD_Acción", "60,60,160,40,70,50,70,35,70", "")
 
-            tabla = "select nom_accion,cod_accion from acciones"
-            OpenRS(accionable, tabla)
+            sql = "select nom_accion,cod_accion from acciones"
+            OpenRS(accionable, sql)
             If accionable.Rows.Count > 0 Then
                 acciones1 = New DataGridViewComboBoxColumn
                 acciones2 = New DataGridViewComboBoxColumn
@@ -279,9 +279,9 @@ Public Class frmSenales
 
             ' The join on r_cod_accion is an inner join, so rows whose restore action is not in
             ' acciones are left out. A missing cod_accion is still kept by the left join.
-            tabla = "select mg.*, acc.nom_accion, ac1.nom_Accion as nom_Accion1 from n_m_grupal mg left join acciones acc on mg.cod_accion=acc.cod_accion join acciones ac1 on mg.r_cod_accion=ac1.cod_accion where mg.cod_grupal='" & SqlText(plantilla) & "'"
+            sql = "select mg.*, acc.nom_accion, ac1.nom_Accion as nom_Accion1 from n_m_grupal mg left join acciones acc on mg.cod_accion=acc.cod_accion join acciones ac1 on mg.r_cod_accion=ac1.cod_accion where mg.cod_grupal='" & SqlText(plantilla) & "'"
 
-            OpenRS(tablero, tabla)
+            OpenRS(tablero, sql)
             If tablero.Rows.Count > 0 Then
                 ProgressBar.Maximum = tablero.Rows.Count
                 .RowCount = tablero.Rows.Count

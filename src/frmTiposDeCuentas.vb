@@ -48,7 +48,7 @@ Public Class frmTiposDeCuentas
     Private Sub btnEliminar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnEliminar.Click
         ' Any failure jumps to the message box. If the delete succeeds but the audit insert fails,
         ' the row stays deleted with no audit entry and the list is not refreshed.
-        On Error GoTo L0
+        On Error GoTo errores
         Dim sql As String
         ' Matches on the combo's text, which may be typed rather than picked from the list.
         sql = "delete from tipo_cuenta where nom_tipo_cuenta ='" & MySqlHelper.EscapeString(cmbTiposdeCuentas.Text) & "'"
@@ -69,13 +69,13 @@ Public Class frmTiposDeCuentas
         txtNombre.Text = ""
         txtDescripcion.Text = ""
         Exit Sub
-L0:
+errores:
         MsgBox(Err.Description, MsgBoxStyle.Critical)
 
     End Sub
 
     Private Sub btnActualizar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnActualizar.Click
-        On Error GoTo L0
+        On Error GoTo errores
         Dim sql As String
         ' The WHERE clause uses the combo text as the old name, so a rename still finds the row.
         sql = "update tipo_cuenta set nom_tipo_cuenta='" & MySqlHelper.EscapeString(UCase(txtNombre.Text)) & "', Descripcion='" & MySqlHelper.EscapeString(txtDescripcion.Text) & "' where nom_tipo_cuenta ='" & MySqlHelper.EscapeString(cmbTiposdeCuentas.Text) & "'"
@@ -97,24 +97,24 @@ L0:
         txtNombre.Text = ""
         txtDescripcion.Text = ""
         Exit Sub
-L0:
+errores:
         MsgBox(Err.Description, MsgBoxStyle.Critical)
 
     End Sub
 
     Private Sub cmbTiposdeCuentas_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmbTiposdeCuentas.Click
-        Dim Qdoc As New DataTable
+        Dim tabla As New DataTable
         Dim sql As String
         sql = "select * from tipo_cuenta where nom_tipo_cuenta =" & Chr(34) & MySqlHelper.EscapeString(cmbTiposdeCuentas.Text) & Chr(34)
-        OpenRS(Qdoc, sql)
+        OpenRS(tabla, sql)
         ' With no match, the edit fields keep their earlier contents.
-        If Qdoc.Rows.Count > 0 Then
+        If tabla.Rows.Count > 0 Then
             lblnombre.Enabled = True
             lbldescripcion.Enabled = True
             txtNombre.Enabled = True
             txtDescripcion.Enabled = True
-            txtNombre.Text = Qdoc.Rows(0).Item("nom_tipo_cuenta").ToString
-            txtDescripcion.Text = Qdoc.Rows(0).Item("descripcion").ToString
+            txtNombre.Text = tabla.Rows(0).Item("nom_tipo_cuenta").ToString
+            txtDescripcion.Text = tabla.Rows(0).Item("descripcion").ToString
 
         End If
         txtNombre.Focus()
