@@ -14,7 +14,7 @@
 
 SET NAMES utf8mb4;
 
--- Accounts. frmAltadeCuentas.2.vb, frmModifServiciosTecnicos.4.vb,
+-- Accounts. frmAltadeCuentas.grabar.vb, frmModifServiciosTecnicos.modificar.vb,
 -- frmAbonadosEntorno.vb, frmFiltros.vb, frmFiltrosVer.vb,
 -- frmVerifica_senales_exceso.vb.  REPLACE INTO relies on (cod_grupo,cod_cuenta).
 CREATE TABLE IF NOT EXISTS cuentas (
@@ -65,7 +65,7 @@ CREATE TABLE IF NOT EXISTS cuentas (
   PRIMARY KEY (cod_grupo, cod_cuenta)
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
--- frmAltadeCuentas.2.vb (REPLACE INTO testeos(cod_cuenta,cod_grupo), delete).
+-- frmAltadeCuentas.grabar.vb (REPLACE INTO testeos(cod_cuenta,cod_grupo), delete).
 CREATE TABLE IF NOT EXISTS testeos (
   cod_grupo   VARCHAR(10) NOT NULL,
   cod_cuenta  VARCHAR(10) NOT NULL,
@@ -74,7 +74,7 @@ CREATE TABLE IF NOT EXISTS testeos (
   PRIMARY KEY (cod_grupo, cod_cuenta)
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
--- Account contacts.  frmAltadeCuentas.2.vb: INSERT without cod_contacto,
+-- Account contacts.  frmAltadeCuentas.grabar.vb: INSERT without cod_contacto,
 -- REPLACE with the id read back from the grid.
 CREATE TABLE IF NOT EXISTS contactos (
   cod_contacto         INT          NOT NULL AUTO_INCREMENT,
@@ -97,7 +97,7 @@ CREATE TABLE IF NOT EXISTS contactos (
   PRIMARY KEY (cod_contacto)
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
--- Users allowed to arm/disarm.  frmAltadeCuentas.2.vb; the id name
+-- Users allowed to arm/disarm.  frmAltadeCuentas.grabar.vb; the id name
 -- cod_usuario_permitido is also special-cased in Module1.LlenarGrid.
 CREATE TABLE IF NOT EXISTS usuarios_permitidos (
   cod_usuario_permitido INT          NOT NULL AUTO_INCREMENT,
@@ -114,7 +114,7 @@ CREATE TABLE IF NOT EXISTS usuarios_permitidos (
   PRIMARY KEY (cod_usuario_permitido)
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
--- ISIS / phone users.  frmAltadeCuentas.2.vb (INSERT without id,
+-- ISIS / phone users.  frmAltadeCuentas.grabar.vb (INSERT without id,
 -- UPDATE ... WHERE id = <read-back id>).
 CREATE TABLE IF NOT EXISTS n_isis (
   id                 INT          NOT NULL AUTO_INCREMENT,
@@ -133,8 +133,8 @@ CREATE TABLE IF NOT EXISTS n_isis (
   PRIMARY KEY (id)
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
--- Zones.  frmAltadeCuentas.2.vb (REPLACE INTO on the natural key),
--- frmModifServiciosTecnicos.3.vb (SELECT * ... ORDER BY nro_zona).
+-- Zones.  frmAltadeCuentas.grabar.vb (REPLACE INTO on the natural key),
+-- frmModifServiciosTecnicos.grabarImprimir.vb (SELECT * ... ORDER BY nro_zona).
 -- procede/camara are wide enough for the values as the client actually
 -- binds them (externa -> procede, pertenece_a -> camara).
 CREATE TABLE IF NOT EXISTS zonas (
@@ -151,7 +151,7 @@ CREATE TABLE IF NOT EXISTS zonas (
   PRIMARY KEY (cod_grupo, cod_cuenta, nro_zona)
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
--- Account schedule.  frmAltadeCuentas.2.vb marks rows chk_hab=2, REPLACEs
+-- Account schedule.  frmAltadeCuentas.grabar.vb marks rows chk_hab=2, REPLACEs
 -- the grid rows, then deletes rows still at 2; a surrogate id keeps several
 -- ranges per day possible.
 CREATE TABLE IF NOT EXISTS horarios_estado (
@@ -170,7 +170,7 @@ CREATE TABLE IF NOT EXISTS horarios_estado (
   PRIMARY KEY (id)
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
--- Per-user schedule.  frmAltadeCuentas.2.vb (delete by user, insert).
+-- Per-user schedule.  frmAltadeCuentas.grabar.vb (delete by user, insert).
 CREATE TABLE IF NOT EXISTS horarios_usuarios_permitidos (
   id              INT          NOT NULL AUTO_INCREMENT,
   cod_grupo       VARCHAR(10)  NOT NULL,
@@ -185,7 +185,7 @@ CREATE TABLE IF NOT EXISTS horarios_usuarios_permitidos (
   PRIMARY KEY (id)
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
--- Per-account signal overrides.  frmAltadeCuentas.2.vb (REPLACE INTO,
+-- Per-account signal overrides.  frmAltadeCuentas.grabar.vb (REPLACE INTO,
 -- delete by codigo+parametro+account).
 CREATE TABLE IF NOT EXISTS n_m_personalizada (
   cod_grupo     VARCHAR(10)  NOT NULL,
@@ -205,7 +205,7 @@ CREATE TABLE IF NOT EXISTS n_m_personalizada (
   PRIMARY KEY (cod_grupo, cod_cuenta, codigo, parametro)
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
--- Signal templates (headers).  frmAltadeCuentas.2.vb, frmSenales.vb.
+-- Signal templates (headers).  frmAltadeCuentas.grabar.vb, frmSenales.vb.
 CREATE TABLE IF NOT EXISTS n_m_grupos (
   cod_grupal   VARCHAR(10)  NOT NULL,
   descripcion  VARCHAR(100) NULL,
@@ -389,7 +389,7 @@ CREATE TABLE IF NOT EXISTS grupos (
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
 -- Account types.  frmTiposDeCuentas.vb (INSERT without key),
--- frmModifServiciosTecnicos.4.vb (WHERE tipo_cuenta=<number>).
+-- frmModifServiciosTecnicos.modificar.vb (WHERE tipo_cuenta=<number>).
 CREATE TABLE IF NOT EXISTS tipo_cuenta (
   tipo_cuenta      INT          NOT NULL AUTO_INCREMENT,
   nom_tipo_cuenta  VARCHAR(100) NULL,
@@ -398,7 +398,7 @@ CREATE TABLE IF NOT EXISTS tipo_cuenta (
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
 -- Alarm types.  frmTipoAlarma.vb (INSERT without key),
--- frmModifServiciosTecnicos.4.vb (WHERE tipo_alarma=<number>).
+-- frmModifServiciosTecnicos.modificar.vb (WHERE tipo_alarma=<number>).
 CREATE TABLE IF NOT EXISTS alarmas (
   tipo_alarma  INT          NOT NULL AUTO_INCREMENT,
   nom_alarma   VARCHAR(100) NULL,
@@ -406,7 +406,7 @@ CREATE TABLE IF NOT EXISTS alarmas (
   PRIMARY KEY (tipo_alarma)
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
--- Account states.  frmModifServiciosTecnicos.4.vb.
+-- Account states.  frmModifServiciosTecnicos.modificar.vb.
 CREATE TABLE IF NOT EXISTS cuenta_estados (
   cod_estado  INT         NOT NULL,
   nom_estado  VARCHAR(50) NULL,
@@ -434,7 +434,7 @@ CREATE TABLE IF NOT EXISTS minoristas (
   PRIMARY KEY (cod_minorista)
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
--- Technical service orders.  frmModifServiciosTecnicos.2/.3/.4.vb
+-- Technical service orders.  frmModifServiciosTecnicos.nuevoBorrarBuscar / .grabarImprimir / .modificar.vb
 -- (INSERT without cod_service, ORDER BY cod_service DESC, Val(cod_service)).
 CREATE TABLE IF NOT EXISTS services (
   cod_service         INT           NOT NULL AUTO_INCREMENT,
@@ -469,7 +469,7 @@ CREATE TABLE IF NOT EXISTS services (
 
 -- Audit trail, written by most forms.  cod_cuenta is wide because
 -- frmGrupos.vb stores "'<operator name>'" there; dato holds whole
--- transcripts of a save (frmAltadeCuentas.2.vb:933).
+-- transcripts of a save (frmAltadeCuentas.grabar.vb:933).
 CREATE TABLE IF NOT EXISTS auditoria (
   id          INT          NOT NULL AUTO_INCREMENT,
   cod_grupo   VARCHAR(10)  NULL,
