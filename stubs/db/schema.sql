@@ -3,11 +3,11 @@
 -- stubs/AdminServer (the Admin web service stand-in) and the client's own SQL
 -- (sent through abrirGenerico / ejecutaGenerico) use.  Loaded by stubs/start.sh.
 --
--- Started from the lead's draft (design/schema-draft.sql, derived from the client's
--- SQL).  Added for the server: derechos / grupos / mayorista in n_operadores,
--- horarios in minoristas, the event columns of log_eventos, comment text in the
--- log_comentarios_* tables, and the tables configuracion, tipo_usuario,
--- tipo_parametro, estados_service, codigos_activacion, sms_salientes.
+-- Derived from the client's SQL.  Added for the server: derechos / grupos /
+-- mayorista in n_operadores, horarios in minoristas, the event columns of
+-- log_eventos, comment text in the log_comentarios_* tables, and the tables
+-- configuracion, tipo_usuario, tipo_parametro, estados_service,
+-- codigos_activacion, sms_salientes.
 --
 -- Run with lower_case_table_names=1 and a non-strict sql_mode (stubs/start.sh does).
 -- ---------------------------------------------------------------------------
