@@ -1,4 +1,4 @@
-' Stand-in for the missing Admin web service: its 11 operations (design/server-contract.md),
+' Stand-in for the missing Admin web service: its 11 operations,
 ' each computed from the MariaDB database of stubs/db. Values go to SQL as MySqlCommand
 ' parameters; the scope conditions (OpSqlGr / OpSqlMi) and the SQL text of abrirGenerico /
 ' ejecutaGenerico are SQL by contract and run as received. Items marked GUESS are readings
@@ -309,7 +309,7 @@ Module Operaciones
             o.minDateTime = CStr(Escalar("select ifnull(date_format(min(`datetime`), '%Y-%m-%d %H:%i:%s'), '') from log_eventos where cod_grupo = @p0 and cod_cuenta = @p1", grupo, cuenta))
         End If
 
-        ' The grids, by position (design/account-form.md). Column 0 "est" = chk_hab 1/0; flags
+        ' The grids, by position. Column 0 "est" = chk_hab 1/0; flags
         ' as 1/0 (+0 turns TINYINT(1) into a number, not True/False).
         o.contactos = Tabla("contactos", "select chk_hab+0 as est, orden, nombre, apellido, telefonos, direccion, " &
             "'' as libre6, '' as libre7, '' as libre8, '' as libre9, '' as libre10, '' as libre11, contrasena, '' as libre13, " &

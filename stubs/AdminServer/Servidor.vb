@@ -1,4 +1,4 @@
-' Stand-in for the missing Admin web service (design/server-contract.md): a small HttpListener
+' Stand-in for the missing Admin web service: a small HttpListener
 ' server on http://127.0.0.1:8181/ that answers the SOAP 1.1 calls of the client's proxy
 ' (src/Admin_Web/Admin.vb), computing every answer from MariaDB (stubs/db).
 ' This file: the listener, the SOAP envelope and the database helpers; the operations are in
