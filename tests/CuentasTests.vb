@@ -2,7 +2,7 @@ Imports System.Threading
 Imports System.Drawing
 
 ''' <summary>
-''' Cuentas > Admin cuentas (frmAltadeCuentas), issue 4: search, load, save, the save's refusals,
+''' Cuentas > Admin cuentas (frmAltadeCuentas): search, load, save, the save's refusals,
 ''' Cancelar / Actualiza Fecha / Reset Confiabilidad. Runs against the stand-in server and its seed
 ''' (account 001-0001 complete; operator admin/admin).
 ''' </summary>
