@@ -254,7 +254,7 @@ CREATE TABLE IF NOT EXISTS neptuno_senales (
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
 -- Event log.  frmSenales.vb, frmVerifica_senales_exceso.vb (joined with cuentas).
--- No minorista column on purpose: frmVerifica_senales_exceso.vb:20 relies on
+-- No minorista column on purpose: frmVerifica_senales_exceso.vb relies on
 -- an unqualified "minorista" resolving to cuentas only.
 CREATE TABLE IF NOT EXISTS log_eventos (
   cod_evento  INT          NOT NULL AUTO_INCREMENT,
@@ -469,7 +469,7 @@ CREATE TABLE IF NOT EXISTS services (
 
 -- Audit trail, written by most forms.  cod_cuenta is wide because
 -- frmGrupos.vb stores "'<operator name>'" there; dato holds whole
--- transcripts of a save (frmAltadeCuentas.grabar.vb:933).
+-- transcripts of a save (frmAltadeCuentas.grabar.vb).
 CREATE TABLE IF NOT EXISTS auditoria (
   id          INT          NOT NULL AUTO_INCREMENT,
   cod_grupo   VARCHAR(10)  NULL,
