@@ -169,7 +169,7 @@ Public Class frmNovedades
         Dim Status As String
         Dim Fechar As String
         Dim Hrr As String
-        Dim Cuenta, Descripcion, Fechah, Min, estado, razon, minor, NombreCli, correo, Señal As String
+        Dim Cuenta, estado, Fechah, Min, restablecido, descripcion, minor, NombreCli, ultima_senal, periodo_test As String
         Dim objxl As Microsoft.Office.Interop.Excel.Application
 
 
@@ -217,7 +217,7 @@ Public Class frmNovedades
             System.Windows.Forms.Application.DoEvents()
 
             Cuenta = faltadetest.Item(0, Cta_recset).Value.ToString
-            Descripcion = faltadetest.Item(1, Cta_recset).Value.ToString
+            estado = faltadetest.Item(1, Cta_recset).Value.ToString
             Fechah = faltadetest.Item(2, Cta_recset).Value.ToString
             Fechar = ""
             ' Without a dash the value is read as yyyyMMddHHmm: hour at characters 9-10, minute at
@@ -234,15 +234,15 @@ Public Class frmNovedades
             End If
             Fechah = Fechar & " " & Hrr & ":" & Min
 
-            estado = faltadetest.Item(3, Cta_recset).Value.ToString
-            razon = faltadetest.Item(4, Cta_recset).Value.ToString
+            restablecido = faltadetest.Item(3, Cta_recset).Value.ToString
+            descripcion = faltadetest.Item(4, Cta_recset).Value.ToString
             Status = faltadetest.Item(5, Cta_recset).Value.ToString
             minor = faltadetest.Item(6, Cta_recset).Value.ToString
             NombreCli = faltadetest.Item(7, Cta_recset).Value.ToString
             email = faltadetest.Item(8, Cta_recset).Value.ToString.Trim
 
-            correo = faltadetest.Item(9, Cta_recset).Value.ToString.Trim
-            Señal = faltadetest.Item(10, Cta_recset).Value.ToString.Trim
+            ultima_senal = faltadetest.Item(9, Cta_recset).Value.ToString.Trim
+            periodo_test = faltadetest.Item(10, Cta_recset).Value.ToString.Trim
 
 
             ' Row 1 holds the headers, so the first data row lands on row 2.
@@ -252,16 +252,16 @@ Public Class frmNovedades
             If Trim(Cta_actual_comp) = Trim(email) And Cta_recset <= faltadetest.Rows.Count - 1 Then
 
                 objxl.Cells(fila, 1).Value = Cuenta
-                objxl.Cells(fila, 2).Value = Descripcion
+                objxl.Cells(fila, 2).Value = estado
                 objxl.Cells(fila, 3).Value = Fechah
-                objxl.Cells(fila, 4).Value = estado
-                objxl.Cells(fila, 5).Value = razon
+                objxl.Cells(fila, 4).Value = restablecido
+                objxl.Cells(fila, 5).Value = descripcion
                 objxl.Cells(fila, 6).Value = Status
                 objxl.Cells(fila, 7).Value = minor
                 objxl.Cells(fila, 8).Value = NombreCli
                 objxl.Cells(fila, 9).Value = email
-                objxl.Cells(fila, 10).Value = correo
-                objxl.Cells(fila, 11).Value = Señal
+                objxl.Cells(fila, 10).Value = ultima_senal
+                objxl.Cells(fila, 11).Value = periodo_test
 
                 Cta_actual_comp = email
 
@@ -355,16 +355,16 @@ Public Class frmNovedades
                     encabezado_xls(objxl)
 
                     objxl.Cells(fila, 1).Value = Cuenta
-                    objxl.Cells(fila, 2).Value = Descripcion
+                    objxl.Cells(fila, 2).Value = estado
                     objxl.Cells(fila, 3).Value = Fechah
-                    objxl.Cells(fila, 4).Value = estado
-                    objxl.Cells(fila, 5).Value = razon
+                    objxl.Cells(fila, 4).Value = restablecido
+                    objxl.Cells(fila, 5).Value = descripcion
                     objxl.Cells(fila, 6).Value = Status
                     objxl.Cells(fila, 7).Value = minor
                     objxl.Cells(fila, 8).Value = NombreCli
                     objxl.Cells(fila, 9).Value = email
-                    objxl.Cells(fila, 10).Value = correo
-                    objxl.Cells(fila, 11).Value = Señal
+                    objxl.Cells(fila, 10).Value = ultima_senal
+                    objxl.Cells(fila, 11).Value = periodo_test
 
                 End If
 
@@ -497,7 +497,7 @@ Public Class frmNovedades
         Dim datos As String
         Dim Detall_last As String
         Dim Restablece As String
-        Dim Status, Senial As String
+        Dim Status, Correo As String
         Dim pusodirec As String = "\REPORTES\"
         Try
 
@@ -547,9 +547,9 @@ Public Class frmNovedades
         Status = faltadetest.Item(5, i).Value.ToString
         Minoc = faltadetest.Item(6, i).Value.ToString
         Nombre = faltadetest.Item(7, i).Value.ToString
-        Senial = faltadetest.Item(8, i).Value.ToString
+        Correo = faltadetest.Item(8, i).Value.ToString
 
-        datos = Cta & "," & Estado & "," & Fecha & "," & Detall_last & "," & Descr & "," & Status & "," & Minoc & "," & Nombre & "," & Senial
+        datos = Cta & "," & Estado & "," & Fecha & "," & Detall_last & "," & Descr & "," & Status & "," & Minoc & "," & Nombre & "," & Correo
 
         PrintLine(1, datos)
 
