@@ -1115,9 +1115,9 @@ Partial Class frmAltadeCuentas
         Me.Label22.AutoSize = True
         Me.Label22.Location = New System.Drawing.Point(488, 170)
         Me.Label22.Name = "Label22"
-        InitializeComponentPart2()
-        InitializeComponentPart3()
-        InitializeComponentPart4()
+        InitializeComponentContactos()
+        InitializeComponentUsuarios()
+        InitializeComponentSenales()
     End Sub
 
     Friend WithEvents sstab2 As System.Windows.Forms.TabControl
